@@ -4,10 +4,8 @@ using System.Drawing.Printing;
 using System.Collections;
 using LanleNo.BaseControls;
 using C1.C1Pdf;
-using LanleNo.Control;
 using LanleNo.XML;
 using LanleNo.CostOfOwnership;
-using LanleNo.Util;
 using XMLData.XMLCostOfOwnership;
 using System.Drawing.Text;
 
@@ -479,10 +477,10 @@ namespace LanleNo
 					{
 						switch (Energy.ICCalc)
 						{
-							case COOEnergyData.ICEnergyCalc.Gallons: TotalEnICCalc = three.VCalc(); break;
-							case COOEnergyData.ICEnergyCalc.Pounds: TotalEnICCalc = four.VCalc(); break;
-							case COOEnergyData.ICEnergyCalc.Time: TotalEnICCalc = two.VCalc(); break;
-							case COOEnergyData.ICEnergyCalc.Hour: TotalEnICCalc = one.VCalc(); break;
+							case COOEnergyData.ICEnergyCalc.perTank: TotalEnICCalc = three.VCalc(); break;
+							case COOEnergyData.ICEnergyCalc.perPound: TotalEnICCalc = four.VCalc(); break;
+							case COOEnergyData.ICEnergyCalc.perAnnual: TotalEnICCalc = two.VCalc(); break;
+							case COOEnergyData.ICEnergyCalc.perAnnualHours: TotalEnICCalc = one.VCalc(); break;
 							default: TotalEnICCalc = three.VCalc(); break;
 						}
 						// The chosen per-vehicle energy figure becomes annual here, for the whole
@@ -764,7 +762,7 @@ namespace LanleNo
 					// cost stays 0.
 					switch (Energy.ICCalc)
 					{
-						case COOEnergyData.ICEnergyCalc.Gallons: 
+						case COOEnergyData.ICEnergyCalc.perTank: 
 							Col1Title = three.Title1; 
 							Col2Title = three.Title2; 
 							Col3Title = three.Title3;
@@ -774,7 +772,7 @@ namespace LanleNo
 							Col3Value = three.Value3;
 							TotalCalc = three.VCalc();
 							break;
-						case COOEnergyData.ICEnergyCalc.Pounds: 
+						case COOEnergyData.ICEnergyCalc.perPound: 
 							Col1Title = four.Title1; 
 							Col2Title = four.Title2; 
 							Col3Title = four.Title3;
@@ -784,7 +782,7 @@ namespace LanleNo
 							Col3Value = four.Value3;
 							TotalCalc = four.VCalc();
 							break;
-						case COOEnergyData.ICEnergyCalc.Time: 
+						case COOEnergyData.ICEnergyCalc.perAnnual: 
 							Col1Title = two.Title1; 
 							Col2Title = two.Title2; 
 							Col3Title = two.Title3;
@@ -794,7 +792,7 @@ namespace LanleNo
 							Col3Value = two.Value3;
 							TotalCalc = two.VCalc();
 							break;
-						case COOEnergyData.ICEnergyCalc.Hour: 
+						case COOEnergyData.ICEnergyCalc.perAnnualHours: 
 							Col1Title = one.Title1; 
 							Col2Title = one.Title2; 
 							Col3Title = one.Title3;

@@ -1,6 +1,5 @@
 namespace LanleNo
 {
-	using PritatorCharts;
 	using PritatorChargers;
 	using System.Windows.Forms;
 	using System;
@@ -11,7 +10,6 @@ namespace LanleNo
 	using RentaLiaLicensing;
 	using System.Collections;
 	using LanleNo.Forms;
-	using LanleNo.FastLook;
   using Microsoft.Win32;
 
 	using LanleNo.User_Classes;
@@ -1166,8 +1164,8 @@ namespace LanleNo
       // Index 0 is ROI and index 1 is COO. Any other scenario is shown as ROI.
       switch (contact.customer.Project.Scenario)
       {
-        case XMLData.InitialValues.General.ScenarioType.ROI: mainMenuScreen.cbScenario.SelectedIndex = 0; break;
-        case XMLData.InitialValues.General.ScenarioType.COO: mainMenuScreen.cbScenario.SelectedIndex = 1; break;
+        case XMLData.InitialValues.General.ScenarioType.FastStandardROI: mainMenuScreen.cbScenario.SelectedIndex = 0; break;
+        case XMLData.InitialValues.General.ScenarioType.CostOfOwnership: mainMenuScreen.cbScenario.SelectedIndex = 1; break;
         default: mainMenuScreen.cbScenario.SelectedIndex = 0; break;
       }
 			customerScreen.ReloadData();
@@ -1968,9 +1966,9 @@ namespace LanleNo
       // nothing.
       switch (contact.customer.Project.Scenario)
         {
-        case XMLData.InitialValues.General.ScenarioType.ROI:
+        case XMLData.InitialValues.General.ScenarioType.FastStandardROI:
           PrintROI();break;
-        case XMLData.InitialValues.General.ScenarioType.COO:
+        case XMLData.InitialValues.General.ScenarioType.CostOfOwnership:
           PrintCOO();break;
         }
 			
@@ -1978,7 +1976,7 @@ namespace LanleNo
 
     private void PrintROI()
     {
-      ROIPrinter printer = new LanleNo.Forms.ROIPrinter(false);
+      ROIPrinter printer = new LanleNo.ROIPrinter(false);
       printer.mf = this;
       printDialog.Document = printer.PrintDoc;
       MainForm mf = MainForm.getMainForm();
@@ -1994,7 +1992,7 @@ namespace LanleNo
 
     private void PrintCOO()
       {
-      COOPrinter printer = new LanleNo.Forms.COOPrinter(false);
+      COOPrinter printer = new LanleNo.COOPrinter(false);
       printer.mf = this;
       printDialog.Document = printer.PrintDoc;
       MainForm mf = MainForm.getMainForm();
@@ -2208,7 +2206,7 @@ namespace LanleNo
       string sFileName = GetPDFName( "Proposal" );
       if (sFileName == "") return;
 
-      ProposalPrinter p = new LanleNo.Forms.ProposalPrinter(true, this);
+      ProposalPrinter p = new LanleNo.ProposalPrinter(true, this);
       
       p.FileName = sFileName;
       p.CustomerName = contact.customer.Company.Name;
@@ -2226,9 +2224,9 @@ namespace LanleNo
 			PrepareForPrinting( );
       switch (contact.customer.Project.Scenario)
         {
-        case XMLData.InitialValues.General.ScenarioType.ROI:
+        case XMLData.InitialValues.General.ScenarioType.FastStandardROI:
           PDFROI();break;
-        case XMLData.InitialValues.General.ScenarioType.COO:
+        case XMLData.InitialValues.General.ScenarioType.CostOfOwnership:
           PDFCOO();break;
         }
       }
@@ -2316,9 +2314,9 @@ namespace LanleNo
 			PrepareForPrinting( );
       switch (contact.customer.Project.Scenario)
         {
-        case XMLData.InitialValues.General.ScenarioType.ROI:
+        case XMLData.InitialValues.General.ScenarioType.FastStandardROI:
           PreviewROI();break;
-        case XMLData.InitialValues.General.ScenarioType.COO:
+        case XMLData.InitialValues.General.ScenarioType.CostOfOwnership:
           PreviewCOO();break;
         }
       }
@@ -2364,7 +2362,7 @@ namespace LanleNo
 
 		private void PreviewROI()
 			{
-      ROIPrinter printer = new LanleNo.Forms.ROIPrinter(false, true);
+      ROIPrinter printer = new LanleNo.ROIPrinter(false, true);
       printer.mf = this;
 			printer.Preview = true;
       printPreviewDialog.Document = printer.PrintDoc;
@@ -2377,7 +2375,7 @@ namespace LanleNo
 
     private void PreviewCOO()
       {
-      COOPrinter printer = new LanleNo.Forms.COOPrinter(false, true);
+      COOPrinter printer = new LanleNo.COOPrinter(false, true);
       printer.mf = this;
       printer.Preview = true;
       printPreviewDialog.Document = printer.PrintDoc;
@@ -2400,7 +2398,7 @@ namespace LanleNo
 
       SaveToData();
       
-			FeasibilityPrinter printer = new LanleNo.Forms.FeasibilityPrinter(false, this, true);
+			FeasibilityPrinter printer = new LanleNo.FeasibilityPrinter(false, this, true);
 			printPreviewDialog.Document = printer.PrintDoc;
 			printer.ShiftSchedule = GetShiftSchedule();
 			printer.CustomerName = contact.customer.Company.Name;

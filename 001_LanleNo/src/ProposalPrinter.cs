@@ -5,9 +5,7 @@ using System.Drawing.Printing;
 
 using C1.C1Pdf;
 using XMLData;
-using XMLData.XMLCONTACT;
 using XMLData.XMLCUSTOMER;
-using XMLData.XMLRESULTS;
 
 using LanleNo;
 using LanleNo.XML;

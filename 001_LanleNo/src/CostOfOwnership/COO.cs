@@ -8,19 +8,12 @@ using C1.Win.C1Chart;
 using C1.C1Pdf;
 
 
-using RentaLia;
-using RentaLia.Reports;
-using RentaLia.AWDefines;
-using RentaLia.AWDefines.AWData;
-using RentaLia.AWDefines.AWDataDefines;
-using RentaLia.FASTwareDatabase;
 
 
 using XMLData;
+using XMLCostOfOwnership = XMLData.XMLCostOfOwnership;
 
-using XMLData.XMLCOOData;
 
-using RentaLia.Configure;
 
 namespace LanleNo.CostOfOwnership
 {

@@ -27,7 +27,7 @@ namespace LanleNo.CostOfOwnership
 
         public void SaveToData(XMLData.RentaLiaCOO coo)
         {
-            coo.Energy.ICCalc = XMLData.XMLCostOfOwnership.COOEnergyData.ICEnergyCalc.Annual;
+            coo.Energy.ICCalc = XMLData.XMLCostOfOwnership.COOEnergyData.ICEnergyCalc.perAnnual;
             coo.Energy.AnnualCost = Convert.ToDecimal(Annual.Value);
         }
 

@@ -514,7 +514,7 @@ namespace LanleNo.CostOfOwnership
             private void Base_ChangeActive(object sender, ActiveChangedArgs e){
 	            // Toggles made before data is loaded are not recorded.
 	            if (cooData == null) return;
-	            cooData.Active = e.Active;
+	            cooData.Active = e.IsActive;
             }
 
             public bool Active {

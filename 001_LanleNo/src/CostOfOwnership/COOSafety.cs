@@ -425,7 +425,7 @@ namespace LanleNo.CostOfOwnership
             // Ignores active changes raised before data is loaded.
             if (cooData == null) return;
 
-            cooData.Active = e.Active;
+            cooData.Active = e.IsActive;
         }
 
         private void COOSafety_Resize(object sender, EventArgs e)

@@ -1,7 +1,6 @@
 using System;
 using System.Windows.Forms;
 
-using RentaLia;
 
 namespace LanleNo.User_Classes
 {

@@ -4,7 +4,6 @@ using System.Globalization;
 using System.Windows.Forms;
 using System.Security;
 using XMLData;
-using DatabaseLib;
 
 namespace LanleNo.User_Classes
 {

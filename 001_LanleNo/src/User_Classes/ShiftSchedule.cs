@@ -3,7 +3,7 @@ using System.Windows.Forms;
 using System.Collections;
 using System.Drawing;
 using XMLData;
-using XMLData.UTILITY;
+using XMLFEASIBILITY = XMLData.XMLFEASIBILITY;
 using System.Xml;
 
 namespace LanleNo.User_Classes

@@ -3,10 +3,7 @@ using System.Collections.Generic;
 using LanleNo.PritatorChargers;
 using System.Windows.Forms;
 using System.Data;
-using Fastlooks_Settings;
 using System.Drawing;
-using LanleNo.PowerSystem;
-using LanleNo.Products;
 using XMLData;
 
 namespace LanleNo.User_Classes

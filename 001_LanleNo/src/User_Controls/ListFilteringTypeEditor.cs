@@ -3,7 +3,6 @@ using System.Drawing.Design;
 using System.Collections.Generic;
 using C1.Win.C1Input;
 using System.Windows.Forms;
-using C1.Win.C1TrueDBGrid;
 using System.ComponentModel.Design;
 
 namespace LanleNo.User_Controls

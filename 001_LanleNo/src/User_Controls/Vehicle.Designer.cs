@@ -5,6 +5,8 @@ using System.Drawing;
 using System.Windows.Forms;
 
 using XMLData;
+using XMLCostOfOwnership = XMLData.XMLCostOfOwnership;
+using InitialValues = XMLData.InitialValues;
 using LanleNo.ROI;
 
 namespace LanleNo.User_Controls {
@@ -500,10 +502,10 @@ namespace LanleNo.User_Controls {
             customFinancial.Dock = DockStyle.Fill;
             customFinancial.Selected += new TabControlEventHandler(customFinancial_Selected);
             switch ( mf.contact.customer.Project.Scenario ) {
-                case InitialValues.General.ScenarioType.COO:
+                case InitialValues.General.ScenarioType.CostOfOwnership:
                     AddCooTabs();
                     break;
-                case InitialValues.General.ScenarioType.ROI:
+                case InitialValues.General.ScenarioType.FastStandardROI:
                     AddRoiTabs();
                     break;
             }
@@ -563,10 +565,10 @@ namespace LanleNo.User_Controls {
             if ( customFinancial != null ) {
                 tabVehicle.SuspendLayout();
                 switch ( mf.contact.customer.Project.Scenario ) {
-                    case InitialValues.General.ScenarioType.COO:
+                    case InitialValues.General.ScenarioType.CostOfOwnership:
                         RemoveCooTabs();
                         break;
-                    case InitialValues.General.ScenarioType.ROI:
+                    case InitialValues.General.ScenarioType.FastStandardROI:
                         RemoveRoiTabs();
                         break;
                 }

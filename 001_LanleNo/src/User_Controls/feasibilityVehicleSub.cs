@@ -1034,13 +1034,13 @@ namespace LanleNo.User_Controls
 
         private void btnPrintPreview_Click(object sender, System.EventArgs e)
         {
-            MainForm mf = LanleNo.User_Controls.MainForm.getMainForm();
+            MainForm mf = LanleNo.MainForm.getMainForm();
             mf.PreviewFeasibility();
         }
 
         private void PrintButton_Click(object sender, System.EventArgs e)
         {
-            MainForm mf = LanleNo.User_Controls.MainForm.getMainForm();
+            MainForm mf = LanleNo.MainForm.getMainForm();
             mf.PrintFeasibility();
         }
 
@@ -1056,7 +1056,7 @@ namespace LanleNo.User_Controls
             this.vdata.VehicleName = VehicleName.Text;
             this.SaveToData();
 
-            MainForm mf = LanleNo.User_Controls.MainForm.getMainForm();
+            MainForm mf = LanleNo.MainForm.getMainForm();
             mf.ChangeVehicleData();
         }
 
@@ -1202,7 +1202,7 @@ namespace LanleNo.User_Controls
             if (loadingVehicle)
                 return;
 
-            MainForm mf = LanleNo.User_Controls.MainForm.getMainForm();
+            MainForm mf = LanleNo.MainForm.getMainForm();
             if(chkCustomFinancial.Checked) {
                 mf.AddCustomFinancial(vdata);
                 this.NumFleet.Text = vdata.NumFleet.ToString();
