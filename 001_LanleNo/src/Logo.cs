@@ -22,7 +22,7 @@ namespace LanleNo
 			// Path is relative to the entry executable's folder; a missing file throws from the
 			// constructor.
 			Bitmap bmp= new Bitmap(System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location)
-					+ "\\graphics\\LogoCropped.bmp");
+					+ "\\graphics\\LogoCropped.bmp".Replace('\\', System.IO.Path.DirectorySeparatorChar));
 			//get true scale for height/width, the scale the image to small
 			float factor= (float) bmp.Height/(float)bmp.Width;
 			// Height keeps the aspect ratio; for example, a 380 x 95 source gives 190 x 47.
@@ -32,7 +32,7 @@ namespace LanleNo
 
 			//repeat for logo 2
 			Bitmap bmp1= new Bitmap(System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location)
-				+ "\\graphics\\LogoCropped.bmp");
+				+ "\\graphics\\LogoCropped.bmp".Replace('\\', System.IO.Path.DirectorySeparatorChar));
 			//get true scale for height/width, the scale the image to small
 			factor= (float) bmp1.Height/(float)bmp1.Width;
 			logosize= new Size(bwidth, (int) (factor * bfwidth));
