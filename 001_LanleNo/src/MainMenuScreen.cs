@@ -122,7 +122,7 @@ namespace LanleNo
 		private void cbScenario_SelectedIndexChanged(object sender, EventArgs e)
 		{
 			MainForm.getMainForm().contact.customer.Project.Scenario =
-				cbScenario.SelectedIndex == 1 ? General.ScenarioType.COO : General.ScenarioType.ROI;
+				cbScenario.SelectedIndex == 1 ? General.ScenarioType.CostOfOwnership : General.ScenarioType.FastStandardROI;
 		}
 
 		private void txtSalesman_TextChanged(object sender, EventArgs e)

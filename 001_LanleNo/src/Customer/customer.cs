@@ -207,7 +207,7 @@ namespace LanleNo.Customer
 		private void ShowScenario()
 		{
 			loading = true;
-			cbScenario.SelectedIndex = MainForm.getMainForm().contact.customer.Project.Scenario == General.ScenarioType.COO ? 1 : 0;
+			cbScenario.SelectedIndex = MainForm.getMainForm().contact.customer.Project.Scenario == General.ScenarioType.CostOfOwnership ? 1 : 0;
 			loading = false;
 		}
 
@@ -215,7 +215,7 @@ namespace LanleNo.Customer
 		{
 			if (loading) return;
 			MainForm mf = MainForm.getMainForm();
-			mf.contact.customer.Project.Scenario = cbScenario.SelectedIndex == 1 ? General.ScenarioType.COO : General.ScenarioType.ROI;
+			mf.contact.customer.Project.Scenario = cbScenario.SelectedIndex == 1 ? General.ScenarioType.CostOfOwnership : General.ScenarioType.FastStandardROI;
 			mf.getMainMenuScreen().cbScenario.SelectedIndex = cbScenario.SelectedIndex;
 		}
 
