@@ -149,6 +149,7 @@ namespace SqlServer
 				"CREATE TEMP VIEW \"sys.database_files\" AS SELECT file_id, type, type_desc, data_space_id, name, physical_name, state, state_desc, size, max_size, growth FROM \"sys.master_files\" " +
 					"WHERE database_id = (SELECT dbid FROM " + m + ".sysdatabases_store WHERE name = " + lit + ")",
 				"CREATE TEMP VIEW \"sys.sysaltfiles\" AS SELECT database_id AS dbid, file_id AS fileid, name, physical_name AS filename, size FROM \"sys.master_files\"",
+				"CREATE TEMP VIEW \"sys.filegroups\" AS SELECT 'PRIMARY' AS name, 1 AS data_space_id, 'FG' AS type, 'ROWS_FILEGROUP' AS type_desc, 1 AS is_default, 0 AS is_read_only",
 				"CREATE TEMP VIEW \"sys.server_principals\" AS SELECT name, tsql_hash(name) AS principal_id, 'S' AS type, 'SQL_LOGIN' AS type_desc, createdate AS create_date, dbname AS default_database_name FROM " + m + ".syslogins_store",
 				"CREATE TEMP VIEW \"sys.sql_logins\" AS SELECT * FROM \"sys.server_principals\"",
 				"CREATE TEMP VIEW \"sys.syslogins\" AS SELECT name, tsql_hash(name) AS sid, createdate, dbname, name AS loginname FROM " + m + ".syslogins_store",
@@ -176,7 +177,7 @@ namespace SqlServer
 			{
 				case "sys.databases": case "sys.sysdatabases": case "sys.master_files": case "sys.database_files": case "sys.sysaltfiles":
 				case "sys.server_principals": case "sys.sql_logins": case "sys.syslogins": case "sys.objects": case "sys.tables": case "sys.views":
-				case "sys.sysobjects": case "sys.all_columns": case "sys.columns": case "sys.syscolumns":
+				case "sys.sysobjects": case "sys.all_columns": case "sys.columns": case "sys.syscolumns": case "sys.filegroups":
 					return n;
 				case "sysdatabases": case "sysaltfiles": case "syslogins": case "sysobjects": case "syscolumns": return "sys." + n;
 				case "backupset": case "backupmediafamily": return "sys." + n;

@@ -157,8 +157,7 @@ namespace SqlServer
 				return;
 			}
 			string proc = LastPart(st, i);
-			i++;
-			while (i < st.Count && st[i].IsOp(".")) i += (i + 1 < st.Count && st[i + 1].IsOp(".")) ? 1 : 2;
+			i = NameEnd(st, i);
 			var args = new List<(string name, object value, SqlType type)>();
 			var cur = new List<Token>();
 			var parts = new List<List<Token>>();
@@ -260,6 +259,15 @@ namespace SqlServer
 						Info(15477, "Caution: Changing any part of an object name could break scripts and stored procedures.");
 						return 0;
 					}
+				case "sp_delete_database_backuphistory":
+					using (var c = server.Catalog.Open())
+					using (var cmd = c.CreateCommand())
+					{
+						cmd.CommandText = "DELETE FROM backupset_store WHERE database_name = @d";
+						cmd.Parameters.AddWithValue("@d", ArgText(args, 0, "@database_name") ?? "");
+						cmd.ExecuteNonQuery();
+					}
+					return 0;
 				case "sp_addlogin": server.Catalog.AddLogin(ArgText(args, 0, "@loginame"), ArgText(args, 1, "@passwd"), ArgText(args, 2, "@defdb")); return 0;
 				case "sp_droplogin": server.Catalog.DropLogin(ArgText(args, 0, "@loginame")); return 0;
 				// Users, roles and options: this server keeps no permissions, so these change nothing.

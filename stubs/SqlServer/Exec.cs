@@ -245,8 +245,10 @@ namespace SqlServer
 			if (r.FieldCount > 0)
 			{
 				var cols = Columns(r, items, out List<object[]> rows);
-				w.ColMetadata(cols);
-				foreach (var row in rows) w.Row(cols, row);
+				var part = new TdsWriter();
+				part.ColMetadata(cols);
+				foreach (var row in rows) part.Row(cols, row);
+				part.Buf.WriteTo(w.Buf);
 				rowCount = rows.Count;
 				Done(0xC1, rows.Count, true);
 				return;
@@ -258,11 +260,18 @@ namespace SqlServer
 			Done(curCmd, rowCount, curCmd != 0);
 		}
 
-		static string LastPart(List<Token> st, int i)
+		// The last part of a dotted name (db.dbo.x, db..x) that starts at i.
+		static string LastPart(List<Token> st, int i) => st[NameEnd(st, i) - 1].Text;
+
+		static int NameEnd(List<Token> st, int i)
 		{
-			string name = st[i].Text;
-			while (i + 2 < st.Count && st[i + 1].IsOp(".")) { i += 2; name = st[i].Text; }
-			return name;
+			i++;
+			while (i + 1 < st.Count && st[i].IsOp("."))
+			{
+				while (i + 1 < st.Count && st[i + 1].IsOp(".")) i++;
+				if (i + 1 < st.Count && st[i + 1].IsName) i += 2; else break;
+			}
+			return i;
 		}
 
 		SqliteDataReader Run(SqliteCommand cmd)

@@ -153,6 +153,7 @@ namespace SqlServer
 				m = "mastercat";
 			}
 			Sqlite("PRAGMA busy_timeout = 30000");
+			Sqlite("PRAGMA synchronous = OFF");
 			foreach (var v in Catalog.Views(m, e.Name)) Sqlite(v);
 		}
 

@@ -370,7 +370,7 @@ namespace SqlServer
 			p = q;
 			// catalogue views: sys.x, INFORMATION_SCHEMA.x, sysdatabases, master..x
 			var names = new List<string>(parts);
-			if (names.Count >= 2 && names[0].Equals("master", StringComparison.OrdinalIgnoreCase)) names.RemoveAt(0);
+			if (names.Count >= 2 && (names[0].Equals("master", StringComparison.OrdinalIgnoreCase) || names[0].Equals("msdb", StringComparison.OrdinalIgnoreCase))) names.RemoveAt(0);
 			else if (names.Count >= 3 && DbName != null && names[0].Equals(DbName, StringComparison.OrdinalIgnoreCase)) names.RemoveAt(0);
 			if (names.Count >= 2 && names[0].Equals("dbo", StringComparison.OrdinalIgnoreCase)) names.RemoveAt(0);
 			string view = null;
@@ -463,6 +463,8 @@ namespace SqlServer
 				case "SUBSTRING": p = Args(t, open, args) + 1; Emit("substr(" + A(0) + ", " + A(1) + ", " + A(2) + ")"); return true;
 				case "CEILING": p = Args(t, open, args) + 1; Emit("ceil(" + A(0) + ")"); return true;
 				case "POWER": p = Args(t, open, args) + 1; Emit("pow(" + A(0) + ", " + A(1) + ")"); return true;
+				case "FULLTEXTSERVICEPROPERTY":
+					p = Args(t, open, args) + 1; Emit("0"); return true;
 				case "NEWID": p = Close(t, open) + 1; Emit("tsql_newid()"); return true;
 				case "USER_NAME": case "SUSER_SNAME": case "SUSER_NAME": case "CURRENT_USER": case "SYSTEM_USER":
 					p = Close(t, open) + 1; Emit("@__user"); return true;

@@ -116,6 +116,7 @@ namespace SqlServer
 				case "binary": case "varbinary": case "image": case "timestamp": case "rowversion":
 					t.Name = "varbinary";
 					t.Length = b == "image" || args == "max" ? -1 : (args != null && int.TryParse(args, out int m) ? m : 8);
+					if (t.Length > 8000) t.Length = -1;
 					break;
 				default: return null;
 			}
@@ -127,7 +128,6 @@ namespace SqlServer
 	{
 		public string Name;
 		public SqlType Type;
-		public bool Identity;
 	}
 
 	// Builds the token stream of a reply.
@@ -209,7 +209,7 @@ namespace SqlServer
 			foreach (var c in cols)
 			{
 				U32(0);
-				U16(0x0009 | (c.Identity ? 0x10 : 0));
+				U16(0x0009);
 				TypeInfo(c.Type);
 				BVarChar(c.Name);
 			}
