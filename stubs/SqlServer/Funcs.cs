@@ -15,6 +15,7 @@ namespace SqlServer
 
 		public static void Register(SqliteConnection c)
 		{
+			c.CreateFunction("tsql_add", (object[] a) => Add(a[0], a[1]), true);
 			c.CreateFunction("tsql_convert", (object[] a) => Convert(Values.ToText(a[0]), a[1], a.Length > 2 && !Null(a[2]) ? (int)Values.ToLong(a[2]) : -1), true);
 			c.CreateFunction("tsql_dateadd", (object[] a) => Null(a[1]) || Null(a[2]) ? (object)DBNull.Value : DateAdd((string)a[0], Values.ToLong(a[1]), Values.ToDate(a[2])).ToString(Values.DateFormat, Inv), true);
 			c.CreateFunction("tsql_datediff", (object[] a) => Null(a[1]) || Null(a[2]) ? (object)DBNull.Value : DateDiff((string)a[0], Values.ToDate(a[1]), Values.ToDate(a[2])), true);
@@ -119,6 +120,24 @@ namespace SqlServer
 				if (ty.Length < 0) return -1L;
 				return Values.ToText(a[0]).ToLowerInvariant().TrimStart().StartsWith("n") && ty.Name == "nvarchar" ? ty.Length / 2 : ty.Name == "nvarchar" ? ty.Length / 2 : ty.Length;
 			}, true);
+		}
+
+		// a + b as T-SQL reads it: numbers add, strings join, a date plus a number moves by days.
+		static object Add(object a, object b)
+		{
+			if (Null(a) || Null(b)) return DBNull.Value;
+			bool na = a is long || a is double, nb = b is long || b is double;
+			if (na && nb) return a is long x && b is long y ? (object)(x + y) : Values.ToDouble(a) + Values.ToDouble(b);
+			if (na && Values.LooksLikeDate(b)) (a, b) = (b, a);
+			if (nb && Values.LooksLikeDate(a)) return Values.ToDate(a).AddDays(Values.ToDouble(b)).ToString(Values.DateFormat, Inv);
+			if (na || nb)
+			{
+				object n = na ? a : b, text = na ? b : a;
+				if (n is long && long.TryParse(Values.ToText(text).Trim(), NumberStyles.Integer, Inv, out long l)) return (long)n + l;
+				return Values.ToDouble(n) + Values.ToDouble(text);
+			}
+			if (a is byte[] ba && b is byte[] bb) return ba.Concat(bb).ToArray();
+			return Values.ToText(a) + Values.ToText(b);
 		}
 
 		static string Left(string s, int n) => s.Substring(0, Math.Min(s.Length, Math.Max(0, n)));

@@ -49,15 +49,26 @@ namespace SqlServer
 				return 2;
 			}
 			var server = new Server(args.Length > 1 ? args[1] : "data");
-			var listener = new TcpListener(IPAddress.Loopback, port);
-			listener.Start();
-			Console.WriteLine("SQL Server stand-in listening on 127.0.0.1," + port + ", data in " + server.Catalog.Folder);
+			// 127.0.0.1, and the loopback address this machine's name stands for where that is another one
+			var addresses = new List<IPAddress> { IPAddress.Loopback };
+			try { addresses.AddRange(Dns.GetHostAddresses(Dns.GetHostName()).Where(a => IPAddress.IsLoopback(a) && a.AddressFamily == AddressFamily.InterNetwork && !a.Equals(IPAddress.Loopback))); }
+			catch (SocketException) { }
+			var listeners = addresses.Distinct().Select(a => new TcpListener(a, port)).ToList();
+			foreach (var l in listeners) l.Start();
+			Console.WriteLine("SQL Server stand-in listening on " + string.Join(", ", addresses.Distinct().Select(a => a + "," + port)) + "; data in " + server.Catalog.Folder);
+			foreach (var l in listeners.Skip(1)) new Thread(() => server.Accept(l)) { IsBackground = true }.Start();
+			server.Accept(listeners[0]);
+			return 0;
+		}
+
+		void Accept(TcpListener listener)
+		{
 			while (true)
 			{
 				var client = listener.AcceptTcpClient();
 				client.NoDelay = true;
-				var s = new Session(server, client, Interlocked.Increment(ref server.spids));
-				lock (server.sessions) server.sessions.Add(s);
+				var s = new Session(this, client, Interlocked.Increment(ref spids));
+				lock (sessions) sessions.Add(s);
 				new Thread(s.Run) { IsBackground = true }.Start();
 			}
 		}

@@ -230,7 +230,7 @@ namespace SqlServer
 		{
 			var saveT = t; var saveP = p;
 			var outer = sb.ToString(); sb.Clear();
-			t = toks.GetRange(from, to - from);
+			t = Plus(toks.GetRange(from, to - from));
 			p = 0;
 			var limits = new Stack<string>();
 			var depths = new Stack<int>();
@@ -283,6 +283,111 @@ namespace SqlServer
 			sb.Clear(); sb.Append(outer);
 			t = saveT; p = saveP;
 			return r;
+		}
+
+		// T-SQL's + adds numbers and joins strings, by the types of its operands; SQLite's + only
+		// adds. Each a + b becomes tsql_add(a, b), which looks at the values.
+		static List<Token> Plus(List<Token> s)
+		{
+			if (!s.Any(x => x.IsOp("+"))) return s;
+			var r = new List<Token>();
+			int i = 0;
+			while (i < s.Count)
+			{
+				var e = Additive(s, i, out int end);
+				if (e != null) { r.AddRange(e); i = end; }
+				else r.Add(s[i++]);
+			}
+			return r;
+		}
+
+		static Token Op(string o) => new Token { Kind = Tk.Op, Text = o };
+
+		static List<Token> Additive(List<Token> s, int i, out int end)
+		{
+			var acc = Term(s, i, out end);
+			if (acc == null) return null;
+			while (end < s.Count && (s[end].IsOp("+") || s[end].IsOp("-")))
+			{
+				var next = Term(s, end + 1, out int e2);
+				if (next == null) break;
+				var r = new List<Token>();
+				if (s[end].IsOp("+")) r.Add(new Token { Kind = Tk.Ident, Text = "tsql_add" });
+				r.Add(Op("("));
+				r.AddRange(acc);
+				r.Add(s[end].IsOp("+") ? Op(",") : Op("-"));
+				r.AddRange(next);
+				r.Add(Op(")"));
+				acc = r;
+				end = e2;
+			}
+			return acc;
+		}
+
+		static List<Token> Term(List<Token> s, int i, out int end)
+		{
+			var acc = Primary(s, i, out end);
+			if (acc == null) return null;
+			while (end < s.Count && (s[end].IsOp("*") || s[end].IsOp("/") || s[end].IsOp("%")))
+			{
+				var q = Primary(s, end + 1, out int e2);
+				if (q == null) break;
+				acc.Add(s[end]);
+				acc.AddRange(q);
+				end = e2;
+			}
+			return acc;
+		}
+
+		static List<Token> Primary(List<Token> s, int i, out int end)
+		{
+			end = i;
+			if (i >= s.Count) return null;
+			var k = s[i];
+			if (k.IsOp("-") || k.IsOp("+") || k.IsOp("~"))
+			{
+				var p = Primary(s, i + 1, out end);
+				p?.Insert(0, k);
+				return p;
+			}
+			if (k.IsOp("("))
+			{
+				int c = Close(s, i);
+				var r = new List<Token> { k };
+				r.AddRange(Plus(s.GetRange(i + 1, c - i - 1)));
+				r.Add(s[c]);
+				end = c + 1;
+				return r;
+			}
+			if (k.Kind == Tk.Str || k.Kind == Tk.Num || k.Kind == Tk.Var || k.Kind == Tk.SysVar || k.Kind == Tk.Blob) { end = i + 1; return new List<Token> { k }; }
+			if (k.Is("CASE"))
+			{
+				int d = 0, j = i;
+				for (; j < s.Count; j++)
+				{
+					if (s[j].Is("CASE")) d++;
+					else if (s[j].Is("END") && --d == 0) break;
+				}
+				if (j >= s.Count) return null;
+				var r = new List<Token> { k };
+				r.AddRange(Plus(s.GetRange(i + 1, j - i - 1)));
+				r.Add(s[j]);
+				end = j + 1;
+				return r;
+			}
+			if (!k.IsName) return null;
+			int n = i + 1;
+			while (n < s.Count && s[n].IsOp(".")) { n++; if (n < s.Count && (s[n].IsName || s[n].IsOp("*"))) n++; }
+			bool call = n < s.Count && s[n].IsOp("(");
+			if (k.Kind == Tk.Ident && n == i + 1 && !call && !k.Is("NULL") && KeywordWords.Contains(k.Upper)) return null;
+			var name = s.GetRange(i, n - i);
+			if (!call) { end = n; return name; }
+			int close = Close(s, n);
+			name.Add(s[n]);
+			name.AddRange(Plus(s.GetRange(n + 1, close - n - 1)));
+			name.Add(s[close]);
+			end = close + 1;
+			return name;
 		}
 
 		public static int Close(List<Token> toks, int open)
@@ -342,15 +447,7 @@ namespace SqlServer
 				case Tk.Blob: Emit("X'" + (k.Text.Length % 2 == 1 ? "0" : "") + k.Text + "'"); p++; return;
 				case Tk.Var: Emit("@" + k.Text.Substring(1).ToLowerInvariant()); p++; return;
 				case Tk.SysVar: Emit("@__" + k.Text.Substring(2).ToLowerInvariant()); p++; return;
-				case Tk.Op:
-					if (k.Text == "+" && (Prev(p)?.Kind == Tk.Str || (p + 1 < t.Count && t[p + 1].Kind == Tk.Str) || PrevIsTextCall(p)))
-						Emit("||");
-					else if (k.Text == "+=" || k.Text == "-=")
-						Emit(k.Text);
-					else
-						Emit(k.Text);
-					p++;
-					return;
+				case Tk.Op: Emit(k.Text); p++; return;
 			}
 			// a name, perhaps qualified: a.b.c or a..b
 			int s = p;
@@ -390,21 +487,6 @@ namespace SqlServer
 
 		static string QuoteName(string n) => n == "*" ? "*" : Quote(n);
 
-		Token Prev(int i) => i > 0 ? t[i - 1] : null;
-
-		bool PrevIsTextCall(int i)
-		{
-			// CAST(... AS varchar) + x, CONVERT(varchar, ...) + x
-			if (i == 0 || !t[i - 1].IsOp(")")) return false;
-			int d = 0;
-			for (int j = i - 1; j >= 0; j--)
-			{
-				if (t[j].IsOp(")")) d++;
-				else if (t[j].IsOp("(")) { d--; if (d == 0) { if (j > 0 && (t[j - 1].Is("CAST") || t[j - 1].Is("CONVERT"))) { var args = new List<List<Token>>(); Args(t, j, args); string ty = t[j - 1].Is("CAST") ? args[0].Last().Text : args[0][0].Text; return SqlType.Parse(ty)?.Name == "nvarchar"; } return false; } }
-			}
-			return false;
-		}
-
 		bool Keyword(Token k)
 		{
 			string u = k.Upper;
@@ -428,7 +510,7 @@ namespace SqlServer
 			"GROUP","BY","ORDER","HAVING","ASC","DESC","DISTINCT","UNION","ALL","CASE","WHEN","THEN","ELSE","END","INSERT","INTO","VALUES","UPDATE","SET",
 			"DELETE","ESCAPE","EXCEPT","INTERSECT","DEFAULT","PRIMARY","KEY","UNIQUE","CHECK","REFERENCES","FOREIGN","CONSTRAINT","COLLATE","INDEX","TABLE","VIEW","CREATE","DROP","IF",
 			"OVER","PARTITION","ROWS","RANGE","UNBOUNDED","PRECEDING","FOLLOWING","CURRENT","ROW","OFFSET","FETCH","NEXT","ONLY","FIRST","LAST","NULLS","ANY","SOME",
-			"ADD","COLUMN","RENAME","TO","CASCADE","ACTION","NO","RESTRICT","TEMP","USING","NATURAL","FILTER","WINDOW","GROUPS","EXCLUDE","TIES","OTHERS","NOCASE","BINARY","RTRIM"
+			"WITH","RECURSIVE","ADD","COLUMN","RENAME","TO","CASCADE","ACTION","NO","RESTRICT","TEMP","USING","NATURAL","FILTER","WINDOW","GROUPS","EXCLUDE","TIES","OTHERS","NOCASE","BINARY","RTRIM"
 		};
 
 		// Rewrites a T-SQL function call at p; false when the name is not one that needs it.
