@@ -112,7 +112,7 @@ namespace SqlServer
 				case "CREATE": Create(st); return;
 				case "DROP": Drop(st); return;
 				case "ALTER": Alter(st); return;
-				case "SELECT": case "INSERT": case "UPDATE": case "DELETE": case "WITH": case "VALUES": Query(st); return;
+				case "SELECT": case "INSERT": case "UPDATE": case "DELETE": case "WITH": Query(st); return;
 			}
 			throw new SqlError(156, "Incorrect syntax near the keyword '" + st[0].Text + "'.", 15);
 		}

@@ -118,7 +118,7 @@ namespace SqlServer
 				var ty = SqlType.Parse(Values.ToText(a[0]));
 				if (ty == null || (ty.Name != "nvarchar" && ty.Name != "varbinary")) return (object)DBNull.Value;
 				if (ty.Length < 0) return -1L;
-				return Values.ToText(a[0]).ToLowerInvariant().TrimStart().StartsWith("n") && ty.Name == "nvarchar" ? ty.Length / 2 : ty.Name == "nvarchar" ? ty.Length / 2 : ty.Length;
+				return ty.Name == "nvarchar" ? ty.Length / 2 : ty.Length;
 			}, true);
 		}
 

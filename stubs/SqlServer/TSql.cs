@@ -14,7 +14,6 @@ namespace SqlServer
 	{
 		public Tk Kind;
 		public string Text;   // identifier name (unquoted), string contents, number, operator, @name
-		public bool N;        // N'...' string
 		public override string ToString() => Text;
 		public bool Is(string word) => (Kind == Tk.Ident) && string.Equals(Text, word, StringComparison.OrdinalIgnoreCase);
 		public bool IsOp(string op) => Kind == Tk.Op && Text == op;
@@ -55,7 +54,7 @@ namespace SqlServer
 						if (sql[i] == '\'') { if (i + 1 < n && sql[i + 1] == '\'') { sb.Append('\''); i += 2; continue; } i++; break; }
 						sb.Append(sql[i++]);
 					}
-					t.Add(new Token { Kind = Tk.Str, Text = sb.ToString(), N = nStr });
+					t.Add(new Token { Kind = Tk.Str, Text = sb.ToString() });
 					continue;
 				}
 				if (c == '[' || c == '"')
@@ -177,12 +176,7 @@ namespace SqlServer
 			if (caseDepth > 0 && (k == "ELSE" || k == "END")) return true;
 			if (k == "END") return false;
 			if (k == "SELECT")
-			{
-				if (prev.Is("UNION") || prev.Is("ALL") || prev.Is("EXCEPT") || prev.Is("INTERSECT")) return true;
-				if (first.Is("INSERT") && !seenBody) return true;
-				if (first.Is("IF") || first.Is("WHILE")) return false;
-				return false;
-			}
+				return prev.Is("UNION") || prev.Is("ALL") || prev.Is("EXCEPT") || prev.Is("INTERSECT") || (first.Is("INSERT") && !seenBody);
 			if (k == "SET")
 			{
 				if (first.Is("UPDATE") && !seenSet) return true;
@@ -192,10 +186,8 @@ namespace SqlServer
 			}
 			if (k == "UPDATE" || k == "DELETE") return prev.Is("ON") || prev.Is("FOR") || prev.Is("OF") || prev.IsOp(",");
 			if (k == "INSERT") return prev.Is("FOR") || prev.Is("OF") || prev.IsOp(",");
-			if (k == "EXEC" || k == "EXECUTE") return first.Is("INSERT") && !seenBody;
-			if (k == "DEFAULT" ) return true;
+			if (k == "EXEC" || k == "EXECUTE") return (first.Is("INSERT") && !seenBody) || first.Is("GRANT") || first.Is("DENY") || first.Is("REVOKE");
 			if (k == "DROP" || k == "ALTER" || k == "CREATE") return first.Is("GRANT") || first.Is("DENY") || first.Is("REVOKE") || prev.IsOp(",") || (first.Is("ALTER") && (prev.Is("ADD") || prev.Is("WITH") || prev.Is("SET")));
-			if (k == "EXECUTE" || k == "EXEC") return first.Is("GRANT") || first.Is("DENY") || first.Is("REVOKE");
 			if (k == "BACKUP" || k == "RESTORE") return first.Is("GRANT") || first.Is("DENY") || first.Is("REVOKE") || prev.IsOp(",");
 			if (k == "ROLLBACK" || k == "COMMIT") return first.Is("ALTER") || prev.Is("WITH");
 			return false;
@@ -625,7 +617,7 @@ namespace SqlServer
 				var si = new SelectItem();
 				int n = it.Count;
 				int body = n;
-				if (n >= 2 && (it[n - 1].IsName || it[n - 1].Kind == Tk.Str) && (it[n - 2].Is("AS") || !(it[n - 2].IsOp(".") )) && !(n == 1))
+				if (n >= 2 && (it[n - 1].IsName || it[n - 1].Kind == Tk.Str) && !it[n - 2].IsOp("."))
 				{
 					bool prevIsAs = it[n - 2].Is("AS");
 					bool simpleTail = prevIsAs || it[n - 2].IsOp(")") || it[n - 2].IsName || it[n - 2].Kind == Tk.Num || it[n - 2].Kind == Tk.Str;
