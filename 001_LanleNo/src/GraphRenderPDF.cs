@@ -225,7 +225,7 @@ namespace LanleNo
             GraphSet = null;
         }
 
-        public void PaintGraph(C1.C1Pdf.C1PdfDocument g)
+        public void PaintGraph(dynamic g)
         {
             // Order matters: the background and grid come first, then the limit lines, then the
             // curves, then the legend on top.
@@ -250,7 +250,7 @@ namespace LanleNo
                 RenderLegend(g);
         }
 
-        private void DrawPDFString(C1.C1Pdf.C1PdfDocument g, string text, Font font, Brush brush, PointF pt)
+        private void DrawPDFString(dynamic g, string text, Font font, Brush brush, PointF pt)
         {
             // The rectangle is sized to the measured text so that DrawString does not wrap or clip
             // it. The position is rounded to whole units.
@@ -260,7 +260,7 @@ namespace LanleNo
             g.DrawString(text,font,brush,rect);
 
         }
-        private void DrawPDFString(C1.C1Pdf.C1PdfDocument g, string text, Font font, Brush brush, float x, float y)
+        private void DrawPDFString(dynamic g, string text, Font font, Brush brush, float x, float y)
         {
             RectangleF rect = new Rectangle(Convert.ToInt32(x), Convert.ToInt32(y), 0, 0);
             rect.Width = g.MeasureString(text, font).Width;
@@ -268,7 +268,7 @@ namespace LanleNo
             g.DrawString(text, font, brush, rect);
         }
 
-        private void RenderLegend(C1.C1Pdf.C1PdfDocument g)
+        private void RenderLegend(dynamic g)
         {
             int fontSize = 6;
             float LINE_SPACING = ((float)fontSize*96/72);
@@ -306,7 +306,7 @@ namespace LanleNo
             }
         }
 
-        private void RenderGraphBackground(C1.C1Pdf.C1PdfDocument g)
+        private void RenderGraphBackground(dynamic g)
         {
             RectangleF rect = new RectangleF(originX, originY, graphWidth, graphHeight);
             g.FillRectangle(Brushes.LightGray, originX, originY, graphWidth, graphHeight);
@@ -400,7 +400,7 @@ namespace LanleNo
         }
 
 
-        private void RenderGraph(C1.C1Pdf.C1PdfDocument g, GraphData graphData)
+        private void RenderGraph(dynamic g, GraphData graphData)
         {
             Pen pen = new Pen(graphData.CurrentBrush, graphData.LineThickness);
             PointF pt = new PointF(originX, originY);
@@ -474,7 +474,7 @@ namespace LanleNo
             }
         }
 
-        private void RenderTestFailureTerminationPoint(C1.C1Pdf.C1PdfDocument g, float dataX)
+        private void RenderTestFailureTerminationPoint(dynamic g, float dataX)
         {
             Pen xPen = new Pen(Brushes.Red, 4.0f);
             // The marker is always placed on the minimum charge line rather than at a data value.
@@ -489,7 +489,7 @@ namespace LanleNo
         /// percentageLine is a 0..1 fraction of the height measured from the bottom. It is
         /// truncated to int before the flip.
         /// </summary>
-        private void RenderLine(C1.C1Pdf.C1PdfDocument g, double percentageLine, Brush brush)
+        private void RenderLine(dynamic g, double percentageLine, Brush brush)
         {
             Pen minChargePen = new Pen(brush, 3.0f);
             PointF orig;
