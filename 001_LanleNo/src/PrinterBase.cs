@@ -86,7 +86,22 @@ namespace LanleNo
 			if (pdfDoc == null)
 				pdfDoc = new C1PdfDocument();
 			PrintDoc = new PrintDocument();
+			PrintDoc.QueryPageSettings += new QueryPageSettingsEventHandler(PreviewLandscape);
 			logos = new Logo();
+		}
+
+		/// <summary>
+		/// Mono's preview draws each page on a bitmap of the paper's portrait size whatever the
+		/// orientation, so a landscape page is previewed as a portrait page of the swapped size.
+		/// </summary>
+		private void PreviewLandscape(object sender, QueryPageSettingsEventArgs e)
+		{
+			if (PrintDoc.PrintController.IsPreview && e.PageSettings.Landscape)
+			{
+				PaperSize paper = e.PageSettings.PaperSize;
+				e.PageSettings.PaperSize = new PaperSize(paper.PaperName, paper.Height, paper.Width);
+				e.PageSettings.Landscape = false;
+			}
 		}
 
 		/// <summary>
