@@ -19,9 +19,9 @@ namespace LanleNo
 		public Logo()
 		{
 			
-			// Path is relative to the entry executable's folder; a missing file throws from the
+			// Path is relative to the application's folder (the exe's); a missing file throws from the
 			// constructor.
-			Bitmap bmp= new Bitmap(System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location)
+			Bitmap bmp= new Bitmap(AppDomain.CurrentDomain.BaseDirectory.TrimEnd(System.IO.Path.DirectorySeparatorChar)
 					+ "\\graphics\\LogoCropped.bmp".Replace('\\', System.IO.Path.DirectorySeparatorChar));
 			//get true scale for height/width, the scale the image to small
 			float factor= (float) bmp.Height/(float)bmp.Width;
@@ -31,7 +31,7 @@ namespace LanleNo
 			bmp.Dispose();
 
 			//repeat for logo 2
-			Bitmap bmp1= new Bitmap(System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetEntryAssembly().Location)
+			Bitmap bmp1= new Bitmap(AppDomain.CurrentDomain.BaseDirectory.TrimEnd(System.IO.Path.DirectorySeparatorChar)
 				+ "\\graphics\\LogoCropped.bmp".Replace('\\', System.IO.Path.DirectorySeparatorChar));
 			//get true scale for height/width, the scale the image to small
 			factor= (float) bmp1.Height/(float)bmp1.Width;

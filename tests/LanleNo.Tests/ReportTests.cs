@@ -1,0 +1,139 @@
+using System;
+using System.IO;
+using System.Linq;
+using LanleNo.BaseControls;
+using LanleNo.User_Classes;
+using LanleNo.XML;
+using UglyToad.PdfPig;
+using XMLData.InitialValues;
+using Xunit;
+
+namespace LanleNo.Tests
+{
+	/// <summary>
+	/// Tests that go through MainForm and its contact run alone, not beside other tests.
+	/// </summary>
+	[CollectionDefinition("MainForm", DisableParallelization = true)]
+	public class MainFormCollection
+	{
+	}
+
+	/// <summary>
+	/// Each report written to PDF the way MainForm's PDF commands write it, for a contact made
+	/// here, and read back.
+	/// </summary>
+	[Collection("MainForm")]
+	public class ReportTests : IDisposable
+	{
+		readonly MainForm mf;
+		readonly RentaLiaData contact = new RentaLiaData();
+		readonly string file = Path.Combine(Path.GetTempPath(), Guid.NewGuid() + ".pdf");
+
+		public ReportTests()
+		{
+			contact.customer.Company.Name = "Acme Forklifts";
+			contact.customer.Company.Address.Address1 = "12 Dock Road";
+			contact.customer.Company.Address.City = "Springfield";
+			contact.customer.Project.Name = "North Dock";
+			contact.NumVehicles = 7;
+			contact.roi.Labor.TotalSavings = 60000;
+			contact.roi.Maintenance.TotalSavings = 3500;
+			contact.roi.Investment.TotalInvestment = 45500;
+			foreach (string name in new[] { "Reach Truck", "Tugger", "Parked Sweeper" })
+			{
+				contact.feasibility.NextVehicle();
+				VehicleData v = contact.feasibility.vehicleData[contact.feasibility.VehicleCount - 1];
+				v.VehicleName = name;
+				v.NumFleet = 4;
+				v.Note = "Note on " + name;
+			}
+			contact.feasibility.vehicleData[2].InUse = false;
+			mf = MainForm.getMainForm() ?? new MainForm();
+			mf.contact = contact;
+		}
+
+		public void Dispose()
+		{
+			File.Delete(file);
+		}
+
+		string[] Pages()
+		{
+			using (PdfDocument pdf = PdfDocument.Open(file))
+				return pdf.GetPages().Select(p => p.Text).ToArray();
+		}
+
+		/// <summary>
+		/// Prints with BeginPDFPrinting / EndPDFPrinting around it, as the PDF commands do.
+		/// </summary>
+		void WritePdf(PrinterBase printer, Func<bool> print)
+		{
+			printer.mf = mf;
+			printer.DoNotSave = true;
+			printer.FileName = file;
+			printer.BeginPDFPrinting();
+			Assert.True(print(), printer.ErrorMessage);
+			printer.EndPDFPrinting();
+		}
+
+		[Fact]
+		public void RoiReportHoldsTheTotalsOfTheContactAndOfEachVehicleWithItsOwnFinancials()
+		{
+			contact.feasibility.vehicleData[1].UseCustomFinancial = true;
+			contact.feasibility.vehicleData[1].customROI.Labor.TotalSavings = 1234;
+			ROIPrinter rp = new ROIPrinter(true);
+			rp.SetDefaultVehicles(contact.NumVehicles);
+			rp.CustomerName = "Acme Forklifts";
+			rp.ProjectName = "North Dock";
+			WritePdf(rp, rp.Print);
+
+			string[] pages = Pages();
+			Assert.Equal(2, pages.Length);
+			Assert.Contains("Acme Forklifts", pages[0]);
+			Assert.Contains(NumPrint.PDecCurrency(63500), pages[0]);
+			Assert.Contains(NumPrint.PDecYears(45500m / 63500m), pages[0]);
+			Assert.Contains("Vehicle: Tugger", pages[1]);
+			Assert.Contains(NumPrint.PDecCurrency(1234), pages[1]);
+		}
+
+		[Fact]
+		public void FeasibilityReportHasOnePageSetPerActiveVehicleAndNoFileWithoutOne()
+		{
+			FeasibilityPrinter fp = new FeasibilityPrinter(true, mf);
+			fp.ShiftSchedule = mf.GetShiftSchedule();
+			fp.CustomerName = "Acme Forklifts";
+			foreach (VehicleData v in contact.feasibility.vehicleData)
+				if (v != null && v.InUse)
+					fp.AddVehicle(v, 1);
+			WritePdf(fp, fp.Print);
+
+			string[] pages = Pages();
+			Assert.Equal(3, pages.Length);
+			Assert.Contains("Acme Forklifts", pages[0]);
+			Assert.Contains("Reach Truck", pages[1]);
+			Assert.Contains("Tugger", pages[2]);
+			Assert.DoesNotContain(pages, p => p.Contains("Parked Sweeper"));
+
+			File.Delete(file);
+			fp = new FeasibilityPrinter(true, mf);
+			fp.ShiftSchedule = mf.GetShiftSchedule();
+			WritePdf(fp, fp.Print);
+			Assert.False(File.Exists(file));
+		}
+
+		[Fact]
+		public void RecommendationTableListsTheActiveVehicles()
+		{
+			RecommendationPrinter rp = new RecommendationPrinter(true);
+			rp.CustomerName = "Acme Forklifts";
+			rp.ProjectName = "North Dock";
+			WritePdf(rp, rp.Print);
+
+			string page = Pages().Single();
+			Assert.Contains("Acme Forklifts - North Dock", page);
+			Assert.Contains("Reach Truck", page);
+			Assert.Contains("Note on Tugger", page);
+			Assert.DoesNotContain("Parked Sweeper", page);
+		}
+	}
+}
