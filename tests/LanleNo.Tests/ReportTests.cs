@@ -5,7 +5,6 @@ using LanleNo.BaseControls;
 using LanleNo.User_Classes;
 using LanleNo.XML;
 using UglyToad.PdfPig;
-using XMLData.InitialValues;
 using Xunit;
 
 namespace LanleNo.Tests
@@ -94,6 +93,50 @@ namespace LanleNo.Tests
 			Assert.Contains(NumPrint.PDecYears(45500m / 63500m), pages[0]);
 			Assert.Contains("Vehicle: Tugger", pages[1]);
 			Assert.Contains(NumPrint.PDecCurrency(1234), pages[1]);
+		}
+
+		[Fact]
+		public void CooReportHoldsTheAnnualTotals()
+		{
+			contact.coo.Ownership.Active = contact.coo.Energy.Active = contact.coo.Productivity.Active = contact.coo.Safety.Active = false;
+			contact.coo.Maintenance.IC.Hours = 10;
+			contact.coo.Maintenance.IC.Rate = 50;
+			contact.coo.Maintenance.IC.Parts = 300;
+			contact.coo.Maintenance.FastCharge.Hours = 2;
+			contact.coo.Maintenance.FastCharge.Rate = 50;
+			contact.coo.Maintenance.FastCharge.Parts = 100;
+			COOPrinter cp = new COOPrinter(true);
+			cp.SetDefaultVehicles(contact.NumVehicles);
+			cp.CustomerName = "Acme Forklifts";
+			cp.ProjectName = "North Dock";
+			WritePdf(cp, cp.Print);
+
+			// 7 vehicles: combustion 7 * (10 * 50 + 300), electric 7 * (2 * 50 + 100).
+			string page = Pages().Single();
+			Assert.Contains(NumPrint.PDecCurrency(5600), page);
+			Assert.Contains(NumPrint.PDecCurrency(1400), page);
+			Assert.Contains(NumPrint.PDecCurrency(4200), page);
+		}
+
+		[Fact]
+		public void ProposalHoldsTheCustomerAndCompanyThenEachReport()
+		{
+			ProposalPrinter pp = new ProposalPrinter(true, mf);
+			pp.CustomerName = contact.customer.Company.Name;
+			pp.CompanyDetail = contact.customer.Company;
+			pp.ProjectName = contact.customer.Project.Name;
+			WritePdf(pp, pp.Print);
+
+			// Title, recommendation, ROI, feasibility notes and one page for each active vehicle.
+			string[] pages = Pages();
+			Assert.Equal(6, pages.Length);
+			Assert.Contains("North Dock", pages[0]);
+			Assert.Contains("12 Dock Road", pages[0]);
+			Assert.Contains("Springfield", pages[0]);
+			Assert.Contains("Note on Tugger", pages[1]);
+			Assert.Contains(NumPrint.PDecCurrency(63500), pages[2]);
+			Assert.Contains("Reach Truck", pages[4]);
+			Assert.Contains("Tugger", pages[5]);
 		}
 
 		[Fact]
