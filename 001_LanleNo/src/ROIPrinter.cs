@@ -235,20 +235,20 @@ namespace LanleNo
 			decimal AnnualSavings = 0;
 			if (roi.Productivity.Active)
 			{
-				rows.Add(new Row("Productivity", string.Format("Changes per Shift: {0}    Shifts: {1}    Change Time: {2} min    Hourly Rate: {3}    Days per Year: {4}    Vehicles: {5}",
+				rows.Add(new Row("Productivity", string.Format("Changes per Shift: {0}   Shifts: {1}   Change Time: {2} min   Hourly Rate: {3}   Days per Year: {4}   Vehicles: {5}",
 					roi.Productivity.ChangesPerShift, roi.Productivity.Shifts, roi.Productivity.ChangeTime, roi.Productivity.HourlyRate.ToString("C"), roi.Productivity.DaysPerYear, VehicleCount),
 					roi.Productivity.TotalSavings, roi.Productivity.Detail));
 				AnnualSavings += roi.Productivity.TotalSavings;
 			}
 			if (roi.Labor.Active)
 			{
-				rows.Add(new Row("Labor", string.Format("Employees: {0}    Savings per Employee: {1}", roi.Labor.NumEmployee, NumPrint.PDecCurrency(roi.Labor.SaveEmployee)),
+				rows.Add(new Row("Labor", string.Format("Employees: {0}   Savings per Employee: {1}", roi.Labor.NumEmployee, NumPrint.PDecCurrency(roi.Labor.SaveEmployee)),
 					roi.Labor.TotalSavings, roi.Labor.Detail));
 				AnnualSavings += roi.Labor.TotalSavings;
 			}
 			if (roi.Facility.Active)
 			{
-				rows.Add(new Row("Battery Room", string.Format("Battery Rooms: {0}    Square Feet: {1}    Value per Square Foot: {2}", roi.Facility.BatteryRooms, roi.Facility.SquareFeet, roi.Facility.SquareFeetValue.ToString("C")),
+				rows.Add(new Row("Battery Room", string.Format("Battery Rooms: {0}   Square Feet: {1}   Value per Square Foot: {2}", roi.Facility.BatteryRooms, roi.Facility.SquareFeet, roi.Facility.SquareFeetValue.ToString("C")),
 					roi.Facility.TotalSavings, roi.Facility.Detail));
 				AnnualSavings += roi.Facility.TotalSavings;
 			}
@@ -260,13 +260,13 @@ namespace LanleNo
 			}
 			if (roi.Safety.Active)
 			{
-				rows.Add(new Row("Safety", string.Format("Incidents per Year: {0}    Reduction: {1}%    Cost per Incident: {2}", roi.Safety.Incidents, roi.Safety.IncidentReduction, NumPrint.PDecCurrency(roi.Safety.CostPerIncident)),
+				rows.Add(new Row("Safety", string.Format("Incidents per Year: {0}   Reduction: {1}%   Cost per Incident: {2}", roi.Safety.Incidents, roi.Safety.IncidentReduction, NumPrint.PDecCurrency(roi.Safety.CostPerIncident)),
 					roi.Safety.TotalSavings, roi.Safety.Detail));
 				AnnualSavings += roi.Safety.TotalSavings;
 			}
 			if (roi.Inventory.Active)
 			{
-				rows.Add(new Row("Battery Inventory", string.Format("Standard Annualized Cost: {0}    Fast Charge Annualized Cost: {1}", NumPrint.PDecCurrency(roi.Inventory.StandardAnnualizedCost), NumPrint.PDecCurrency(roi.Inventory.MaxAnnualizedCost)),
+				rows.Add(new Row("Battery Inventory", string.Format("Standard Annualized Cost: {0}   Fast Charge Annualized Cost: {1}", NumPrint.PDecCurrency(roi.Inventory.StandardAnnualizedCost), NumPrint.PDecCurrency(roi.Inventory.MaxAnnualizedCost)),
 					roi.Inventory.TotalSavings, roi.Inventory.Detail));
 				AnnualSavings += roi.Inventory.TotalSavings;
 			}
@@ -275,12 +275,12 @@ namespace LanleNo
 			if (roi.Investment.Active)
 			{
 				net = roi.Investment.TotalInvestment;
-				rows.Add(new Row("Net Investment", string.Format("Fast Chargers: {0} at {1}    Standard Chargers: {2} at {3}", roi.Investment.ChargerUnits, NumPrint.PDecCurrency(roi.Investment.FastChargerCost), roi.Investment.StandardChargerUnits, NumPrint.PDecCurrency(roi.Investment.StandardChargerCost)),
+				rows.Add(new Row("Net Investment", string.Format("Fast Chargers: {0} at {1}   Standard Chargers: {2} at {3}", roi.Investment.ChargerUnits, NumPrint.PDecCurrency(roi.Investment.FastChargerCost), roi.Investment.StandardChargerUnits, NumPrint.PDecCurrency(roi.Investment.StandardChargerCost)),
 					net, roi.Investment.Detail));
 			}
 			if (roi.Lease.Active)
 			{
-				rows.Add(new Row("Net Annual Savings", string.Format("Leased over {0} years    Fast Charge: {1} a year    Standard: {2} a year", roi.Lease.LeasePeriod, NumPrint.PDecCurrency(roi.Lease.FCannualCost), NumPrint.PDecCurrency(roi.Lease.SCannualCost)),
+				rows.Add(new Row("Net Annual Savings", string.Format("Leased over {0} years   Fast Charge: {1} a year   Standard: {2} a year", roi.Lease.LeasePeriod, NumPrint.PDecCurrency(roi.Lease.FCannualCost), NumPrint.PDecCurrency(roi.Lease.SCannualCost)),
 					AnnualSavings - (roi.Lease.FCannualCost - roi.Lease.SCannualCost), roi.Lease.Detail));
 			}
 			// Years for the annual savings to pay the net investment back; none without savings.
