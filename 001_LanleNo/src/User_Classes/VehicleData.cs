@@ -164,6 +164,7 @@ namespace LanleNo.User_Classes
         {
             ChargerDefinition c = null;
             c = MainForm.Chargers.Find(cname);
+            _activecharger = c;
         }
         public string ChargerName
         {

@@ -306,7 +306,7 @@ namespace LanleNo.User_Controls
                     // Battery descriptions are only ever appended, each once, so the list builds
                     // up across vehicles and reloads.
                     if (!PropGrid.Cols[3].ComboList.Contains(batDesc)) PropGrid.Cols[3].ComboList += batDesc + "|";
-                    if (feasibilityData.vehicleData[bdx].UseBattery)
+                    if (vd.UseBattery)
                     {
                         if (tdx < 0) tdx = bdx;
                     }
@@ -438,6 +438,14 @@ namespace LanleNo.User_Controls
                         volt = Convert.ToInt32(workString);
                     }
                     catch (Exception ex)
+                    {
+                        MessageBox.Show(message, "Error", MessageBoxButtons.OK);
+                        return;
+                    }
+                    // The voltage must be followed by "/" and the amp-hours, which AfterEdit reads;
+                    // "36" alone or "36/" is rejected.
+                    double ah;
+                    if (editString.IndexOf('/') != 2 || !Double.TryParse(editString.Substring(3), out ah))
                     {
                         MessageBox.Show(message, "Error", MessageBoxButtons.OK);
                         return;

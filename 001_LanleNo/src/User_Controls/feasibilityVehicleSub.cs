@@ -271,6 +271,7 @@ namespace LanleNo.User_Controls
             this.vdata.customShift = vehicleData.customShift;
 
             this.vdata.BatteryTable = vehicleData.BatteryTable;
+            this.vdata.Chargers = vehicleData.Chargers;
             this.vdata.UsePowerGraphInReports = vehicleData.UsePowerGraphInReports;
 
             // A stored fleet size of 0 falls back to the contact's vehicle count.
@@ -316,6 +317,7 @@ namespace LanleNo.User_Controls
             vehicleData.customShift = this.vdata.customShift;
 
             vehicleData.BatteryTable = this.vdata.BatteryTable;
+            vehicleData.Chargers = this.vdata.Chargers;
             vehicleData.UsePowerGraphInReports = this.vdata.UsePowerGraphInReports;
         }
 
@@ -366,6 +368,7 @@ namespace LanleNo.User_Controls
 
             this.dgBattery.DataSource = vData.BatteryTable;
             this.RefreshBatteryList();
+            this.ctrlChargers.Simulated = vData.Chargers;
 
             this.externalGraph.chkPower.Checked = vData.UsePowerGraphInReports;
             this.internalGraph.chkPower.Checked = vData.UsePowerGraphInReports;
