@@ -1,3 +1,4 @@
+using System;
 using System.Windows.Forms;
 
 namespace LanleNo
@@ -25,6 +26,49 @@ namespace LanleNo
 		/// </summary>
 		public virtual void SaveToData()
 		{
+		}
+
+		protected bool defaultFinancial = true;
+		protected User_Classes.VehicleData vehicle = null;
+
+		/// <summary>
+		/// True (the default) works on the contact's ROI data; false on the vehicle given to
+		/// SetCustomROI.
+		/// </summary>
+		public bool DefaultFinancial
+		{
+			set { defaultFinancial = value; }
+		}
+
+		public void SetCustomROI(User_Classes.VehicleData Vehicle)
+		{
+			vehicle = Vehicle;
+		}
+
+		/// <summary>
+		/// The ROI data the tab works on; null while there is no contact.
+		/// </summary>
+		protected XMLData.RentaLiaROI GetROI()
+		{
+			if (!defaultFinancial) return vehicle.customROI;
+			MainForm main = MainForm.getMainForm();
+			if (main.contact == null) return null;
+			return main.contact.roi;
+		}
+
+		protected int NumVehicles()
+		{
+			if (!defaultFinancial) return vehicle.NumFleet;
+			return MainForm.getMainForm().contact.NumVehicles;
+		}
+
+		/// <summary>
+		/// Resets a negative input to 0 and returns the input's value.
+		/// </summary>
+		protected static decimal Input(C1.Win.C1Input.C1NumericEdit num)
+		{
+			if (Convert.ToDecimal(num.Value) < 0) num.Value = 0;
+			return Convert.ToDecimal(num.Value);
 		}
 
 	}

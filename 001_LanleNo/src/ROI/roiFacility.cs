@@ -1,0 +1,319 @@
+using System;
+using System.Drawing;
+using System.ComponentModel;
+using System.Windows.Forms;
+using XMLData.XMLROI;
+
+namespace LanleNo.ROI
+{
+    /// <summary>
+    /// Battery room savings: the floor space of the battery rooms fast charging frees.
+    /// </summary>
+    public class roiFacility : roiTabControl
+    {
+        private roiFacilityData roiData = null;
+
+        private bool LoadingControl = false;
+
+        private LanleNo.BaseControls.TabBase Base;
+        private LanleNo.BaseControls.NoteBase Note;
+        private System.Windows.Forms.Label label1;
+        private System.Windows.Forms.Label label2;
+        private C1.Win.C1Input.C1NumericEdit numBatteryRooms;
+        private System.Windows.Forms.Label label3;
+        private C1.Win.C1Input.C1NumericEdit numSquareFeet;
+        private System.Windows.Forms.Label label4;
+        private C1.Win.C1Input.C1NumericEdit numSquareFeetValue;
+        private System.Windows.Forms.Label label5;
+        private LanleNo.BaseControls.TotalBase Total;
+        /// <summary> 
+        /// Required designer variable.
+        /// </summary>
+        private System.ComponentModel.Container components = null;
+
+        public roiFacility()
+        {
+            // Stays true until LoadFromData runs, so designer-time ValueChanged events cannot
+            // reach UpdateCalcs before data exists.
+            LoadingControl = true;
+            // This call is required by the Windows.Forms Designer.
+            InitializeComponent();
+
+            Note.CalculateLocationHeight();
+        }
+
+        /// <summary> 
+        /// Clean up any resources being used.
+        /// </summary>
+        protected override void Dispose( bool disposing )
+        {
+            if( disposing )
+            {
+                if(components != null)
+                {
+                    components.Dispose();
+                }
+            }
+            base.Dispose( disposing );
+        }
+
+        #region Component Designer generated code
+        /// <summary> 
+        /// Required method for Designer support - do not modify 
+        /// the contents of this method with the code editor.
+        /// </summary>
+        private void InitializeComponent()
+        {
+            this.Base = new LanleNo.BaseControls.TabBase();
+            this.Note = new LanleNo.BaseControls.NoteBase();
+            this.label1 = new System.Windows.Forms.Label();
+            this.label2 = new System.Windows.Forms.Label();
+            this.numBatteryRooms = new C1.Win.C1Input.C1NumericEdit();
+            this.label3 = new System.Windows.Forms.Label();
+            this.numSquareFeet = new C1.Win.C1Input.C1NumericEdit();
+            this.label4 = new System.Windows.Forms.Label();
+            this.numSquareFeetValue = new C1.Win.C1Input.C1NumericEdit();
+            this.label5 = new System.Windows.Forms.Label();
+            this.Total = new LanleNo.BaseControls.TotalBase();
+            ((System.ComponentModel.ISupportInitialize)(this.numBatteryRooms)).BeginInit();
+            ((System.ComponentModel.ISupportInitialize)(this.numSquareFeet)).BeginInit();
+            ((System.ComponentModel.ISupportInitialize)(this.numSquareFeetValue)).BeginInit();
+            this.SuspendLayout();
+            // 
+            // Base
+            // 
+            this.Base.BackColor = System.Drawing.Color.Gray;
+            this.Base.Dock = System.Windows.Forms.DockStyle.Top;
+            this.Base.flgActive = true;
+            this.Base.Location = new System.Drawing.Point(0, 0);
+            this.Base.Name = "Base";
+            this.Base.Size = new System.Drawing.Size(904, 48);
+            this.Base.TabIndex = 0;
+            this.Base.ChangeActive += new LanleNo.BaseControls.ActiveChangedEventHandler(this.Base_ChangeActive);
+            // 
+            // Note
+            // 
+            this.Note.BackColor = System.Drawing.Color.Gray;
+            this.Note.Dock = System.Windows.Forms.DockStyle.Bottom;
+            this.Note.Location = new System.Drawing.Point(0, 167);
+            this.Note.Name = "Note";
+            this.Note.Size = new System.Drawing.Size(904, 105);
+            this.Note.TabIndex = 5;
+            // 
+            // label1
+            // 
+            this.label1.BackColor = System.Drawing.Color.Transparent;
+            this.label1.Font = new System.Drawing.Font("Tahoma", 12F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
+            this.label1.ForeColor = System.Drawing.Color.WhiteSmoke;
+            this.label1.Location = new System.Drawing.Point(8, 48);
+            this.label1.Name = "label1";
+            this.label1.Size = new System.Drawing.Size(200, 23);
+            this.label1.TabIndex = 102;
+            this.label1.Text = "Battery Room";
+            this.label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft;
+            // 
+            // label2
+            // 
+            this.label2.BackColor = System.Drawing.Color.Transparent;
+            this.label2.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
+            this.label2.ForeColor = System.Drawing.SystemColors.HighlightText;
+            this.label2.Location = new System.Drawing.Point(136, 56);
+            this.label2.Name = "label2";
+            this.label2.Size = new System.Drawing.Size(96, 48);
+            this.label2.TabIndex = 103;
+            this.label2.Text = "Battery Rooms Freed";
+            this.label2.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
+            // 
+            // numBatteryRooms
+            // 
+            this.numBatteryRooms.DataType = typeof(int);
+            this.numBatteryRooms.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
+            this.numBatteryRooms.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
+            this.numBatteryRooms.Location = new System.Drawing.Point(136, 112);
+            this.numBatteryRooms.Name = "numBatteryRooms";
+            this.numBatteryRooms.Size = new System.Drawing.Size(64, 22);
+            this.numBatteryRooms.TabIndex = 1;
+            this.numBatteryRooms.Tag = null;
+            this.numBatteryRooms.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
+            this.numBatteryRooms.VisibleButtons = C1.Win.C1Input.DropDownControlButtonFlags.UpDown;
+            this.numBatteryRooms.ValueChanged += new System.EventHandler(this.UpdateCalc);
+            // 
+            // label3
+            // 
+            this.label3.BackColor = System.Drawing.Color.Transparent;
+            this.label3.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
+            this.label3.ForeColor = System.Drawing.SystemColors.HighlightText;
+            this.label3.Location = new System.Drawing.Point(248, 56);
+            this.label3.Name = "label3";
+            this.label3.Size = new System.Drawing.Size(96, 48);
+            this.label3.TabIndex = 104;
+            this.label3.Text = "Square Feet per Room";
+            this.label3.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
+            // 
+            // numSquareFeet
+            // 
+            this.numSquareFeet.DataType = typeof(int);
+            this.numSquareFeet.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
+            this.numSquareFeet.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
+            this.numSquareFeet.Increment = 100;
+            this.numSquareFeet.Location = new System.Drawing.Point(248, 112);
+            this.numSquareFeet.Name = "numSquareFeet";
+            this.numSquareFeet.Size = new System.Drawing.Size(80, 22);
+            this.numSquareFeet.TabIndex = 2;
+            this.numSquareFeet.Tag = null;
+            this.numSquareFeet.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
+            this.numSquareFeet.VisibleButtons = C1.Win.C1Input.DropDownControlButtonFlags.UpDown;
+            this.numSquareFeet.ValueChanged += new System.EventHandler(this.UpdateCalc);
+            // 
+            // label4
+            // 
+            this.label4.BackColor = System.Drawing.Color.Transparent;
+            this.label4.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
+            this.label4.ForeColor = System.Drawing.SystemColors.HighlightText;
+            this.label4.Location = new System.Drawing.Point(360, 56);
+            this.label4.Name = "label4";
+            this.label4.Size = new System.Drawing.Size(96, 48);
+            this.label4.TabIndex = 105;
+            this.label4.Text = "Value per Square Foot";
+            this.label4.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
+            // 
+            // numSquareFeetValue
+            // 
+            this.numSquareFeetValue.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
+            this.numSquareFeetValue.FormatType = C1.Win.C1Input.FormatTypeEnum.Currency;
+            this.numSquareFeetValue.Location = new System.Drawing.Point(360, 112);
+            this.numSquareFeetValue.Name = "numSquareFeetValue";
+            this.numSquareFeetValue.Size = new System.Drawing.Size(88, 22);
+            this.numSquareFeetValue.TabIndex = 3;
+            this.numSquareFeetValue.Tag = null;
+            this.numSquareFeetValue.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
+            this.numSquareFeetValue.VisibleButtons = C1.Win.C1Input.DropDownControlButtonFlags.UpDown;
+            this.numSquareFeetValue.ValueChanged += new System.EventHandler(this.UpdateCalc);
+            // 
+            // label5
+            // 
+            this.label5.BackColor = System.Drawing.Color.Transparent;
+            this.label5.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
+            this.label5.ForeColor = System.Drawing.SystemColors.HighlightText;
+            this.label5.Location = new System.Drawing.Point(704, 88);
+            this.label5.Name = "label5";
+            this.label5.Size = new System.Drawing.Size(136, 24);
+            this.label5.TabIndex = 106;
+            this.label5.Text = "ANNUAL SAVINGS";
+            // 
+            // Total
+            // 
+            this.Total.DirectEntry = false;
+            this.Total.Location = new System.Drawing.Point(704, 112);
+            this.Total.Name = "Total";
+            this.Total.Overridden = false;
+            this.Total.Size = new System.Drawing.Size(120, 24);
+            this.Total.TabIndex = 4;
+            this.Total.Total = new decimal(new int[] {
+            0,
+            0,
+            0,
+            0});
+            this.Total.ClearOverride += new LanleNo.BaseControls.ClearOverrideEventHandler(this.UpdateCalc);
+            // 
+            // roiFacility
+            // 
+            this.BackColor = System.Drawing.Color.Gray;
+            this.Controls.Add(this.label1);
+            this.Controls.Add(this.label2);
+            this.Controls.Add(this.numBatteryRooms);
+            this.Controls.Add(this.label3);
+            this.Controls.Add(this.numSquareFeet);
+            this.Controls.Add(this.label4);
+            this.Controls.Add(this.numSquareFeetValue);
+            this.Controls.Add(this.label5);
+            this.Controls.Add(this.Total);
+            this.Controls.Add(this.Base);
+            this.Controls.Add(this.Note);
+            this.Name = "roiFacility";
+            this.Size = new System.Drawing.Size(904, 272);
+            this.Resize += new System.EventHandler(this.roiFacility_Resize);
+            this.Leave += new System.EventHandler(this.roiFacility_Leave);
+            ((System.ComponentModel.ISupportInitialize)(this.numBatteryRooms)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.numSquareFeet)).EndInit();
+            ((System.ComponentModel.ISupportInitialize)(this.numSquareFeetValue)).EndInit();
+            this.ResumeLayout(false);
+
+        }
+        #endregion
+
+        public override void LoadFromData()
+        {
+            XMLData.RentaLiaROI roi = GetROI();
+            if (roi == null) return;
+            roiData = roi.Facility;
+
+            LoadingControl = true;
+
+            numBatteryRooms.Value = roiData.BatteryRooms;
+            numSquareFeet.Value = roiData.SquareFeet;
+            numSquareFeetValue.Value = roiData.SquareFeetValue;
+            Total.DirectEntry = false;
+            if (roiData.TotalOverride)
+            {
+                Total.TotalOverride = roiData.TotalSavings;
+            }
+
+            LoadingControl = false;
+
+            Note.LoadFromData(roiData.Detail);
+
+            Base.InitialState(roiData.Active);
+        }
+
+        public override void SaveToData()
+        {
+            if (roiData == null) return;
+
+            roiData.BatteryRooms = Convert.ToInt32(numBatteryRooms.Value);
+            roiData.SquareFeet = Convert.ToInt32(numSquareFeet.Value);
+            roiData.SquareFeetValue = Convert.ToDecimal(numSquareFeetValue.Value);
+            roiData.TotalSavings = Total.Total;
+            roiData.TotalOverride = Total.Overridden;
+
+            Note.SaveToData();
+        }
+
+        /// <summary>
+        /// Savings = rooms x square feet x value per square foot; an overridden total keeps the
+        /// typed figure.
+        /// </summary>
+        public void UpdateCalcs()
+        {
+            if (LoadingControl) return;
+            if (roiData == null) return;
+
+            Total.Total = Input(numBatteryRooms) * Input(numSquareFeet) * Input(numSquareFeetValue);
+
+            SaveToData();
+        }
+
+        private void UpdateCalc(object sender, EventArgs e)
+        {
+            UpdateCalcs();
+        }
+
+        private void Base_ChangeActive(object sender, LanleNo.BaseControls.ActiveChangedArgs e)
+        {
+            // Ignores active changes raised before data is loaded.
+            if (roiData == null) return;
+
+            roiData.Active = e.IsActive;
+        }
+
+        private void roiFacility_Leave(object sender, EventArgs e)
+        {
+            SaveToData();
+        }
+
+        private void roiFacility_Resize(object sender, EventArgs e)
+        {
+            Note.NoteResize();
+        }
+    }
+}
