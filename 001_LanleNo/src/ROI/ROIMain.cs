@@ -115,7 +115,9 @@ namespace LanleNo.ROI
             this.Inventory.TabIndex = 5;
             tabInventory.Controls.Add(Inventory);
 
-            Investment = new roiInvestment();
+            // The Investment page shows the designer's roiInvestment; a second one would sit behind
+            // it and take the loads.
+            Investment = roiInvestment;
             // Leaving the Investment page recalculates every tab, so figures that depend on
             // investment data are current before another tab is shown.
             this.tabInvestment.Leave += new EventHandler(tabInvestment_Leave);

@@ -117,9 +117,9 @@ namespace LanleNo.ROI
             this.label2.BackColor = System.Drawing.Color.Transparent;
             this.label2.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label2.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label2.Location = new System.Drawing.Point(136, 56);
+            this.label2.Location = new System.Drawing.Point(136, 72);
             this.label2.Name = "label2";
-            this.label2.Size = new System.Drawing.Size(96, 48);
+            this.label2.Size = new System.Drawing.Size(96, 56);
             this.label2.TabIndex = 103;
             this.label2.Text = "Battery Rooms Freed";
             this.label2.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -129,7 +129,7 @@ namespace LanleNo.ROI
             this.numBatteryRooms.DataType = typeof(int);
             this.numBatteryRooms.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numBatteryRooms.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
-            this.numBatteryRooms.Location = new System.Drawing.Point(136, 112);
+            this.numBatteryRooms.Location = new System.Drawing.Point(136, 136);
             this.numBatteryRooms.Name = "numBatteryRooms";
             this.numBatteryRooms.Size = new System.Drawing.Size(64, 22);
             this.numBatteryRooms.TabIndex = 1;
@@ -143,9 +143,9 @@ namespace LanleNo.ROI
             this.label3.BackColor = System.Drawing.Color.Transparent;
             this.label3.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label3.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label3.Location = new System.Drawing.Point(248, 56);
+            this.label3.Location = new System.Drawing.Point(248, 72);
             this.label3.Name = "label3";
-            this.label3.Size = new System.Drawing.Size(96, 48);
+            this.label3.Size = new System.Drawing.Size(96, 56);
             this.label3.TabIndex = 104;
             this.label3.Text = "Square Feet per Room";
             this.label3.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -156,7 +156,7 @@ namespace LanleNo.ROI
             this.numSquareFeet.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numSquareFeet.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
             this.numSquareFeet.Increment = 100;
-            this.numSquareFeet.Location = new System.Drawing.Point(248, 112);
+            this.numSquareFeet.Location = new System.Drawing.Point(248, 136);
             this.numSquareFeet.Name = "numSquareFeet";
             this.numSquareFeet.Size = new System.Drawing.Size(80, 22);
             this.numSquareFeet.TabIndex = 2;
@@ -170,9 +170,9 @@ namespace LanleNo.ROI
             this.label4.BackColor = System.Drawing.Color.Transparent;
             this.label4.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label4.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label4.Location = new System.Drawing.Point(360, 56);
+            this.label4.Location = new System.Drawing.Point(360, 72);
             this.label4.Name = "label4";
-            this.label4.Size = new System.Drawing.Size(96, 48);
+            this.label4.Size = new System.Drawing.Size(96, 56);
             this.label4.TabIndex = 105;
             this.label4.Text = "Value per Square Foot";
             this.label4.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -181,7 +181,7 @@ namespace LanleNo.ROI
             // 
             this.numSquareFeetValue.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numSquareFeetValue.FormatType = C1.Win.C1Input.FormatTypeEnum.Currency;
-            this.numSquareFeetValue.Location = new System.Drawing.Point(360, 112);
+            this.numSquareFeetValue.Location = new System.Drawing.Point(360, 136);
             this.numSquareFeetValue.Name = "numSquareFeetValue";
             this.numSquareFeetValue.Size = new System.Drawing.Size(88, 22);
             this.numSquareFeetValue.TabIndex = 3;
@@ -195,7 +195,7 @@ namespace LanleNo.ROI
             this.label5.BackColor = System.Drawing.Color.Transparent;
             this.label5.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label5.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label5.Location = new System.Drawing.Point(704, 88);
+            this.label5.Location = new System.Drawing.Point(704, 112);
             this.label5.Name = "label5";
             this.label5.Size = new System.Drawing.Size(136, 24);
             this.label5.TabIndex = 106;
@@ -204,7 +204,7 @@ namespace LanleNo.ROI
             // Total
             // 
             this.Total.DirectEntry = false;
-            this.Total.Location = new System.Drawing.Point(704, 112);
+            this.Total.Location = new System.Drawing.Point(704, 136);
             this.Total.Name = "Total";
             this.Total.Overridden = false;
             this.Total.Size = new System.Drawing.Size(120, 24);

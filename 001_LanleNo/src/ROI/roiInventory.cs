@@ -121,7 +121,7 @@ namespace LanleNo.ROI
             // 
             this.Note.BackColor = System.Drawing.Color.Gray;
             this.Note.Dock = System.Windows.Forms.DockStyle.Bottom;
-            this.Note.Location = new System.Drawing.Point(0, 199);
+            this.Note.Location = new System.Drawing.Point(0, 231);
             this.Note.Name = "Note";
             this.Note.Size = new System.Drawing.Size(904, 105);
             this.Note.TabIndex = 10;
@@ -143,9 +143,9 @@ namespace LanleNo.ROI
             this.label2.BackColor = System.Drawing.Color.Transparent;
             this.label2.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label2.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label2.Location = new System.Drawing.Point(72, 80);
+            this.label2.Location = new System.Drawing.Point(72, 72);
             this.label2.Name = "label2";
-            this.label2.Size = new System.Drawing.Size(64, 24);
+            this.label2.Size = new System.Drawing.Size(64, 56);
             this.label2.TabIndex = 103;
             this.label2.Text = "Vehicles";
             this.label2.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -154,7 +154,7 @@ namespace LanleNo.ROI
             // 
             this.txtVehicles.BackColor = System.Drawing.Color.PowderBlue;
             this.txtVehicles.Enabled = false;
-            this.txtVehicles.Location = new System.Drawing.Point(72, 112);
+            this.txtVehicles.Location = new System.Drawing.Point(72, 136);
             this.txtVehicles.Name = "txtVehicles";
             this.txtVehicles.ReadOnly = true;
             this.txtVehicles.Size = new System.Drawing.Size(56, 20);
@@ -166,9 +166,9 @@ namespace LanleNo.ROI
             this.label4.BackColor = System.Drawing.Color.Transparent;
             this.label4.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label4.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label4.Location = new System.Drawing.Point(232, 56);
+            this.label4.Location = new System.Drawing.Point(232, 72);
             this.label4.Name = "label4";
-            this.label4.Size = new System.Drawing.Size(80, 48);
+            this.label4.Size = new System.Drawing.Size(80, 56);
             this.label4.TabIndex = 105;
             this.label4.Text = "Batteries per Vehicle";
             this.label4.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -178,9 +178,9 @@ namespace LanleNo.ROI
             this.label5.BackColor = System.Drawing.Color.Transparent;
             this.label5.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label5.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label5.Location = new System.Drawing.Point(320, 56);
+            this.label5.Location = new System.Drawing.Point(320, 72);
             this.label5.Name = "label5";
-            this.label5.Size = new System.Drawing.Size(80, 48);
+            this.label5.Size = new System.Drawing.Size(80, 56);
             this.label5.TabIndex = 106;
             this.label5.Text = "Battery Life (Years)";
             this.label5.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -192,7 +192,7 @@ namespace LanleNo.ROI
             this.label6.ForeColor = System.Drawing.SystemColors.HighlightText;
             this.label6.Location = new System.Drawing.Point(416, 72);
             this.label6.Name = "label6";
-            this.label6.Size = new System.Drawing.Size(96, 32);
+            this.label6.Size = new System.Drawing.Size(96, 56);
             this.label6.TabIndex = 107;
             this.label6.Text = "Battery Cost";
             this.label6.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -204,7 +204,7 @@ namespace LanleNo.ROI
             this.label7.ForeColor = System.Drawing.SystemColors.HighlightText;
             this.label7.Location = new System.Drawing.Point(528, 72);
             this.label7.Name = "label7";
-            this.label7.Size = new System.Drawing.Size(96, 32);
+            this.label7.Size = new System.Drawing.Size(96, 56);
             this.label7.TabIndex = 108;
             this.label7.Text = "Annualized Cost";
             this.label7.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -214,7 +214,7 @@ namespace LanleNo.ROI
             this.label8.BackColor = System.Drawing.Color.Transparent;
             this.label8.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label8.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label8.Location = new System.Drawing.Point(136, 112);
+            this.label8.Location = new System.Drawing.Point(136, 136);
             this.label8.Name = "label8";
             this.label8.Size = new System.Drawing.Size(88, 24);
             this.label8.TabIndex = 109;
@@ -230,7 +230,7 @@ namespace LanleNo.ROI
             0,
             0,
             65536});
-            this.numStandardBatteries.Location = new System.Drawing.Point(232, 112);
+            this.numStandardBatteries.Location = new System.Drawing.Point(232, 136);
             this.numStandardBatteries.Name = "numStandardBatteries";
             this.numStandardBatteries.Size = new System.Drawing.Size(64, 22);
             this.numStandardBatteries.TabIndex = 1;
@@ -244,7 +244,7 @@ namespace LanleNo.ROI
             this.numStandardLife.DataType = typeof(int);
             this.numStandardLife.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numStandardLife.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
-            this.numStandardLife.Location = new System.Drawing.Point(320, 112);
+            this.numStandardLife.Location = new System.Drawing.Point(320, 136);
             this.numStandardLife.Name = "numStandardLife";
             this.numStandardLife.Size = new System.Drawing.Size(56, 22);
             this.numStandardLife.TabIndex = 2;
@@ -258,7 +258,7 @@ namespace LanleNo.ROI
             this.numStandardCost.DataType = typeof(int);
             this.numStandardCost.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numStandardCost.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numStandardCost.Location = new System.Drawing.Point(416, 112);
+            this.numStandardCost.Location = new System.Drawing.Point(416, 136);
             this.numStandardCost.Name = "numStandardCost";
             this.numStandardCost.Size = new System.Drawing.Size(88, 22);
             this.numStandardCost.TabIndex = 3;
@@ -273,7 +273,7 @@ namespace LanleNo.ROI
             this.StandardAnnualized.Enabled = false;
             this.StandardAnnualized.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.StandardAnnualized.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.StandardAnnualized.Location = new System.Drawing.Point(528, 112);
+            this.StandardAnnualized.Location = new System.Drawing.Point(528, 136);
             this.StandardAnnualized.Name = "StandardAnnualized";
             this.StandardAnnualized.NumericInputKeys = C1.Win.C1Input.NumericInputKeyFlags.None;
             this.StandardAnnualized.ReadOnly = true;
@@ -293,7 +293,7 @@ namespace LanleNo.ROI
             this.label9.BackColor = System.Drawing.Color.Transparent;
             this.label9.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label9.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label9.Location = new System.Drawing.Point(136, 144);
+            this.label9.Location = new System.Drawing.Point(136, 168);
             this.label9.Name = "label9";
             this.label9.Size = new System.Drawing.Size(88, 24);
             this.label9.TabIndex = 110;
@@ -309,7 +309,7 @@ namespace LanleNo.ROI
             0,
             0,
             65536});
-            this.numMaxBatteries.Location = new System.Drawing.Point(232, 144);
+            this.numMaxBatteries.Location = new System.Drawing.Point(232, 168);
             this.numMaxBatteries.Name = "numMaxBatteries";
             this.numMaxBatteries.Size = new System.Drawing.Size(64, 22);
             this.numMaxBatteries.TabIndex = 5;
@@ -323,7 +323,7 @@ namespace LanleNo.ROI
             this.numMaxLife.DataType = typeof(int);
             this.numMaxLife.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numMaxLife.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
-            this.numMaxLife.Location = new System.Drawing.Point(320, 144);
+            this.numMaxLife.Location = new System.Drawing.Point(320, 168);
             this.numMaxLife.Name = "numMaxLife";
             this.numMaxLife.Size = new System.Drawing.Size(56, 22);
             this.numMaxLife.TabIndex = 6;
@@ -337,7 +337,7 @@ namespace LanleNo.ROI
             this.numMaxCost.DataType = typeof(int);
             this.numMaxCost.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numMaxCost.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numMaxCost.Location = new System.Drawing.Point(416, 144);
+            this.numMaxCost.Location = new System.Drawing.Point(416, 168);
             this.numMaxCost.Name = "numMaxCost";
             this.numMaxCost.Size = new System.Drawing.Size(88, 22);
             this.numMaxCost.TabIndex = 7;
@@ -352,7 +352,7 @@ namespace LanleNo.ROI
             this.MaxAnnualized.Enabled = false;
             this.MaxAnnualized.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.MaxAnnualized.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.MaxAnnualized.Location = new System.Drawing.Point(528, 144);
+            this.MaxAnnualized.Location = new System.Drawing.Point(528, 168);
             this.MaxAnnualized.Name = "MaxAnnualized";
             this.MaxAnnualized.NumericInputKeys = C1.Win.C1Input.NumericInputKeyFlags.None;
             this.MaxAnnualized.ReadOnly = true;
@@ -372,7 +372,7 @@ namespace LanleNo.ROI
             this.label10.BackColor = System.Drawing.Color.Transparent;
             this.label10.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label10.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label10.Location = new System.Drawing.Point(704, 88);
+            this.label10.Location = new System.Drawing.Point(704, 112);
             this.label10.Name = "label10";
             this.label10.Size = new System.Drawing.Size(136, 24);
             this.label10.TabIndex = 111;
@@ -381,7 +381,7 @@ namespace LanleNo.ROI
             // Total
             // 
             this.Total.DirectEntry = false;
-            this.Total.Location = new System.Drawing.Point(704, 112);
+            this.Total.Location = new System.Drawing.Point(704, 136);
             this.Total.Name = "Total";
             this.Total.Overridden = false;
             this.Total.Size = new System.Drawing.Size(120, 24);
@@ -418,7 +418,7 @@ namespace LanleNo.ROI
             this.Controls.Add(this.Base);
             this.Controls.Add(this.Note);
             this.Name = "roiInventory";
-            this.Size = new System.Drawing.Size(904, 304);
+            this.Size = new System.Drawing.Size(904, 336);
             this.Resize += new System.EventHandler(this.roiInventory_Resize);
             this.Leave += new System.EventHandler(this.roiInventory_Leave);
             ((System.ComponentModel.ISupportInitialize)(this.numStandardBatteries)).EndInit();

@@ -127,7 +127,7 @@ namespace LanleNo.ROI
             // 
             this.Note.BackColor = System.Drawing.Color.Gray;
             this.Note.Dock = System.Windows.Forms.DockStyle.Bottom;
-            this.Note.Location = new System.Drawing.Point(0, 199);
+            this.Note.Location = new System.Drawing.Point(0, 231);
             this.Note.Name = "Note";
             this.Note.Size = new System.Drawing.Size(904, 105);
             this.Note.TabIndex = 13;
@@ -149,11 +149,11 @@ namespace LanleNo.ROI
             this.label2.BackColor = System.Drawing.Color.Transparent;
             this.label2.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label2.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label2.Location = new System.Drawing.Point(232, 80);
+            this.label2.Location = new System.Drawing.Point(232, 72);
             this.label2.Name = "label2";
-            this.label2.Size = new System.Drawing.Size(72, 24);
+            this.label2.Size = new System.Drawing.Size(64, 56);
             this.label2.TabIndex = 103;
-            this.label2.Text = "Chargers";
+            this.label2.Text = "Units";
             this.label2.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
             // 
             // label3
@@ -161,9 +161,9 @@ namespace LanleNo.ROI
             this.label3.BackColor = System.Drawing.Color.Transparent;
             this.label3.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label3.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label3.Location = new System.Drawing.Point(304, 72);
+            this.label3.Location = new System.Drawing.Point(296, 72);
             this.label3.Name = "label3";
-            this.label3.Size = new System.Drawing.Size(88, 32);
+            this.label3.Size = new System.Drawing.Size(88, 56);
             this.label3.TabIndex = 104;
             this.label3.Text = "Cost per Charger";
             this.label3.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -173,9 +173,9 @@ namespace LanleNo.ROI
             this.label4.BackColor = System.Drawing.Color.Transparent;
             this.label4.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label4.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label4.Location = new System.Drawing.Point(400, 56);
+            this.label4.Location = new System.Drawing.Point(392, 72);
             this.label4.Name = "label4";
-            this.label4.Size = new System.Drawing.Size(96, 48);
+            this.label4.Size = new System.Drawing.Size(96, 56);
             this.label4.TabIndex = 105;
             this.label4.Text = "Battery Change Equipment";
             this.label4.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -185,9 +185,9 @@ namespace LanleNo.ROI
             this.label5.BackColor = System.Drawing.Color.Transparent;
             this.label5.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label5.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label5.Location = new System.Drawing.Point(504, 80);
+            this.label5.Location = new System.Drawing.Point(488, 72);
             this.label5.Name = "label5";
-            this.label5.Size = new System.Drawing.Size(96, 24);
+            this.label5.Size = new System.Drawing.Size(112, 56);
             this.label5.TabIndex = 106;
             this.label5.Text = "Infrastructure";
             this.label5.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -197,9 +197,9 @@ namespace LanleNo.ROI
             this.label6.BackColor = System.Drawing.Color.Transparent;
             this.label6.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label6.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label6.Location = new System.Drawing.Point(608, 80);
+            this.label6.Location = new System.Drawing.Point(600, 72);
             this.label6.Name = "label6";
-            this.label6.Size = new System.Drawing.Size(72, 24);
+            this.label6.Size = new System.Drawing.Size(96, 56);
             this.label6.TabIndex = 107;
             this.label6.Text = "Total";
             this.label6.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -209,7 +209,7 @@ namespace LanleNo.ROI
             this.label7.BackColor = System.Drawing.Color.Transparent;
             this.label7.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label7.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label7.Location = new System.Drawing.Point(136, 112);
+            this.label7.Location = new System.Drawing.Point(136, 136);
             this.label7.Name = "label7";
             this.label7.Size = new System.Drawing.Size(88, 24);
             this.label7.TabIndex = 108;
@@ -221,7 +221,7 @@ namespace LanleNo.ROI
             this.numChargerUnits.DataType = typeof(int);
             this.numChargerUnits.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numChargerUnits.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
-            this.numChargerUnits.Location = new System.Drawing.Point(232, 112);
+            this.numChargerUnits.Location = new System.Drawing.Point(232, 136);
             this.numChargerUnits.Name = "numChargerUnits";
             this.numChargerUnits.Size = new System.Drawing.Size(56, 22);
             this.numChargerUnits.TabIndex = 1;
@@ -235,7 +235,7 @@ namespace LanleNo.ROI
             this.numFastChargerCost.DataType = typeof(int);
             this.numFastChargerCost.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numFastChargerCost.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numFastChargerCost.Location = new System.Drawing.Point(304, 112);
+            this.numFastChargerCost.Location = new System.Drawing.Point(296, 136);
             this.numFastChargerCost.Name = "numFastChargerCost";
             this.numFastChargerCost.Size = new System.Drawing.Size(88, 22);
             this.numFastChargerCost.TabIndex = 2;
@@ -249,9 +249,9 @@ namespace LanleNo.ROI
             this.numFastEquipment.DataType = typeof(int);
             this.numFastEquipment.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numFastEquipment.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numFastEquipment.Location = new System.Drawing.Point(400, 112);
+            this.numFastEquipment.Location = new System.Drawing.Point(392, 136);
             this.numFastEquipment.Name = "numFastEquipment";
-            this.numFastEquipment.Size = new System.Drawing.Size(96, 22);
+            this.numFastEquipment.Size = new System.Drawing.Size(88, 22);
             this.numFastEquipment.TabIndex = 3;
             this.numFastEquipment.Tag = null;
             this.numFastEquipment.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
@@ -263,9 +263,9 @@ namespace LanleNo.ROI
             this.numFastInfrastructure.DataType = typeof(int);
             this.numFastInfrastructure.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numFastInfrastructure.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numFastInfrastructure.Location = new System.Drawing.Point(504, 112);
+            this.numFastInfrastructure.Location = new System.Drawing.Point(488, 136);
             this.numFastInfrastructure.Name = "numFastInfrastructure";
-            this.numFastInfrastructure.Size = new System.Drawing.Size(96, 22);
+            this.numFastInfrastructure.Size = new System.Drawing.Size(88, 22);
             this.numFastInfrastructure.TabIndex = 4;
             this.numFastInfrastructure.Tag = null;
             this.numFastInfrastructure.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
@@ -278,11 +278,11 @@ namespace LanleNo.ROI
             this.FastTotal.Enabled = false;
             this.FastTotal.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.FastTotal.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.FastTotal.Location = new System.Drawing.Point(608, 112);
+            this.FastTotal.Location = new System.Drawing.Point(600, 136);
             this.FastTotal.Name = "FastTotal";
             this.FastTotal.NumericInputKeys = C1.Win.C1Input.NumericInputKeyFlags.None;
             this.FastTotal.ReadOnly = true;
-            this.FastTotal.Size = new System.Drawing.Size(88, 22);
+            this.FastTotal.Size = new System.Drawing.Size(96, 22);
             this.FastTotal.TabIndex = 5;
             this.FastTotal.Tag = null;
             this.FastTotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
@@ -298,7 +298,7 @@ namespace LanleNo.ROI
             this.label8.BackColor = System.Drawing.Color.Transparent;
             this.label8.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label8.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label8.Location = new System.Drawing.Point(136, 144);
+            this.label8.Location = new System.Drawing.Point(136, 168);
             this.label8.Name = "label8";
             this.label8.Size = new System.Drawing.Size(88, 24);
             this.label8.TabIndex = 109;
@@ -310,7 +310,7 @@ namespace LanleNo.ROI
             this.numStandardChargerUnits.DataType = typeof(int);
             this.numStandardChargerUnits.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numStandardChargerUnits.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
-            this.numStandardChargerUnits.Location = new System.Drawing.Point(232, 144);
+            this.numStandardChargerUnits.Location = new System.Drawing.Point(232, 168);
             this.numStandardChargerUnits.Name = "numStandardChargerUnits";
             this.numStandardChargerUnits.Size = new System.Drawing.Size(56, 22);
             this.numStandardChargerUnits.TabIndex = 6;
@@ -324,7 +324,7 @@ namespace LanleNo.ROI
             this.numStandardChargerCost.DataType = typeof(int);
             this.numStandardChargerCost.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numStandardChargerCost.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numStandardChargerCost.Location = new System.Drawing.Point(304, 144);
+            this.numStandardChargerCost.Location = new System.Drawing.Point(296, 168);
             this.numStandardChargerCost.Name = "numStandardChargerCost";
             this.numStandardChargerCost.Size = new System.Drawing.Size(88, 22);
             this.numStandardChargerCost.TabIndex = 7;
@@ -338,9 +338,9 @@ namespace LanleNo.ROI
             this.numStandardEquipment.DataType = typeof(int);
             this.numStandardEquipment.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numStandardEquipment.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numStandardEquipment.Location = new System.Drawing.Point(400, 144);
+            this.numStandardEquipment.Location = new System.Drawing.Point(392, 168);
             this.numStandardEquipment.Name = "numStandardEquipment";
-            this.numStandardEquipment.Size = new System.Drawing.Size(96, 22);
+            this.numStandardEquipment.Size = new System.Drawing.Size(88, 22);
             this.numStandardEquipment.TabIndex = 8;
             this.numStandardEquipment.Tag = null;
             this.numStandardEquipment.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
@@ -352,9 +352,9 @@ namespace LanleNo.ROI
             this.numStandardInfrastructure.DataType = typeof(int);
             this.numStandardInfrastructure.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numStandardInfrastructure.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numStandardInfrastructure.Location = new System.Drawing.Point(504, 144);
+            this.numStandardInfrastructure.Location = new System.Drawing.Point(488, 168);
             this.numStandardInfrastructure.Name = "numStandardInfrastructure";
-            this.numStandardInfrastructure.Size = new System.Drawing.Size(96, 22);
+            this.numStandardInfrastructure.Size = new System.Drawing.Size(88, 22);
             this.numStandardInfrastructure.TabIndex = 9;
             this.numStandardInfrastructure.Tag = null;
             this.numStandardInfrastructure.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
@@ -367,11 +367,11 @@ namespace LanleNo.ROI
             this.StandardTotal.Enabled = false;
             this.StandardTotal.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.StandardTotal.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.StandardTotal.Location = new System.Drawing.Point(608, 144);
+            this.StandardTotal.Location = new System.Drawing.Point(600, 168);
             this.StandardTotal.Name = "StandardTotal";
             this.StandardTotal.NumericInputKeys = C1.Win.C1Input.NumericInputKeyFlags.None;
             this.StandardTotal.ReadOnly = true;
-            this.StandardTotal.Size = new System.Drawing.Size(88, 22);
+            this.StandardTotal.Size = new System.Drawing.Size(96, 22);
             this.StandardTotal.TabIndex = 10;
             this.StandardTotal.Tag = null;
             this.StandardTotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
@@ -387,11 +387,11 @@ namespace LanleNo.ROI
             this.chkUnitsOverride.BackColor = System.Drawing.Color.Transparent;
             this.chkUnitsOverride.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.chkUnitsOverride.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.chkUnitsOverride.Location = new System.Drawing.Point(232, 176);
+            this.chkUnitsOverride.Location = new System.Drawing.Point(232, 200);
             this.chkUnitsOverride.Name = "chkUnitsOverride";
             this.chkUnitsOverride.Size = new System.Drawing.Size(168, 24);
             this.chkUnitsOverride.TabIndex = 11;
-            this.chkUnitsOverride.Text = "Override Chargers";
+            this.chkUnitsOverride.Text = "Override Units";
             this.chkUnitsOverride.CheckedChanged += new System.EventHandler(this.UpdateCalc);
             // 
             // label9
@@ -399,7 +399,7 @@ namespace LanleNo.ROI
             this.label9.BackColor = System.Drawing.Color.Transparent;
             this.label9.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label9.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label9.Location = new System.Drawing.Point(704, 88);
+            this.label9.Location = new System.Drawing.Point(704, 112);
             this.label9.Name = "label9";
             this.label9.Size = new System.Drawing.Size(136, 24);
             this.label9.TabIndex = 110;
@@ -408,7 +408,7 @@ namespace LanleNo.ROI
             // Total
             // 
             this.Total.DirectEntry = false;
-            this.Total.Location = new System.Drawing.Point(704, 112);
+            this.Total.Location = new System.Drawing.Point(704, 136);
             this.Total.Name = "Total";
             this.Total.Overridden = false;
             this.Total.Size = new System.Drawing.Size(120, 24);
@@ -447,7 +447,7 @@ namespace LanleNo.ROI
             this.Controls.Add(this.Base);
             this.Controls.Add(this.Note);
             this.Name = "roiInvestment";
-            this.Size = new System.Drawing.Size(904, 304);
+            this.Size = new System.Drawing.Size(904, 336);
             this.Resize += new System.EventHandler(this.roiInvestment_Resize);
             this.Leave += new System.EventHandler(this.roiInvestment_Leave);
             ((System.ComponentModel.ISupportInitialize)(this.numChargerUnits)).EndInit();
@@ -514,7 +514,7 @@ namespace LanleNo.ROI
 
         /// <summary>
         /// Net increase = fast charge cost less standard cost, each chargers x cost per charger +
-        /// equipment + infrastructure. Unless overridden there is one charger a vehicle; an
+        /// equipment + infrastructure. Unless the units are overridden there is one charger a vehicle; an
         /// overridden total keeps the typed figure.
         /// </summary>
         public void UpdateCalcs()

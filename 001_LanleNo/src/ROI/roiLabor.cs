@@ -112,9 +112,9 @@ namespace LanleNo.ROI
             this.label2.BackColor = System.Drawing.Color.Transparent;
             this.label2.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label2.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label2.Location = new System.Drawing.Point(136, 56);
+            this.label2.Location = new System.Drawing.Point(136, 72);
             this.label2.Name = "label2";
-            this.label2.Size = new System.Drawing.Size(96, 48);
+            this.label2.Size = new System.Drawing.Size(96, 56);
             this.label2.TabIndex = 103;
             this.label2.Text = "Employees Saved";
             this.label2.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -124,7 +124,7 @@ namespace LanleNo.ROI
             this.numEmployee.DataType = typeof(int);
             this.numEmployee.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numEmployee.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
-            this.numEmployee.Location = new System.Drawing.Point(136, 112);
+            this.numEmployee.Location = new System.Drawing.Point(136, 136);
             this.numEmployee.Name = "numEmployee";
             this.numEmployee.Size = new System.Drawing.Size(64, 22);
             this.numEmployee.TabIndex = 1;
@@ -138,9 +138,9 @@ namespace LanleNo.ROI
             this.label3.BackColor = System.Drawing.Color.Transparent;
             this.label3.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label3.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label3.Location = new System.Drawing.Point(248, 56);
+            this.label3.Location = new System.Drawing.Point(248, 72);
             this.label3.Name = "label3";
-            this.label3.Size = new System.Drawing.Size(120, 48);
+            this.label3.Size = new System.Drawing.Size(120, 56);
             this.label3.TabIndex = 104;
             this.label3.Text = "Annual Cost per Employee";
             this.label3.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -150,7 +150,7 @@ namespace LanleNo.ROI
             this.numSaveEmployee.DataType = typeof(int);
             this.numSaveEmployee.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numSaveEmployee.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numSaveEmployee.Location = new System.Drawing.Point(248, 112);
+            this.numSaveEmployee.Location = new System.Drawing.Point(248, 136);
             this.numSaveEmployee.Name = "numSaveEmployee";
             this.numSaveEmployee.Size = new System.Drawing.Size(96, 22);
             this.numSaveEmployee.TabIndex = 2;
@@ -164,7 +164,7 @@ namespace LanleNo.ROI
             this.label4.BackColor = System.Drawing.Color.Transparent;
             this.label4.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label4.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label4.Location = new System.Drawing.Point(704, 88);
+            this.label4.Location = new System.Drawing.Point(704, 112);
             this.label4.Name = "label4";
             this.label4.Size = new System.Drawing.Size(136, 24);
             this.label4.TabIndex = 105;
@@ -173,7 +173,7 @@ namespace LanleNo.ROI
             // Total
             // 
             this.Total.DirectEntry = false;
-            this.Total.Location = new System.Drawing.Point(704, 112);
+            this.Total.Location = new System.Drawing.Point(704, 136);
             this.Total.Name = "Total";
             this.Total.Overridden = false;
             this.Total.Size = new System.Drawing.Size(120, 24);

@@ -105,7 +105,7 @@ namespace LanleNo.ROI
             // 
             this.Note.BackColor = System.Drawing.Color.Gray;
             this.Note.Dock = System.Windows.Forms.DockStyle.Bottom;
-            this.Note.Location = new System.Drawing.Point(0, 199);
+            this.Note.Location = new System.Drawing.Point(0, 231);
             this.Note.Name = "Note";
             this.Note.Size = new System.Drawing.Size(904, 105);
             this.Note.TabIndex = 6;
@@ -127,9 +127,9 @@ namespace LanleNo.ROI
             this.label2.BackColor = System.Drawing.Color.Transparent;
             this.label2.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label2.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label2.Location = new System.Drawing.Point(72, 80);
+            this.label2.Location = new System.Drawing.Point(72, 72);
             this.label2.Name = "label2";
-            this.label2.Size = new System.Drawing.Size(64, 24);
+            this.label2.Size = new System.Drawing.Size(64, 56);
             this.label2.TabIndex = 103;
             this.label2.Text = "Vehicles";
             this.label2.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -138,7 +138,7 @@ namespace LanleNo.ROI
             // 
             this.txtVehicles.BackColor = System.Drawing.Color.PowderBlue;
             this.txtVehicles.Enabled = false;
-            this.txtVehicles.Location = new System.Drawing.Point(72, 112);
+            this.txtVehicles.Location = new System.Drawing.Point(72, 136);
             this.txtVehicles.Name = "txtVehicles";
             this.txtVehicles.ReadOnly = true;
             this.txtVehicles.Size = new System.Drawing.Size(56, 20);
@@ -150,9 +150,9 @@ namespace LanleNo.ROI
             this.label4.BackColor = System.Drawing.Color.Transparent;
             this.label4.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label4.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label4.Location = new System.Drawing.Point(144, 56);
+            this.label4.Location = new System.Drawing.Point(144, 72);
             this.label4.Name = "label4";
-            this.label4.Size = new System.Drawing.Size(80, 48);
+            this.label4.Size = new System.Drawing.Size(80, 56);
             this.label4.TabIndex = 105;
             this.label4.Text = "Lease Period (Years)";
             this.label4.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -162,7 +162,7 @@ namespace LanleNo.ROI
             this.numLeasePeriod.DataType = typeof(int);
             this.numLeasePeriod.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numLeasePeriod.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
-            this.numLeasePeriod.Location = new System.Drawing.Point(144, 112);
+            this.numLeasePeriod.Location = new System.Drawing.Point(144, 136);
             this.numLeasePeriod.Name = "numLeasePeriod";
             this.numLeasePeriod.Size = new System.Drawing.Size(56, 22);
             this.numLeasePeriod.TabIndex = 1;
@@ -176,9 +176,9 @@ namespace LanleNo.ROI
             this.label5.BackColor = System.Drawing.Color.Transparent;
             this.label5.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label5.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label5.Location = new System.Drawing.Point(232, 56);
+            this.label5.Location = new System.Drawing.Point(232, 72);
             this.label5.Name = "label5";
-            this.label5.Size = new System.Drawing.Size(104, 48);
+            this.label5.Size = new System.Drawing.Size(104, 56);
             this.label5.TabIndex = 106;
             this.label5.Text = "Fast Charge Cost per Vehicle";
             this.label5.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -187,7 +187,7 @@ namespace LanleNo.ROI
             // 
             this.numFCcostPerVehicle.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numFCcostPerVehicle.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numFCcostPerVehicle.Location = new System.Drawing.Point(232, 112);
+            this.numFCcostPerVehicle.Location = new System.Drawing.Point(232, 136);
             this.numFCcostPerVehicle.Name = "numFCcostPerVehicle";
             this.numFCcostPerVehicle.Size = new System.Drawing.Size(96, 22);
             this.numFCcostPerVehicle.TabIndex = 2;
@@ -201,9 +201,9 @@ namespace LanleNo.ROI
             this.label6.BackColor = System.Drawing.Color.Transparent;
             this.label6.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label6.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label6.Location = new System.Drawing.Point(344, 56);
+            this.label6.Location = new System.Drawing.Point(344, 72);
             this.label6.Name = "label6";
-            this.label6.Size = new System.Drawing.Size(104, 48);
+            this.label6.Size = new System.Drawing.Size(104, 56);
             this.label6.TabIndex = 107;
             this.label6.Text = "Standard Cost per Vehicle";
             this.label6.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -212,7 +212,7 @@ namespace LanleNo.ROI
             // 
             this.numSCcostPerVehicle.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numSCcostPerVehicle.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numSCcostPerVehicle.Location = new System.Drawing.Point(344, 112);
+            this.numSCcostPerVehicle.Location = new System.Drawing.Point(344, 136);
             this.numSCcostPerVehicle.Name = "numSCcostPerVehicle";
             this.numSCcostPerVehicle.Size = new System.Drawing.Size(96, 22);
             this.numSCcostPerVehicle.TabIndex = 3;
@@ -226,7 +226,7 @@ namespace LanleNo.ROI
             this.label7.BackColor = System.Drawing.Color.Transparent;
             this.label7.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label7.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label7.Location = new System.Drawing.Point(704, 88);
+            this.label7.Location = new System.Drawing.Point(704, 112);
             this.label7.Name = "label7";
             this.label7.Size = new System.Drawing.Size(136, 24);
             this.label7.TabIndex = 108;
@@ -237,7 +237,7 @@ namespace LanleNo.ROI
             this.label8.BackColor = System.Drawing.Color.Transparent;
             this.label8.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label8.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label8.Location = new System.Drawing.Point(592, 112);
+            this.label8.Location = new System.Drawing.Point(592, 136);
             this.label8.Name = "label8";
             this.label8.Size = new System.Drawing.Size(104, 24);
             this.label8.TabIndex = 109;
@@ -247,7 +247,7 @@ namespace LanleNo.ROI
             // FCTotal
             // 
             this.FCTotal.DirectEntry = false;
-            this.FCTotal.Location = new System.Drawing.Point(704, 112);
+            this.FCTotal.Location = new System.Drawing.Point(704, 136);
             this.FCTotal.Name = "FCTotal";
             this.FCTotal.Overridden = false;
             this.FCTotal.Size = new System.Drawing.Size(120, 24);
@@ -264,7 +264,7 @@ namespace LanleNo.ROI
             this.label9.BackColor = System.Drawing.Color.Transparent;
             this.label9.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label9.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label9.Location = new System.Drawing.Point(592, 144);
+            this.label9.Location = new System.Drawing.Point(592, 168);
             this.label9.Name = "label9";
             this.label9.Size = new System.Drawing.Size(104, 24);
             this.label9.TabIndex = 110;
@@ -274,7 +274,7 @@ namespace LanleNo.ROI
             // SCTotal
             // 
             this.SCTotal.DirectEntry = false;
-            this.SCTotal.Location = new System.Drawing.Point(704, 144);
+            this.SCTotal.Location = new System.Drawing.Point(704, 168);
             this.SCTotal.Name = "SCTotal";
             this.SCTotal.Overridden = false;
             this.SCTotal.Size = new System.Drawing.Size(120, 24);
@@ -306,7 +306,7 @@ namespace LanleNo.ROI
             this.Controls.Add(this.Base);
             this.Controls.Add(this.Note);
             this.Name = "roiLease";
-            this.Size = new System.Drawing.Size(904, 304);
+            this.Size = new System.Drawing.Size(904, 336);
             this.Resize += new System.EventHandler(this.roiLease_Resize);
             this.Leave += new System.EventHandler(this.roiLease_Leave);
             ((System.ComponentModel.ISupportInitialize)(this.numLeasePeriod)).EndInit();

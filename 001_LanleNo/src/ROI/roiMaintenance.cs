@@ -111,9 +111,9 @@ namespace LanleNo.ROI
             this.label2.BackColor = System.Drawing.Color.Transparent;
             this.label2.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label2.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label2.Location = new System.Drawing.Point(72, 80);
+            this.label2.Location = new System.Drawing.Point(72, 72);
             this.label2.Name = "label2";
-            this.label2.Size = new System.Drawing.Size(64, 24);
+            this.label2.Size = new System.Drawing.Size(64, 56);
             this.label2.TabIndex = 103;
             this.label2.Text = "Vehicles";
             this.label2.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -122,7 +122,7 @@ namespace LanleNo.ROI
             // 
             this.txtVehicles.BackColor = System.Drawing.Color.PowderBlue;
             this.txtVehicles.Enabled = false;
-            this.txtVehicles.Location = new System.Drawing.Point(72, 112);
+            this.txtVehicles.Location = new System.Drawing.Point(72, 136);
             this.txtVehicles.Name = "txtVehicles";
             this.txtVehicles.ReadOnly = true;
             this.txtVehicles.Size = new System.Drawing.Size(56, 20);
@@ -134,9 +134,9 @@ namespace LanleNo.ROI
             this.label4.BackColor = System.Drawing.Color.Transparent;
             this.label4.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label4.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label4.Location = new System.Drawing.Point(144, 40);
+            this.label4.Location = new System.Drawing.Point(144, 72);
             this.label4.Name = "label4";
-            this.label4.Size = new System.Drawing.Size(160, 64);
+            this.label4.Size = new System.Drawing.Size(160, 56);
             this.label4.TabIndex = 105;
             this.label4.Text = "Annual Battery Maintenance per Vehicle";
             this.label4.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -146,7 +146,7 @@ namespace LanleNo.ROI
             this.numMaintenance.DataType = typeof(int);
             this.numMaintenance.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numMaintenance.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numMaintenance.Location = new System.Drawing.Point(144, 112);
+            this.numMaintenance.Location = new System.Drawing.Point(144, 136);
             this.numMaintenance.Name = "numMaintenance";
             this.numMaintenance.Size = new System.Drawing.Size(96, 22);
             this.numMaintenance.TabIndex = 1;
@@ -160,7 +160,7 @@ namespace LanleNo.ROI
             this.label5.BackColor = System.Drawing.Color.Transparent;
             this.label5.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label5.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label5.Location = new System.Drawing.Point(704, 88);
+            this.label5.Location = new System.Drawing.Point(704, 112);
             this.label5.Name = "label5";
             this.label5.Size = new System.Drawing.Size(136, 24);
             this.label5.TabIndex = 106;
@@ -169,7 +169,7 @@ namespace LanleNo.ROI
             // Total
             // 
             this.Total.DirectEntry = false;
-            this.Total.Location = new System.Drawing.Point(704, 112);
+            this.Total.Location = new System.Drawing.Point(704, 136);
             this.Total.Name = "Total";
             this.Total.Overridden = false;
             this.Total.Size = new System.Drawing.Size(120, 24);

@@ -132,9 +132,9 @@ namespace LanleNo.ROI
             this.label2.BackColor = System.Drawing.Color.Transparent;
             this.label2.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label2.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label2.Location = new System.Drawing.Point(72, 80);
+            this.label2.Location = new System.Drawing.Point(72, 72);
             this.label2.Name = "label2";
-            this.label2.Size = new System.Drawing.Size(64, 24);
+            this.label2.Size = new System.Drawing.Size(64, 56);
             this.label2.TabIndex = 103;
             this.label2.Text = "Vehicles";
             this.label2.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -143,7 +143,7 @@ namespace LanleNo.ROI
             // 
             this.txtVehicles.BackColor = System.Drawing.Color.PowderBlue;
             this.txtVehicles.Enabled = false;
-            this.txtVehicles.Location = new System.Drawing.Point(72, 112);
+            this.txtVehicles.Location = new System.Drawing.Point(72, 136);
             this.txtVehicles.Name = "txtVehicles";
             this.txtVehicles.ReadOnly = true;
             this.txtVehicles.Size = new System.Drawing.Size(56, 20);
@@ -155,9 +155,9 @@ namespace LanleNo.ROI
             this.label4.BackColor = System.Drawing.Color.Transparent;
             this.label4.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label4.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label4.Location = new System.Drawing.Point(144, 56);
+            this.label4.Location = new System.Drawing.Point(144, 72);
             this.label4.Name = "label4";
-            this.label4.Size = new System.Drawing.Size(80, 48);
+            this.label4.Size = new System.Drawing.Size(80, 56);
             this.label4.TabIndex = 105;
             this.label4.Text = "Battery Changes per Shift";
             this.label4.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -171,7 +171,7 @@ namespace LanleNo.ROI
             0,
             0,
             131072});
-            this.numChangesPerShift.Location = new System.Drawing.Point(144, 112);
+            this.numChangesPerShift.Location = new System.Drawing.Point(144, 136);
             this.numChangesPerShift.Name = "numChangesPerShift";
             this.numChangesPerShift.Size = new System.Drawing.Size(64, 22);
             this.numChangesPerShift.TabIndex = 1;
@@ -185,9 +185,9 @@ namespace LanleNo.ROI
             this.label5.BackColor = System.Drawing.Color.Transparent;
             this.label5.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label5.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label5.Location = new System.Drawing.Point(232, 80);
+            this.label5.Location = new System.Drawing.Point(232, 72);
             this.label5.Name = "label5";
-            this.label5.Size = new System.Drawing.Size(64, 24);
+            this.label5.Size = new System.Drawing.Size(64, 56);
             this.label5.TabIndex = 106;
             this.label5.Text = "# Shifts";
             this.label5.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -197,7 +197,7 @@ namespace LanleNo.ROI
             this.numShifts.DataType = typeof(int);
             this.numShifts.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numShifts.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
-            this.numShifts.Location = new System.Drawing.Point(232, 112);
+            this.numShifts.Location = new System.Drawing.Point(232, 136);
             this.numShifts.Name = "numShifts";
             this.numShifts.Size = new System.Drawing.Size(48, 22);
             this.numShifts.TabIndex = 2;
@@ -211,9 +211,9 @@ namespace LanleNo.ROI
             this.label6.BackColor = System.Drawing.Color.Transparent;
             this.label6.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label6.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label6.Location = new System.Drawing.Point(296, 56);
+            this.label6.Location = new System.Drawing.Point(296, 72);
             this.label6.Name = "label6";
-            this.label6.Size = new System.Drawing.Size(88, 48);
+            this.label6.Size = new System.Drawing.Size(88, 56);
             this.label6.TabIndex = 107;
             this.label6.Text = "Change Time (in Minutes)";
             this.label6.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -224,7 +224,7 @@ namespace LanleNo.ROI
             this.numChangeTime.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numChangeTime.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
             this.numChangeTime.Increment = 5;
-            this.numChangeTime.Location = new System.Drawing.Point(296, 112);
+            this.numChangeTime.Location = new System.Drawing.Point(296, 136);
             this.numChangeTime.Name = "numChangeTime";
             this.numChangeTime.Size = new System.Drawing.Size(56, 22);
             this.numChangeTime.TabIndex = 3;
@@ -240,7 +240,7 @@ namespace LanleNo.ROI
             this.label7.ForeColor = System.Drawing.SystemColors.HighlightText;
             this.label7.Location = new System.Drawing.Point(400, 72);
             this.label7.Name = "label7";
-            this.label7.Size = new System.Drawing.Size(88, 32);
+            this.label7.Size = new System.Drawing.Size(88, 56);
             this.label7.TabIndex = 108;
             this.label7.Text = "Hourly Labor Rate";
             this.label7.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -249,7 +249,7 @@ namespace LanleNo.ROI
             // 
             this.numHourlyRate.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numHourlyRate.FormatType = C1.Win.C1Input.FormatTypeEnum.Currency;
-            this.numHourlyRate.Location = new System.Drawing.Point(400, 112);
+            this.numHourlyRate.Location = new System.Drawing.Point(400, 136);
             this.numHourlyRate.Name = "numHourlyRate";
             this.numHourlyRate.Size = new System.Drawing.Size(80, 22);
             this.numHourlyRate.TabIndex = 4;
@@ -265,7 +265,7 @@ namespace LanleNo.ROI
             this.label8.ForeColor = System.Drawing.SystemColors.HighlightText;
             this.label8.Location = new System.Drawing.Point(496, 72);
             this.label8.Name = "label8";
-            this.label8.Size = new System.Drawing.Size(88, 32);
+            this.label8.Size = new System.Drawing.Size(88, 56);
             this.label8.TabIndex = 109;
             this.label8.Text = "Workdays per Year";
             this.label8.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -275,7 +275,7 @@ namespace LanleNo.ROI
             this.numDaysPerYear.DataType = typeof(int);
             this.numDaysPerYear.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numDaysPerYear.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
-            this.numDaysPerYear.Location = new System.Drawing.Point(496, 112);
+            this.numDaysPerYear.Location = new System.Drawing.Point(496, 136);
             this.numDaysPerYear.Name = "numDaysPerYear";
             this.numDaysPerYear.Size = new System.Drawing.Size(64, 22);
             this.numDaysPerYear.TabIndex = 5;
@@ -289,7 +289,7 @@ namespace LanleNo.ROI
             this.label9.BackColor = System.Drawing.Color.Transparent;
             this.label9.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label9.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label9.Location = new System.Drawing.Point(704, 88);
+            this.label9.Location = new System.Drawing.Point(704, 112);
             this.label9.Name = "label9";
             this.label9.Size = new System.Drawing.Size(136, 24);
             this.label9.TabIndex = 110;
@@ -298,7 +298,7 @@ namespace LanleNo.ROI
             // Total
             // 
             this.Total.DirectEntry = false;
-            this.Total.Location = new System.Drawing.Point(704, 112);
+            this.Total.Location = new System.Drawing.Point(704, 136);
             this.Total.Name = "Total";
             this.Total.Overridden = false;
             this.Total.Size = new System.Drawing.Size(120, 24);

@@ -118,9 +118,9 @@ namespace LanleNo.ROI
             this.label2.BackColor = System.Drawing.Color.Transparent;
             this.label2.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label2.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label2.Location = new System.Drawing.Point(136, 56);
+            this.label2.Location = new System.Drawing.Point(136, 72);
             this.label2.Name = "label2";
-            this.label2.Size = new System.Drawing.Size(96, 48);
+            this.label2.Size = new System.Drawing.Size(96, 56);
             this.label2.TabIndex = 103;
             this.label2.Text = "Incidents per Year";
             this.label2.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -130,7 +130,7 @@ namespace LanleNo.ROI
             this.numIncidents.DataType = typeof(int);
             this.numIncidents.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numIncidents.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
-            this.numIncidents.Location = new System.Drawing.Point(136, 112);
+            this.numIncidents.Location = new System.Drawing.Point(136, 136);
             this.numIncidents.Name = "numIncidents";
             this.numIncidents.Size = new System.Drawing.Size(64, 22);
             this.numIncidents.TabIndex = 1;
@@ -144,9 +144,9 @@ namespace LanleNo.ROI
             this.label3.BackColor = System.Drawing.Color.Transparent;
             this.label3.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label3.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label3.Location = new System.Drawing.Point(248, 56);
+            this.label3.Location = new System.Drawing.Point(248, 72);
             this.label3.Name = "label3";
-            this.label3.Size = new System.Drawing.Size(96, 48);
+            this.label3.Size = new System.Drawing.Size(96, 56);
             this.label3.TabIndex = 104;
             this.label3.Text = "Incident Reduction (%)";
             this.label3.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -156,7 +156,7 @@ namespace LanleNo.ROI
             this.numIncidentReduction.DataType = typeof(int);
             this.numIncidentReduction.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numIncidentReduction.FormatType = C1.Win.C1Input.FormatTypeEnum.Integer;
-            this.numIncidentReduction.Location = new System.Drawing.Point(248, 112);
+            this.numIncidentReduction.Location = new System.Drawing.Point(248, 136);
             this.numIncidentReduction.Name = "numIncidentReduction";
             this.numIncidentReduction.Size = new System.Drawing.Size(64, 22);
             this.numIncidentReduction.TabIndex = 2;
@@ -170,9 +170,9 @@ namespace LanleNo.ROI
             this.label4.BackColor = System.Drawing.Color.Transparent;
             this.label4.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label4.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label4.Location = new System.Drawing.Point(360, 56);
+            this.label4.Location = new System.Drawing.Point(360, 72);
             this.label4.Name = "label4";
-            this.label4.Size = new System.Drawing.Size(96, 48);
+            this.label4.Size = new System.Drawing.Size(96, 56);
             this.label4.TabIndex = 105;
             this.label4.Text = "Cost per Incident";
             this.label4.TextAlign = System.Drawing.ContentAlignment.BottomLeft;
@@ -182,7 +182,7 @@ namespace LanleNo.ROI
             this.numCostPerIncident.DataType = typeof(int);
             this.numCostPerIncident.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.75F);
             this.numCostPerIncident.FormatType = C1.Win.C1Input.FormatTypeEnum.CurrencyFixed;
-            this.numCostPerIncident.Location = new System.Drawing.Point(360, 112);
+            this.numCostPerIncident.Location = new System.Drawing.Point(360, 136);
             this.numCostPerIncident.Name = "numCostPerIncident";
             this.numCostPerIncident.Size = new System.Drawing.Size(96, 22);
             this.numCostPerIncident.TabIndex = 3;
@@ -196,7 +196,7 @@ namespace LanleNo.ROI
             this.label5.BackColor = System.Drawing.Color.Transparent;
             this.label5.Font = new System.Drawing.Font("Tahoma", 9.75F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
             this.label5.ForeColor = System.Drawing.SystemColors.HighlightText;
-            this.label5.Location = new System.Drawing.Point(704, 88);
+            this.label5.Location = new System.Drawing.Point(704, 112);
             this.label5.Name = "label5";
             this.label5.Size = new System.Drawing.Size(136, 24);
             this.label5.TabIndex = 106;
@@ -205,7 +205,7 @@ namespace LanleNo.ROI
             // Total
             // 
             this.Total.DirectEntry = false;
-            this.Total.Location = new System.Drawing.Point(704, 112);
+            this.Total.Location = new System.Drawing.Point(704, 136);
             this.Total.Name = "Total";
             this.Total.Overridden = false;
             this.Total.Size = new System.Drawing.Size(120, 24);
