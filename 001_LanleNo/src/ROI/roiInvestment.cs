@@ -513,9 +513,9 @@ namespace LanleNo.ROI
         }
 
         /// <summary>
-        /// Net increase = fast charge cost less standard cost, each chargers x cost per charger +
-        /// equipment + infrastructure. Unless the units are overridden there is one charger a vehicle; an
-        /// overridden total keeps the typed figure.
+        /// Net increase = fast charge cost less standard cost, each units x cost per charger +
+        /// equipment + infrastructure. Unless the units are overridden there is one charger a
+        /// vehicle; an overridden total keeps the typed figure.
         /// </summary>
         public void UpdateCalcs()
         {
