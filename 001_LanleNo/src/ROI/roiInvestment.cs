@@ -8,8 +8,8 @@ namespace LanleNo.ROI
 {
     /// <summary>
     /// Investment: what fast charging costs against standard charging (chargers, battery change
-    /// equipment, infrastructure). Its Base stays inactive: the summaries add the investment
-    /// section for a page whose Base is not active.
+    /// equipment, infrastructure). Its Base stays inactive and hidden: the summaries add the
+    /// investment section for a page whose Base is not active.
     /// </summary>
     public class roiInvestment : roiTabControl
     {
@@ -122,6 +122,7 @@ namespace LanleNo.ROI
             this.Base.Name = "Base";
             this.Base.Size = new System.Drawing.Size(904, 48);
             this.Base.TabIndex = 0;
+            this.Base.Visible = false;
             // 
             // Note
             // 
