@@ -65,6 +65,7 @@ namespace LanleNo.User_Controls
             | System.Windows.Forms.AnchorStyles.Right)));
             this.lstChargers.CheckOnClick = true;
             this.lstChargers.Font = new System.Drawing.Font("Tahoma", 8.25F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, ((byte)(0)));
+            this.lstChargers.ForeColor = System.Drawing.Color.Black;
             this.lstChargers.IntegralHeight = false;
             this.lstChargers.Location = new System.Drawing.Point(0, 18);
             this.lstChargers.MultiColumn = true;

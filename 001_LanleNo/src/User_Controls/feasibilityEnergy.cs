@@ -37,7 +37,7 @@ namespace LanleNo.User_Controls
 			// Get reference to the main form
 			mf				  = MainForm.getMainForm();
 
-			// Disable profile settings until a vehicle with profiles is loaded.
+			// Disable profile settings until a vehicle is loaded.
 			chkUseEnergyProfile.Enabled = false;
 			btnNewProfile.Enabled = false;
 			cbEnergyProfile.Enabled = false;
@@ -367,6 +367,7 @@ namespace LanleNo.User_Controls
 			// be cleared last, or later edits never redraw the graph.
 			LoadingData			= true;
 			vehicle				= Vehicle;
+			chkUseEnergyProfile.Enabled = true;
 
 			// Select the shift data, either custom or business plan.
 			if( vehicle.UseCustomShift )

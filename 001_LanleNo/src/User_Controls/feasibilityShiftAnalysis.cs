@@ -46,9 +46,9 @@ namespace LanleNo.User_Controls
 			// lblDowntime
 			// 
 			this.lblDowntime.ForeColor = System.Drawing.Color.White;
-			this.lblDowntime.Location = new System.Drawing.Point(8, 40);
+			this.lblDowntime.Location = new System.Drawing.Point(8, 32);
 			this.lblDowntime.Name = "lblDowntime";
-			this.lblDowntime.Size = new System.Drawing.Size(152, 16);
+			this.lblDowntime.Size = new System.Drawing.Size(152, 26);
 			this.lblDowntime.TabIndex = 1;
 			this.lblDowntime.Text = "Time Available for Charging:";
 			// 
