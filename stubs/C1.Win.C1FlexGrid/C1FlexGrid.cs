@@ -198,6 +198,14 @@ namespace C1.Win.C1FlexGrid
 			base.OnCellValidating(e);
 		}
 
+		protected override void OnCellValidated(DataGridViewCellEventArgs e)
+		{
+			// Mono drops the focused editor before CellEndEdit, which sends the focus out of the grid
+			// and raises Enter on its container; the grid takes the focus first, as on Windows.
+			if (EditingControl != null && EditingControl.ContainsFocus) Focus();
+			base.OnCellValidated(e);
+		}
+
 		protected override void OnCellEndEdit(DataGridViewCellEventArgs e)
 		{
 			base.OnCellEndEdit(e);

@@ -1,0 +1,165 @@
+using System;
+using System.Collections;
+using System.Reflection;
+using System.Windows.Forms;
+using LanleNo.User_Classes;
+using LanleNo.User_Controls;
+using LanleNo.XML;
+using XMLData;
+using Xunit;
+
+namespace LanleNo.Tests
+{
+	[Collection("MainForm")]
+	public class VehicleTests
+	{
+		static Control Find(Control parent, string name)
+		{
+			return parent.Controls.Find(name, true)[0];
+		}
+
+		static DateTime At(int hour, int minute)
+		{
+			return ScheduleDefaults.DefaultStart.Date.AddHours(hour).AddMinutes(minute);
+		}
+
+		static void Shift(ShiftScheduleData data, int index, DateTime start, DateTime end)
+		{
+			data.shiftData[index].InUse = true;
+			data.shiftData[index].Start = start;
+			data.shiftData[index].End = end;
+			data.NumberOfShifts++;
+		}
+
+		// 06:00-14:00 with a 10:00-10:30 break, and 14:30-22:30.
+		static void TwoShifts(ShiftScheduleData data)
+		{
+			Shift(data, 0, At(6, 0), At(14, 0));
+			data.shiftData[0].BreakData[0].InUse = true;
+			data.shiftData[0].BreakData[0].Start = At(10, 0);
+			data.shiftData[0].BreakData[0].End = At(10, 30);
+			Shift(data, 1, At(14, 30), At(22, 30));
+		}
+
+		[Fact]
+		public void VehicleScreenDrawsTheChargeCurvesOfFeasibilityModelAndEditsReachTheContact()
+		{
+			MainForm mf = new MainForm();
+			RentaLiaModelData feas = mf.contact.feasibility;
+			TwoShifts(feas.shiftData);
+			feas.NextVehicle();
+			VehicleData truck = feas.vehicleData[0];
+			truck.VehicleName = "Reach";
+			truck.Ahr = 750;
+			truck.AmpPower = 40;
+			truck.Chargers.Add("DR3-20-1Y");
+			Vehicle screen = new Vehicle();
+			screen.Dock = DockStyle.Fill;
+			mf.Controls.Add(screen);
+			mf.Show();
+			try
+			{
+				screen.VehicleIndex = 0;
+				Find(screen, "AmpPower").Text = "60";
+				screen.SaveToData();
+				Assert.Equal(60, truck.AmpPower);
+
+				GraphPanel graph = ((chargeGraph)Find(screen, "internalGraph")).PowerGraphPanel;
+				object render = typeof(GraphPanel).GetField("render", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(graph);
+				ArrayList curves = (ArrayList)typeof(GraphRenderPDF).GetField("GraphSet", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(render);
+				Assert.Single(curves);
+				FeasibilityModel.DataSetObject expected = FeasibilityModel.Calculate(truck, new grphShiftSchedule(feas.shiftData), MainForm.Chargers.Find("DR3-20-1Y"), feas.shiftData.finish, feas);
+				Assert.Equal(expected.DataSet, ((GraphRenderPDF.GraphData)curves[0]).DataSet.DataSet);
+			}
+			finally
+			{
+				mf.Dispose();
+			}
+		}
+
+		[Fact]
+		public void ShiftScheduleGivesTimeBetweenShiftsAndBreakTime()
+		{
+			MainForm mf = new MainForm();
+			ShiftScheduleData data = new ShiftScheduleData();
+			TwoShifts(data);
+			feasibilityShiftSchedule schedule = new feasibilityShiftSchedule();
+			schedule.LoadFromData(data);
+			Assert.Equal("8:00", schedule.TimeBetweenShifts);
+			Assert.Equal("0:30", schedule.TotalBreakTime);
+			Assert.Equal("8:30", schedule.TimeAvailableForCharging);
+
+			// A shift over midnight ends the next day; shifts are saved in use first, by start.
+			data.ClearData();
+			data.shiftData[2].InUse = true;
+			data.shiftData[2].Start = At(22, 0);
+			data.shiftData[2].End = At(6, 0);
+			schedule.LoadFromData(data);
+			schedule.SaveToData();
+			Assert.Equal("16:00", schedule.TimeBetweenShifts);
+			Assert.Equal(1, data.NumberOfShifts);
+			Assert.True(data.shiftData[0].InUse);
+			Assert.Equal(480, data.shiftData[0].Duration);
+			mf.Dispose();
+		}
+
+		// Types the text into the battery cell of the first vehicle and ends the edit; returns the
+		// message shown, closing its box, or null.
+		static string EnterBattery(C1.Win.C1FlexGrid.C1FlexGrid grid, string text)
+		{
+			string shown = null;
+			Timer timer = new Timer();
+			timer.Interval = 50;
+			timer.Tick += delegate
+			{
+				foreach (Form f in Application.OpenForms)
+				{
+					FieldInfo msg = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance);
+					if (msg == null)
+						continue;
+					shown = (string)msg.GetValue(f);
+					f.Close();
+					return;
+				}
+			};
+			timer.Start();
+			grid.CurrentCell = ((DataGridView)grid).Rows[0].Cells[3];
+			grid.BeginEdit(true);
+			grid.Editor.Text = text;
+			grid.EndEdit();
+			timer.Stop();
+			grid.CancelEdit();
+			return shown;
+		}
+
+		[Fact]
+		public void RecommendationGridRefusesABatteryNotInVoltsSlashAmpHours()
+		{
+			MainForm mf = new MainForm();
+			RentaLiaModelData feas = mf.contact.feasibility;
+			feas.NextVehicle();
+			feas.vehicleData[0].VehicleName = "Reach";
+			Proposal proposal = new Proposal();
+			proposal.Dock = DockStyle.Fill;
+			mf.Controls.Add(proposal);
+			mf.Show();
+			try
+			{
+				C1.Win.C1FlexGrid.C1FlexGrid grid = (C1.Win.C1FlexGrid.C1FlexGrid)Find(proposal, "PropGrid");
+				string message = "Invalid data entered. Data must be in form of vv/aaaa.";
+				Assert.Equal(message, EnterBattery(grid, "36"));
+				Assert.Equal(message, EnterBattery(grid, "x/100"));
+				Assert.Null(EnterBattery(grid, "36/750"));
+				VehicleData truck = feas.vehicleData[0];
+				truck.SetFirstActiveBattery();
+				Assert.Equal(750, truck.Ahr);
+				Assert.Equal(36, truck.Volts);
+				Assert.True(truck.UseBattery);
+			}
+			finally
+			{
+				mf.Dispose();
+			}
+		}
+	}
+}
