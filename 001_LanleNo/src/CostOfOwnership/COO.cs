@@ -753,8 +753,8 @@ namespace LanleNo.CostOfOwnership
 
         private void UpdateTotalSummary()
         {
-            // All five sections are added together whether they are shown or not. Both icTotal and
-            // fcTotal are set before Recalc runs.
+            // All five sections are added together; a hidden section's totals are 0. Both icTotal
+            // and fcTotal are set before Recalc runs.
             TotalSummary.icTotal = ProductivitySummary.icTotal + SafetySummary.icTotal + EnergySummary.icTotal + MaintenanceSummary.icTotal
                 + OwnershipSummary.icTotal;
             TotalSummary.fcTotal = ProductivitySummary.fcTotal + SafetySummary.fcTotal + EnergySummary.fcTotal + MaintenanceSummary.fcTotal

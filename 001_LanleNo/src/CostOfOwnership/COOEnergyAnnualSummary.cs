@@ -8,7 +8,7 @@ namespace LanleNo.CostOfOwnership
     /// <summary>
     /// Wrapper class to use energy consumption calculation from XML data class to include strings for display in UI
     /// </summary>
-    public class COOEnergyAnnualSummary
+    public class COOEnergyAnnualSummary : IEnergyCalcSummary
     { 
         private COOEnergyData cooData = null;
         private XML.RentaLiaData contact = null;

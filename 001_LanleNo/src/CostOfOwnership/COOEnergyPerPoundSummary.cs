@@ -8,7 +8,7 @@ namespace LanleNo.CostOfOwnership
     /// <summary>
     /// Wrapper class to use cost of energy consumption calculation from XML data class to include strings for display in UI
     /// </summary>
-    public class COOEnergyPerPoundSummary
+    public class COOEnergyPerPoundSummary : IEnergyCalcSummary
     {
         /// <summary>
         /// The contact field is never read in this class; it is set only so both summary classes
