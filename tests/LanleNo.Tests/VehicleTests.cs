@@ -56,6 +56,7 @@ namespace LanleNo.Tests
 			Vehicle screen = new Vehicle();
 			screen.Dock = DockStyle.Fill;
 			mf.Controls.Add(screen);
+			screen.BringToFront();
 			mf.Show();
 			try
 			{
@@ -142,6 +143,7 @@ namespace LanleNo.Tests
 			Proposal proposal = new Proposal();
 			proposal.Dock = DockStyle.Fill;
 			mf.Controls.Add(proposal);
+			proposal.BringToFront();
 			mf.Show();
 			try
 			{
