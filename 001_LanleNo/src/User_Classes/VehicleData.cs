@@ -161,6 +161,7 @@ namespace LanleNo.User_Classes
         {
             ChargerDefinition c = null;
             c = MainForm.Chargers.Find(cname);
+            _activecharger = c;
         }
         public string ChargerName
         {
