@@ -7,6 +7,7 @@ using Xunit;
 
 namespace LanleNo.Tests
 {
+	[Collection("MainForm")]
 	public class COOTests
 	{
 		static T Find<T>(Control parent) where T : Control

@@ -1,0 +1,104 @@
+using System;
+using System.Diagnostics;
+using System.IO;
+using System.Reflection;
+using System.Windows.Forms;
+using LanleNo.XML;
+using UglyToad.PdfPig;
+using XMLData.InitialValues;
+using Xunit;
+
+namespace LanleNo.Tests
+{
+	/// <summary>
+	/// The program as it starts: from its command line, and its main menu over a contact.
+	/// </summary>
+	[Collection("MainForm")]
+	public class MainFormTests : IDisposable
+	{
+		readonly string dir = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"));
+		readonly string contactFile;
+
+		public MainFormTests()
+		{
+			Directory.CreateDirectory(dir);
+			contactFile = Path.Combine(dir, "Acme.fxc");
+			var contact = new RentaLiaData();
+			contact.customer.Company.Name = "Acme Hoist";
+			contact.customer.Project.Name = "North Dock";
+			contact.customer.Project.Scenario = General.ScenarioType.CostOfOwnership;
+			contact.feasibility.NextVehicle();
+			contact.feasibility.vehicleData[0].VehicleName = "Reach";
+			Assert.True(contact.SaveData(contactFile));
+		}
+
+		public void Dispose()
+		{
+			Directory.Delete(dir, true);
+		}
+
+		/// <summary>
+		/// Started with a contact and PDF, the program asks where to save the proposal (the test
+		/// answers the save dialog with Enter, taking the suggested name) and writes it.
+		/// </summary>
+		[Fact]
+		public void ProgramStartedWithPdfOptionWritesTheContactsProposal()
+		{
+			string exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "LanleNo.exe");
+			string pdf = Path.Combine(dir, "Acme-Proposal.pdf");
+			var start = new ProcessStartInfo("mono", "\"" + exe + "\" \"" + contactFile + "\" PDF");
+			start.WorkingDirectory = dir;
+			start.UseShellExecute = false;
+			start.EnvironmentVariables["MONO_IOMAP"] = "all";
+			using (Process program = Process.Start(start))
+			{
+				try
+				{
+					DateTime end = DateTime.Now.AddSeconds(90);
+					while (!File.Exists(pdf) && DateTime.Now < end && !program.HasExited)
+					{
+						System.Threading.Thread.Sleep(2000);
+						Process.Start("xdotool", "key Return").WaitForExit();
+					}
+					System.Threading.Thread.Sleep(2000);
+				}
+				finally
+				{
+					if (!program.HasExited) program.Kill();
+				}
+			}
+			using (PdfDocument doc = PdfDocument.Open(pdf))
+			{
+				string first = string.Join(" ", doc.GetPage(1).GetWords());
+				Assert.Contains("Acme Hoist", first);
+				Assert.Contains("North Dock", first);
+			}
+		}
+
+		/// <summary>
+		/// Built with a contact named on its command line, the main window's menu shows the
+		/// contact's customer, project and scenario.
+		/// </summary>
+		[Fact]
+		public void MainMenuShowsTheContactsCustomerProjectAndScenario()
+		{
+			FieldInfo fileName = typeof(MainForm).GetField("fileName", BindingFlags.NonPublic | BindingFlags.Static);
+			fileName.SetValue(null, contactFile);
+			MainForm mf = new MainForm();
+			try
+			{
+				mf.Show();
+				MainMenuScreen menu = mf.getMainMenuScreen();
+				Assert.True(menu.Visible);
+				Assert.Equal("Acme Hoist", menu.CustomerName);
+				Assert.Equal("North Dock", menu.Controls["lblProject"].Text);
+				Assert.Equal(1, menu.cbScenario.SelectedIndex);
+			}
+			finally
+			{
+				fileName.SetValue(null, "");
+				mf.Dispose();
+			}
+		}
+	}
+}
