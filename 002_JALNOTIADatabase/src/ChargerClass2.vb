@@ -762,12 +762,12 @@ Partial Public Class ChargerLogRecord2
     ''' Only ANY, ANYTOUPPER, INT and BIN are checked, and every other format passes. An empty
     ''' field passes every check because the loops never run.
     ''' </summary>
-    Private Function CheckFieldFormat(ByVal field As String, ByVal fmt As LogFieldFormat.FieldFormat) As Boolean
-        If fmt = LogFieldFormat.FieldFormat.FORMATANY Or fmt = LogFieldFormat.FieldFormat.FORMATANYTOUPPER Then
+    Private Function CheckFieldFormat(ByVal field As String, ByVal fmt As LogFieldFormat2.FieldFormat) As Boolean
+        If fmt = LogFieldFormat2.FieldFormat.FORMATANY Or fmt = LogFieldFormat2.FieldFormat.FORMATANYTOUPPER Then
             Return CheckFieldFormatAny(field)
-        ElseIf fmt = LogFieldFormat.FieldFormat.FORMATINT Then
+        ElseIf fmt = LogFieldFormat2.FieldFormat.FORMATINT Then
             Return CheckFieldFormatInt(field)
-        ElseIf fmt = LogFieldFormat.FieldFormat.FORMATBIN Then
+        ElseIf fmt = LogFieldFormat2.FieldFormat.FORMATBIN Then
             Return CheckFieldFormatBin(field)
         Else
             Return True
@@ -823,6 +823,44 @@ Partial Public Class ChargerLogRecord2
         Next
         Return True
     End Function
+
+    ''' <summary>
+    ''' Reads one record by the field positions of fmt. A field that fails its format check leaves
+    ''' the record invalid. The termination code is not held to its format, as codes run 0-9 and
+    ''' A-P (idxReasonForTermination). The key is the battery ID and the charge start, 22 characters.
+    ''' </summary>
+    Private Sub MakeRecord(ByVal rec As String, ByVal fmt As ChargerLogFormat2)
+        For Each f As ChargerLogFormat2.Fields In [Enum].GetValues(GetType(ChargerLogFormat2.Fields))
+            If f <> ChargerLogFormat2.Fields.TermCode AndAlso _
+               Not CheckFieldFormat(rec.Substring(fmt(f).start, fmt(f).len), fmt(f).fmt) Then Return
+        Next
+        BattID = LogFunctions.GetStrField(rec, fmt(ChargerLogFormat2.Fields.BattID))
+        BattSN = LogFunctions.GetStrField(rec, fmt(ChargerLogFormat2.Fields.BattSN))
+        BattMN = LogFunctions.GetStrField(rec, fmt(ChargerLogFormat2.Fields.BattMN))
+        BattVolt = LogFunctions.GetIntField(rec, fmt(ChargerLogFormat2.Fields.BattVoltage))
+        BattAmp = LogFunctions.GetIntField(rec, fmt(ChargerLogFormat2.Fields.BattCapacity))
+        BattMfg = LogFunctions.GetIntField(rec, fmt(ChargerLogFormat2.Fields.BattMfg))
+        BattSvcEntry = LogFunctions.GetStrField(rec, fmt(ChargerLogFormat2.Fields.BattSvcEntryDate))
+        BattCCN = LogFunctions.GetStrField(rec, fmt(ChargerLogFormat2.Fields.BattCCN))
+        ChargeStart = GetChargeStartTime(rec, fmt(ChargerLogFormat2.Fields.ChargeDate), fmt(ChargerLogFormat2.Fields.ChargeStartTime))
+        ChargeStartDateOnly = ChargeStart.Date
+        ChargeStartTimeAfterMidnight = ConvertHHMMSSToMinutes(ChargeStart.ToString("HHmmss"))
+        TotalChargeTime = ConvertHHMMSSToMinutes(LogFunctions.GetStrField(rec, fmt(ChargerLogFormat2.Fields.TotalChargeTime)))
+        PreChargeVoltage = ConvertVoltage(LogFunctions.GetStrField(rec, fmt(ChargerLogFormat2.Fields.PCV)), BattVolt)
+        MaxChargeVoltage = ConvertVoltage(LogFunctions.GetStrField(rec, fmt(ChargerLogFormat2.Fields.MCV)), BattVolt)
+        BattELevelStart = LogFunctions.GetBoolean(rec, fmt(ChargerLogFormat2.Fields.BattELBegin))
+        BattELevelFinish = LogFunctions.GetBoolean(rec, fmt(ChargerLogFormat2.Fields.BattELEnd))
+        BattTempStart = LogFunctions.GetIntField(rec, fmt(ChargerLogFormat2.Fields.BattTempBegin))
+        BattTempFinish = LogFunctions.GetIntField(rec, fmt(ChargerLogFormat2.Fields.BattTempEnd))
+        BeginState = LogFunctions.GetIntField(rec, fmt(ChargerLogFormat2.Fields.SOCBegin))
+        EndState = LogFunctions.GetIntField(rec, fmt(ChargerLogFormat2.Fields.SOCEnd))
+        MaxAmps = LogFunctions.GetStrField(rec, fmt(ChargerLogFormat2.Fields.MaxChargeAmps))
+        AmpHoursReturned = LogFunctions.GetIntField(rec, fmt(ChargerLogFormat2.Fields.AHR))
+        TimeSpentInStage = RemoveNonNumeric(LogFunctions.GetStrField(rec, fmt(ChargerLogFormat2.Fields.TimeStage)))
+        ReasonForTermination = LogFunctions.GetStrField(rec, fmt(ChargerLogFormat2.Fields.TermCode))
+        strKey = BattID & ChargeStart.ToString("yyMMddHHmmss")
+        valid = True
+    End Sub
 
     Private Function GetChargeStartTime(ByVal rec As String, ByVal fmtDate As LogFieldFormat2, ByVal fmtTime As LogFieldFormat2) As DateTime
         Dim dt As DateTime

@@ -4,7 +4,7 @@ Imports JALNOTIA.Communications
 Imports JALNOTIA.Settings
 
 Public Class ChargerLog
-    Inherits LogBase
+    Inherits DeviceLogBase
     Public ChargerID As String
     Private FirmwareVers As String
     Private ProtocolVers As String
@@ -52,7 +52,7 @@ Public Class ChargerLog
 End Class
 
 Public Class ChargerBatteryLog
-    Inherits LogBase
+    Inherits DeviceLogBase
 
     Public ID As String
     Public SN As String
@@ -125,7 +125,7 @@ End Class
 ''' upload date at 14 (6) and upload time at 20 (6). The count fields depend on the version.
 ''' </summary>
 Public Class ChargerHeader
-    Inherits LogBase
+    Inherits DeviceLogBase
     Private Const MAXHEADERLENGTH As Integer = 76
     Private chargerdesc As String = ""
     Public FirmwareVersion As String = "0000"
@@ -360,75 +360,75 @@ Public Class ChargerLogFormat
 
     Private fmt As Collection
 
-    Public ReadOnly Property FieldDef(ByVal idx As Fields) As LogFieldFormat
+    Public ReadOnly Property FieldDef(ByVal idx As Fields) As LogFieldFormat2
         Get
             ' An index outside the defined fields throws from Collection.Item.
-            Return CType(fmt.Item(idx), LogFieldFormat)
+            Return CType(fmt.Item(idx), LogFieldFormat2)
         End Get
     End Property
 
     '6/24/2009 Added mappings 
     Public Sub New()
         fmt = New Collection
-        Dim fmtDef As New LogFieldFormat(10, LogFieldFormat.FieldFormat.Numeric_ASCII, 0)
+        Dim fmtDef As New LogFieldFormat2(10, LogFieldFormat2.FieldFormat.FORMATINT, 0)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(10, LogFieldFormat.FieldFormat.Numeric_ASCII, 10)
+        fmtDef = New LogFieldFormat2(10, LogFieldFormat2.FieldFormat.FORMATINT, 10)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(8, LogFieldFormat.FieldFormat.Text_ASCII, 20)
+        fmtDef = New LogFieldFormat2(8, LogFieldFormat2.FieldFormat.FORMATANY, 20)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(2, LogFieldFormat.FieldFormat.Numeric_BCD, 28)
+        fmtDef = New LogFieldFormat2(2, LogFieldFormat2.FieldFormat.FORMATINT, 28)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(4, LogFieldFormat.FieldFormat.Numeric_BCD, 30)
+        fmtDef = New LogFieldFormat2(4, LogFieldFormat2.FieldFormat.FORMATINT, 30)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(2, LogFieldFormat.FieldFormat.Numeric_BCD, 34)
+        fmtDef = New LogFieldFormat2(2, LogFieldFormat2.FieldFormat.FORMATINT, 34)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(6, LogFieldFormat.FieldFormat.Numeric_BCD, 36)
+        fmtDef = New LogFieldFormat2(6, LogFieldFormat2.FieldFormat.FORMATINT, 36)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(5, LogFieldFormat.FieldFormat.Numeric_BCD, 42)
+        fmtDef = New LogFieldFormat2(5, LogFieldFormat2.FieldFormat.FORMATINT, 42)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(6, LogFieldFormat.FieldFormat.Numeric_BCD, 47)
+        fmtDef = New LogFieldFormat2(6, LogFieldFormat2.FieldFormat.FORMATINT, 47)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(6, LogFieldFormat.FieldFormat.Numeric_BCD, 53)
+        fmtDef = New LogFieldFormat2(6, LogFieldFormat2.FieldFormat.FORMATINT, 53)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(6, LogFieldFormat.FieldFormat.Numeric_BCD, 59)
+        fmtDef = New LogFieldFormat2(6, LogFieldFormat2.FieldFormat.FORMATINT, 59)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(3, LogFieldFormat.FieldFormat.Numeric_BCD, 71)
+        fmtDef = New LogFieldFormat2(3, LogFieldFormat2.FieldFormat.FORMATINT, 71)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(3, LogFieldFormat.FieldFormat.Numeric_BCD, 74)
+        fmtDef = New LogFieldFormat2(3, LogFieldFormat2.FieldFormat.FORMATINT, 74)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(1, LogFieldFormat.FieldFormat.Numeric_Hex, 77)
+        fmtDef = New LogFieldFormat2(1, LogFieldFormat2.FieldFormat.FORMATHEXNUM, 77)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(1, LogFieldFormat.FieldFormat.Numeric_Hex, 78)
+        fmtDef = New LogFieldFormat2(1, LogFieldFormat2.FieldFormat.FORMATHEXNUM, 78)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(3, LogFieldFormat.FieldFormat.Numeric_BCD, 79)
+        fmtDef = New LogFieldFormat2(3, LogFieldFormat2.FieldFormat.FORMATINT, 79)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(3, LogFieldFormat.FieldFormat.Numeric_BCD, 82)
+        fmtDef = New LogFieldFormat2(3, LogFieldFormat2.FieldFormat.FORMATINT, 82)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(3, LogFieldFormat.FieldFormat.Numeric_BCD, 85)
+        fmtDef = New LogFieldFormat2(3, LogFieldFormat2.FieldFormat.FORMATINT, 85)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(3, LogFieldFormat.FieldFormat.Numeric_BCD, 88)
+        fmtDef = New LogFieldFormat2(3, LogFieldFormat2.FieldFormat.FORMATINT, 88)
         fmt.Add(fmtDef)
-        fmtDef = New LogFieldFormat(3, LogFieldFormat.FieldFormat.Numeric_BCD, 91)
+        fmtDef = New LogFieldFormat2(3, LogFieldFormat2.FieldFormat.FORMATINT, 91)
         fmt.Add(fmtDef)
 
-        fmtDef = New LogFieldFormat(4, LogFieldFormat.FieldFormat.Numeric_BCD, 94)
+        fmtDef = New LogFieldFormat2(4, LogFieldFormat2.FieldFormat.FORMATINT, 94)
         fmt.Add(fmtDef)
 
         '6/24/2009 Grid Data Recording
-        fmtDef = New LogFieldFormat(20, LogFieldFormat.FieldFormat.Text_ASCII, 98)
+        fmtDef = New LogFieldFormat2(20, LogFieldFormat2.FieldFormat.FORMATANY, 98)
         ' TermCode is the last byte of the record. Offset 118 plus length 1 gives the RecordLength
         ' of 119.
         fmt.Add(fmtDef)
 
 
         'Default Termination code is 0
-        fmtDef = New LogFieldFormat(1, LogFieldFormat.FieldFormat.Numeric_BCD, 118)
+        fmtDef = New LogFieldFormat2(1, LogFieldFormat2.FieldFormat.FORMATINT, 118)
         fmt.Add(fmtDef)
 
         ' This entry is MixingTime. It is added last so that its position matches the last enum
         ' member, even though offset 65 lies between TotalChargeTime and PCV. Offsets 65 to 68
         ' fill part of that gap.
-        fmtDef = New LogFieldFormat(4, LogFieldFormat.FieldFormat.Numeric_BCD, 65)
+        fmtDef = New LogFieldFormat2(4, LogFieldFormat2.FieldFormat.FORMATINT, 65)
         fmt.Add(fmtDef)
     End Sub
 

@@ -14,7 +14,7 @@ Imports System.Array
 ''' is the highest volume record in the database.
 ''' </remarks>
 Partial Public Class ChargerLogRecord
-    Inherits LogBase
+    Inherits DeviceLogBase
     Implements IComparable
     ' Charger Log record fields
     Public BattID As String                      ' Battery ID Code
@@ -314,14 +314,14 @@ Partial Public Class ChargerLogRecord
     End Function
     ' Routine to check the string manually.  This is a copy of the same length
     ' as "checkfieldformat" in the Formats object.
-    Private Function CheckFieldFormat(ByVal field As String, ByVal fmt As LogFieldFormat.FieldFormat) As Boolean
+    Private Function CheckFieldFormat(ByVal field As String, ByVal fmt As LogFieldFormat2.FieldFormat) As Boolean
         ' Any and Options both require letters and digits only. Formats not listed here always
         ' pass, and an empty field passes every check.
-        If (fmt = LogFieldFormat.FieldFormat.Any) Or (fmt = LogFieldFormat.FieldFormat.Options) Then
+        If (fmt = LogFieldFormat2.FieldFormat.FORMATANY) Or (fmt = LogFieldFormat2.FieldFormat.FORMATANYTOUPPER) Then
             Return Me.CheckFieldFormatAny(field)
-        ElseIf (fmt = LogFieldFormat.FieldFormat.Int) Then
+        ElseIf (fmt = LogFieldFormat2.FieldFormat.FORMATINT) Then
             Return Me.CheckFieldFormatInt(field)
-        ElseIf (fmt = LogFieldFormat.FieldFormat.Bin) Then
+        ElseIf (fmt = LogFieldFormat2.FieldFormat.FORMATBIN) Then
             Return Me.CheckFieldFormatBin(field)
         End If
         Return True
@@ -363,9 +363,48 @@ Partial Public Class ChargerLogRecord
         Return True
     End Function
 
+    ''' <summary>
+    ''' Reads one record by the field positions of fmt. A field that fails its format check leaves
+    ''' the record invalid. The termination code is not held to its format, as codes run 0-9 and
+    ''' A-P. The key is the battery ID and the charge start, 22 characters.
+    ''' </summary>
+    Private Sub MakeRecord(ByVal rec As String, ByVal fmt As ChargerLogFormat)
+        For Each f As ChargerLogFormat.Fields In [Enum].GetValues(GetType(ChargerLogFormat.Fields))
+            If f <> ChargerLogFormat.Fields.TermCode AndAlso _
+               Not CheckFieldFormat(rec.Substring(fmt.FieldDef(f).start, fmt.FieldDef(f).len), fmt.FieldDef(f).fmt) Then Return
+        Next
+        BattID = LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattID))
+        BattSN = LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattSN))
+        BattMN = LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattMN))
+        BattVolt = LogFunctions.GetIntField(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattVoltage))
+        BattAmp = CInt(LogFunctions.GetIntField(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattCapacity)))
+        BattMfg = CInt(LogFunctions.GetIntField(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattMfg)))
+        BattSvcEntry = LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattSvcEntryDate))
+        BattCCN = LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattCCN))
+        ChargeStart = GetChargeStartTime(rec, fmt.FieldDef(ChargerLogFormat.Fields.ChargeDate), fmt.FieldDef(ChargerLogFormat.Fields.ChargeStartTime))
+        ChargeStartDateOnly = ChargeStart.Date
+        ChargeStartTimeAfterMidnight = ConvertHHMMSSToMinutes(ChargeStart.ToString("HHmmss"))
+        TotalChargeTime = ConvertHHMMSSToMinutes(LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.TotalChargeTime)))
+        MixingTime = ConvertHHMMToMinutes(LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.MixingTime)))
+        PreChargeVoltage = ConvertVoltage(LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.PCV)), CInt(BattVolt))
+        MaxChargeVoltage = ConvertVoltage(LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.MCV)), CInt(BattVolt))
+        BattELevelStart = LogFunctions.GetBoolean(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattELBegin))
+        BattELevelFinish = LogFunctions.GetBoolean(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattELEnd))
+        BattTempStart = CInt(LogFunctions.GetIntField(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattTempBegin)))
+        BattTempFinish = CInt(LogFunctions.GetIntField(rec, fmt.FieldDef(ChargerLogFormat.Fields.BattTempEnd)))
+        BeginState = CInt(LogFunctions.GetIntField(rec, fmt.FieldDef(ChargerLogFormat.Fields.SOCBegin)))
+        EndState = CInt(LogFunctions.GetIntField(rec, fmt.FieldDef(ChargerLogFormat.Fields.SOCEnd)))
+        MaxAmps = LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.MaxChargeAmps))
+        AmpHoursReturned = CInt(LogFunctions.GetIntField(rec, fmt.FieldDef(ChargerLogFormat.Fields.AHR)))
+        TimeSpentInStage = RemoveNonNumeric(LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.TimeStage)))
+        ReasonForTermination = LogFunctions.GetStrField(rec, fmt.FieldDef(ChargerLogFormat.Fields.TermCode))
+        strKey = BattID & ChargeStart.ToString("yyMMddHHmmss")
+        valid = True
+    End Sub
+
     Private Function GetChargeStartTime(ByVal rec As String, _
-                                        ByVal fmtDate As LogFieldFormat, _
-                                        ByVal fmtTime As LogFieldFormat) As Date
+                                        ByVal fmtDate As LogFieldFormat2, _
+                                        ByVal fmtTime As LogFieldFormat2) As Date
         ' Substring throws if the record is shorter than the field position given by the
         ' format.
         Dim sdate As String = rec.Substring(fmtDate.start, fmtDate.len)

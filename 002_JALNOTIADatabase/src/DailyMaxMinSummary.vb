@@ -15,10 +15,11 @@ Public Class DailyMaxMinSummary
     Public LimVal As Integer
     Public LimDate As Date
     Public LimCount As Integer
-    ''' <summary>
-    ''' Not set in this class, so it stays at its default of 0, which is Maximum.
-    ''' </summary>
     Private Direction As CompareDirection
+
+    Public Sub New(ByVal dir As CompareDirection)
+        Direction = dir
+    End Sub
     ''' <summary>
     ''' Must be called before CheckRecord to seed the value; the seed counts as the first
     ''' occurrence.

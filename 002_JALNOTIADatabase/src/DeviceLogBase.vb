@@ -13,6 +13,9 @@ Public Class DeviceLogBase
     Protected skipped As Integer = 0
     Public results As New List(Of String)
 
+    Protected Sub New()
+    End Sub
+
     Public Sub New(ByVal fn As String)
         If Not (DataManagerSettings.IsChargerFile(fn)) Then Return
         Dim n As Integer = fn.LastIndexOf("\")

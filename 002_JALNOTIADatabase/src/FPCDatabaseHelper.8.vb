@@ -115,13 +115,12 @@ Partial Public Class FPCDatabaseHelper
         Dim nweTime As Date = New Date(1958, 1, 17)
         Dim ts As TimeSpan
 
-        ' TimeSpan.Minutes is only the minute component of the span, from -59 to 59. So the
-        ' result is either 0 to 59 or -1.
+        ' Shift times are kept on 17 Jan 1958; a time on the next day gives 1440 or more.
         ts = shiftTime.Subtract(nweTime)
-        If ts.Minutes < 0 Then
+        If ts.TotalMinutes < 0 Then
             Return -1
         Else
-            Return ts.Minutes
+            Return CInt(ts.TotalMinutes)
         End If
     End Function
 
@@ -131,7 +130,7 @@ Partial Public Class FPCDatabaseHelper
             ' than the start is then moved one day forward. For example, start 1320 (22:00),
             ' end 1800 (06:00 next day), test 300 (05:00): 300 + 1440 = 1740, which is within
             ' 1800.
-            If (endTime > 1440) AndAlso (testTime + 1440 <= endTime) Then
+            If (endTime > 1440) AndAlso (testTime + 1440 >= startTime) AndAlso (testTime + 1440 <= endTime) Then
                 Return True
             Else
                 Return False

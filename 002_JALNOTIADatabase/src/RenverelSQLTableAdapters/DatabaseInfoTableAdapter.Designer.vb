@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-Namespace RenverelSQLTableAdapters
+Namespace FastwareSQLTableAdapters
     
     '''<summary>
     '''Represents the connection and commands used to retrieve and save data.
@@ -203,7 +203,7 @@ Namespace RenverelSQLTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection
-            Me._connection.ConnectionString = Global.JALNOTIA.Database.My.MySettings.Default.RenverelPCConnectionString
+            Me._connection.ConnectionString = Global.JALNOTIA.Database.My.MySettings.Default.FastwarePCConnectionString
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -226,7 +226,7 @@ Namespace RenverelSQLTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-        Public Overloads Overridable Function Fill(ByVal dataTable As RenverelSQL.DatabaseInfoDataTable) As Integer
+        Public Overloads Overridable Function Fill(ByVal dataTable As FastwareSQL.DatabaseInfoDataTable) As Integer
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
@@ -238,9 +238,9 @@ Namespace RenverelSQLTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-        Public Overloads Overridable Function GetData() As RenverelSQL.DatabaseInfoDataTable
+        Public Overloads Overridable Function GetData() As FastwareSQL.DatabaseInfoDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            Dim dataTable As RenverelSQL.DatabaseInfoDataTable = New RenverelSQL.DatabaseInfoDataTable
+            Dim dataTable As FastwareSQL.DatabaseInfoDataTable = New FastwareSQL.DatabaseInfoDataTable
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
@@ -248,22 +248,22 @@ Namespace RenverelSQLTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
-        Public Overloads Overridable Function GetInfo() As RenverelSQL.DatabaseInfoDataTable
+        Public Overloads Overridable Function GetInfo() As FastwareSQL.DatabaseInfoDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(2)
-            Dim dataTable As RenverelSQL.DatabaseInfoDataTable = New RenverelSQL.DatabaseInfoDataTable
+            Dim dataTable As FastwareSQL.DatabaseInfoDataTable = New FastwareSQL.DatabaseInfoDataTable
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function Update(ByVal dataTable As RenverelSQL.DatabaseInfoDataTable) As Integer
+        Public Overloads Overridable Function Update(ByVal dataTable As FastwareSQL.DatabaseInfoDataTable) As Integer
             Return Me.Adapter.Update(dataTable)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function Update(ByVal dataSet As RenverelSQL) As Integer
+        Public Overloads Overridable Function Update(ByVal dataSet As FastwareSQL) As Integer
             Return Me.Adapter.Update(dataSet, "DatabaseInfo")
         End Function
         

@@ -1,4 +1,4 @@
-Namespace RenverelSQLTableAdapters
+Namespace FastwareSQLTableAdapters
 
     '''<summary>
     '''Represents the connection and commands used to retrieve and save data.
@@ -139,7 +139,7 @@ Namespace RenverelSQLTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = My.MySettings.Default.RenverelPCConnectionString
+            Me._connection.ConnectionString = My.MySettings.Default.FastwarePCConnectionString
         End Sub
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
@@ -154,7 +154,7 @@ Namespace RenverelSQLTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, True)> _
-        Public Overloads Overridable Function Fill(ByVal dataTable As RenverelSQL.DischargeProfileDatesDataTable) As Integer
+        Public Overloads Overridable Function Fill(ByVal dataTable As FastwareSQL.DischargeProfileDatesDataTable) As Integer
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
             If (Me.ClearBeforeFill = True) Then
                 dataTable.Clear()
@@ -166,22 +166,22 @@ Namespace RenverelSQLTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"), _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], True)> _
-        Public Overloads Overridable Function GetData() As RenverelSQL.DischargeProfileDatesDataTable
+        Public Overloads Overridable Function GetData() As FastwareSQL.DischargeProfileDatesDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            Dim dataTable As RenverelSQL.DischargeProfileDatesDataTable = New RenverelSQL.DischargeProfileDatesDataTable()
+            Dim dataTable As FastwareSQL.DischargeProfileDatesDataTable = New FastwareSQL.DischargeProfileDatesDataTable()
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")> _
-        Public Overloads Overridable Function Update(ByVal dataTable As RenverelSQL.DischargeProfileDatesDataTable) As Integer
+        Public Overloads Overridable Function Update(ByVal dataTable As FastwareSQL.DischargeProfileDatesDataTable) As Integer
             Return Me.Adapter.Update(dataTable)
         End Function
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")> _
-        Public Overloads Overridable Function Update(ByVal dataSet As RenverelSQL) As Integer
+        Public Overloads Overridable Function Update(ByVal dataSet As FastwareSQL) As Integer
             Return Me.Adapter.Update(dataSet, "DischargeProfileDates")
         End Function
 

@@ -1,4 +1,4 @@
-Namespace RenverelSQLTableAdapters
+Namespace FastwareSQLTableAdapters
     
     '''<summary>
     '''Represents the connection and commands used to retrieve and save data.
@@ -166,7 +166,7 @@ Namespace RenverelSQLTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection
-            Me._connection.ConnectionString = My.MySettings.Default.RenverelPCConnectionString
+            Me._connection.ConnectionString = My.MySettings.Default.FastwarePCConnectionString
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -181,7 +181,7 @@ Namespace RenverelSQLTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-        Public Overloads Overridable Function Fill(ByVal dataTable As RenverelSQL.ExceptionTypeDataTable) As Integer
+        Public Overloads Overridable Function Fill(ByVal dataTable As FastwareSQL.ExceptionTypeDataTable) As Integer
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
@@ -193,22 +193,22 @@ Namespace RenverelSQLTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-        Public Overloads Overridable Function GetData() As RenverelSQL.ExceptionTypeDataTable
+        Public Overloads Overridable Function GetData() As FastwareSQL.ExceptionTypeDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            Dim dataTable As RenverelSQL.ExceptionTypeDataTable = New RenverelSQL.ExceptionTypeDataTable
+            Dim dataTable As FastwareSQL.ExceptionTypeDataTable = New FastwareSQL.ExceptionTypeDataTable
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function Update(ByVal dataTable As RenverelSQL.ExceptionTypeDataTable) As Integer
+        Public Overloads Overridable Function Update(ByVal dataTable As FastwareSQL.ExceptionTypeDataTable) As Integer
             Return Me.Adapter.Update(dataTable)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function Update(ByVal dataSet As RenverelSQL) As Integer
+        Public Overloads Overridable Function Update(ByVal dataSet As FastwareSQL) As Integer
             Return Me.Adapter.Update(dataSet, "ExceptionType")
         End Function
         
