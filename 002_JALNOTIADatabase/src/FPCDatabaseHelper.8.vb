@@ -99,14 +99,32 @@ Partial Public Class FPCDatabaseHelper
     ''' </remarks>
     Public Shared Function CheckSpecificDBandTable(tableName As String, dbName As String) As Boolean
         Dim sqlQuery As String
+        Dim stgs As DataManagerSettings = DataManagerSettings.LoadSettings()
         ' Single quotes are doubled so the name stays inside the SQL string literal.
         sqlQuery = "SELECT TOP 1 1 FROM sys.databases WHERE UPPER(name) = '" & Replace(dbName, "'", "''") & "';"
         ' When the database is not found, the function ends without a Return and so yields
         ' False.
-        If SqlCmdScalarExecute(sqlQuery, DataManagerSettings.SQLDBServer, DataManagerSettings.SQLUserName, DataManagerSettings.SQLUserPassword) Then
+        If SqlCmdScalarExecute(sqlQuery, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword) Then
             sqlQuery = "SELECT TOP 1 1 FROM sys.tables WHERE UPPER(name) = '" & Replace(tableName, "'", "''") & "';"
-            Return SqlCmdScalarExecute(sqlQuery, DataManagerSettings.SQLDBServer, DataManagerSettings.SQLUserName, DataManagerSettings.SQLUserPassword)
+            Return SqlCmdScalarExecute(sqlQuery, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
         End If
+    End Function
+
+    ''' <summary>
+    ''' Runs a one-value query on the master database of the server and tells whether it returned
+    ''' a value. A failed connection or query counts as no value.
+    ''' </summary>
+    Private Shared Function SqlCmdScalarExecute(ByVal sqlQuery As String, ByVal dbs As String, ByVal dbu As String, ByVal dbp As String) As Boolean
+        Dim sqlCnn As SqlConnection = GetMasterConnection(dbs, dbu, dbp)
+        Try
+            sqlCnn.Open()
+            Dim sqlCmd As New SqlCommand(sqlQuery, sqlCnn)
+            Return sqlCmd.ExecuteScalar() IsNot Nothing
+        Catch ex As Exception
+            Return False
+        Finally
+            sqlCnn.Close()
+        End Try
     End Function
 
 #End Region
