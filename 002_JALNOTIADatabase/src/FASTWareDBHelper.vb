@@ -88,6 +88,7 @@ Public Class FASTWareDBHelper
             LoadShiftBreak()
             ' The summary reads MaxData, so it must stay after LoadMaxData.
             If createSummary Then CreateDailySummary()
+            If createSummary Then SaveSummaryToDatabase(DBConn(), ds.DailyMaxMin, ds.DailySummary)
             LoadTermination()
         Catch ex As Exception
             ' Only the inner message is kept; the original exception is not attached.
@@ -574,7 +575,7 @@ Public Class FASTWareDBHelper
                 With dr
                     ' Arguments are positional and must follow the adapter's Insert parameter
                     ' order.
-                    ta.Insert(.bin, .MaxPlugInDate, .MinAHRDate, .MaxDischargeAHRDate, .MaxPlugIns, .MinAHR, .MaxDischargeAHR, .TotalChargeDays, .TotalDischargeDays, .TotalIdleDays, .TotalDays, .AverageAHR, .AverageDischargeAHR, .AveragePlugIns, .MinAHR, .MinDischargeAHR, .MinPlugIns, .MinAHRDate, .MinDischargeAHRDate, .MinPlugInDate, .MinAHRDayCount, .MinAHRDayCount, .MinDischargeAHRDayCount, .MinDischargeAHRDayCount, .MaxPlugInDayCount, .MinPlugInDayCount, .MinIdleTime, .MaxIdleTime, .MaxVoltage, .MaxVoltageDate, .MaxVoltageDayCount, .MinVoltage, .MinVoltageDate, .MinVoltageDayCount, .MaxTemperature, .MaxTemperatureDate, .MaxTemperatureDayCount, .MinTemperature, .MinTemperatureDate, .MinTemperatureDayCount)
+                    ta.Insert(.bin, .MaxPlugInDate, .MaxAHRDate, .MaxDischargeAHRDate, .MaxPlugIns, .MaxAHR, .MaxDischargeAHR, .TotalChargeDays, .TotalDischargeDays, .TotalIdleDays, .TotalDays, .AverageAHR, .AverageDischargeAHR, .AveragePlugIns, .MinAHR, .MinDischargeAHR, .MinPlugIns, .MinAHRDate, .MinDischargeAHRDate, .MinPlugInDate, .MaxAHRDayCount, .MinAHRDayCount, .MaxDischargeAHRDayCount, .MinDischargeAHRDayCount, .MaxPlugInDayCount, .MinPlugInDayCount, .MinIdleTime, .MaxIdleTime, .MaxVoltage, .MaxVoltageDate, .MaxVoltageDayCount, .MinVoltage, .MinVoltageDate, .MinVoltageDayCount, .MaxTemperature, .MaxTemperatureDate, .MaxTemperatureDayCount, .MinTemperature, .MinTemperatureDate, .MinTemperatureDayCount)
                 End With
             Next
 

@@ -367,6 +367,8 @@ Partial Public Class FPCDatabaseHelper
 
             Dim groups_adapter As New FastwareSQLTableAdapters.AutoLogGroupTableAdapter
             Dim grpDev_adapter As New FastwareSQLTableAdapters.AutoLogGroupDevicesTableAdapter
+            groups_adapter.Connection = cn
+            grpDev_adapter.Connection = cn
             ' delete all
             groups_adapter.DeleteAll()
             grpDev_adapter.DeleteAll()
@@ -385,7 +387,9 @@ Partial Public Class FPCDatabaseHelper
 
             groups_adapter.Update(GroupsTable)
             grpDev_adapter.Update(GrpDevTable)
+            Return True
         Catch ex As Exception
+            Return False
         Finally
 
         End Try

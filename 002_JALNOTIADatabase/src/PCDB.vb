@@ -71,6 +71,8 @@ Public Module PCDB
         Dim dblMinimumDatabaseVersion As Double
 
         ptDatabaseInfo = New DataTable
+        ' A file that is not there yet is made new, at the current structure.
+        If Not Exists(dbname) Then Return CreateDatabase(dbname)
         Try
             dbcon = New OleDbConnection(ConnectionString(dbname))
             Try
@@ -129,6 +131,28 @@ DoneV2:
         End Try
 DoneV3:
         Return True
+    End Function
+
+    '================================================================================
+    'creates a new database file through ADOX, then all of the tables and the
+    'default data on the module connection. returns false if it cannot do it
+    Public Function CreateDatabase(ByVal dbname As String) As Boolean
+        Try
+            Dim cat As Object = CreateObject("ADOX.Catalog")
+            cat.Create(ConnectionString(dbname))
+            cat.ActiveConnection.Close()
+            db = New OleDbConnection(ConnectionString(dbname))
+            db.Open()
+        Catch e As Exception
+            LastError = "CreateDatabase : " & e.Message
+            Return False
+        End Try
+        Try
+            If Not CreateTables() Then Return False
+            Return CreateData()
+        Finally
+            db.Close()
+        End Try
     End Function
 
     '=======================================================================
