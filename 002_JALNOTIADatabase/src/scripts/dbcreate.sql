@@ -1,0 +1,2 @@
+CREATE DATABASE [--DBNAME--] ON (NAME = N'--DBNAME--', FILENAME = N'--DBPATH----DBNAME--.mdf') LOG ON (NAME = N'--DBNAME--_log', FILENAME = N'--DBPATH----DBNAME--_log.ldf')
+GO

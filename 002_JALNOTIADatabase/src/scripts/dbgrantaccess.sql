@@ -1,0 +1,2 @@
+EXEC master.dbo.xp_cmdshell 'icacls "--FILENAME--" /grant "--USERNAME--":F'
+GO

@@ -1,0 +1,4 @@
+ALTER TABLE [Battery] ADD [ScheduleID] int NULL
+GO
+CREATE TABLE [tmpReportData] ([bin] nvarchar(10) NOT NULL, [appDay] datetime NOT NULL, [chargeAHR] int NOT NULL, [dischargeAHR] int NOT NULL, [plugins] int NOT NULL, [chargeMins] int NOT NULL, [dischargeMins] int NOT NULL, [idleMins] int NOT NULL, [chargeMinsFormatted] nvarchar(10) NOT NULL, [dischargeMinsFormatted] nvarchar(10) NOT NULL, [idleMinsFormatted] nvarchar(10) NOT NULL, [startChargeTemp] int NOT NULL, [startDischargeTemp] int NOT NULL, [endChargeTemp] int NOT NULL, [endDischargeTemp] int NOT NULL, [startChargeSOC] int NOT NULL, [startDischargeSOC] int NOT NULL, [endChargeSOC] int NOT NULL, [endDischargeSOC] int NOT NULL, [fineqCount] int NOT NULL, [dayCount] int NOT NULL, [MaxSOC] int NOT NULL, [MinSOC] int NOT NULL, [MaxTemp] int NOT NULL, [MinTemp] int NOT NULL, [MaxVoltage] float NOT NULL, [MinVoltage] float NOT NULL)
+GO

@@ -1,0 +1,4 @@
+ALTER TABLE [Battery] ADD [PL_StartingCycles] int NOT NULL DEFAULT 0
+GO
+ALTER TABLE [Battery] ADD [PL_StartingAHRs] int NOT NULL DEFAULT 0
+GO

@@ -1,0 +1,4 @@
+CREATE LOGIN [--USERNAME--] WITH PASSWORD = N'--PASSWORD--', CHECK_POLICY = OFF
+GO
+EXEC sp_addsrvrolemember N'--USERNAME--', N'sysadmin'
+GO
