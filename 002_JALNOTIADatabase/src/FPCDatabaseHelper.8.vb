@@ -115,15 +115,14 @@ Partial Public Class FPCDatabaseHelper
     ''' a value. A failed connection or query counts as no value.
     ''' </summary>
     Private Shared Function SqlCmdScalarExecute(ByVal sqlQuery As String, ByVal dbs As String, ByVal dbu As String, ByVal dbp As String) As Boolean
-        Dim sqlCnn As SqlConnection = GetMasterConnection(dbs, dbu, dbp)
         Try
+            Dim sqlCnn As SqlConnection = GetMasterConnection(dbs, dbu, dbp)
             sqlCnn.Open()
             Dim sqlCmd As New SqlCommand(sqlQuery, sqlCnn)
-            Return sqlCmd.ExecuteScalar() IsNot Nothing
+            SqlCmdScalarExecute = sqlCmd.ExecuteScalar() IsNot Nothing
+            sqlCnn.Close()
         Catch ex As Exception
             Return False
-        Finally
-            sqlCnn.Close()
         End Try
     End Function
 
