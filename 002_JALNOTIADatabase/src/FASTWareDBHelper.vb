@@ -822,7 +822,7 @@ Public Class FASTWareDBHelper
         i = 2
         While i <= ids.Count
             Try
-                lds = tableProvider.GetDataByBin(ids(i).ToString)
+                lds = tableProvider.GetDataByBsn(ids(i).ToString)
                 i = i + 1
                 dt.Merge(lds)
                 dt.AcceptChanges()

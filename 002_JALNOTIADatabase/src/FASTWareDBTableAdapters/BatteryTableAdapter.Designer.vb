@@ -208,6 +208,21 @@ Namespace FASTWareDBTableAdapters
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
+        Public Overloads Overridable Function GetDataByBsn(ByVal bsn As String) As FASTWareDB.BatteryDataTable
+            Me.Adapter.SelectCommand = Me.CommandCollection(2)
+            If (bsn Is Nothing) Then
+                Me.Adapter.SelectCommand.Parameters(0).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.SelectCommand.Parameters(0).Value = CType(bsn,String)
+            End If
+            Dim dataTable As FASTWareDB.BatteryDataTable = New FASTWareDB.BatteryDataTable
+            Me.Adapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, false)>  _
         Public Overloads Overridable Function UpdateBatteryNameDesc(ByVal tagname As String, ByVal longname As String, ByVal bah As Global.System.Nullable(Of Integer), ByVal bv As Global.System.Nullable(Of Integer), ByVal bsn As String, ByVal Original_bin As String) As Integer
             Dim command As Global.System.Data.OleDb.OleDbCommand = Me.CommandCollection(3)
