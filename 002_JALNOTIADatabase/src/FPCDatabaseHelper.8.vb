@@ -99,14 +99,31 @@ Partial Public Class FPCDatabaseHelper
     ''' </remarks>
     Public Shared Function CheckSpecificDBandTable(tableName As String, dbName As String) As Boolean
         Dim sqlQuery As String
+        Dim stgs As DataManagerSettings = DataManagerSettings.LoadSettings()
         ' Single quotes are doubled so the name stays inside the SQL string literal.
         sqlQuery = "SELECT TOP 1 1 FROM sys.databases WHERE UPPER(name) = '" & Replace(dbName, "'", "''") & "';"
         ' When the database is not found, the function ends without a Return and so yields
         ' False.
-        If SqlCmdScalarExecute(sqlQuery, DataManagerSettings.SQLDBServer, DataManagerSettings.SQLUserName, DataManagerSettings.SQLUserPassword) Then
+        If SqlCmdScalarExecute(sqlQuery, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword) Then
             sqlQuery = "SELECT TOP 1 1 FROM sys.tables WHERE UPPER(name) = '" & Replace(tableName, "'", "''") & "';"
-            Return SqlCmdScalarExecute(sqlQuery, DataManagerSettings.SQLDBServer, DataManagerSettings.SQLUserName, DataManagerSettings.SQLUserPassword)
+            Return SqlCmdScalarExecute(sqlQuery, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
         End If
+    End Function
+
+    ''' <summary>
+    ''' Runs a one-value query on the master database of the server and tells whether it returned
+    ''' a value. A failed connection or query counts as no value.
+    ''' </summary>
+    Private Shared Function SqlCmdScalarExecute(ByVal sqlQuery As String, ByVal dbs As String, ByVal dbu As String, ByVal dbp As String) As Boolean
+        Try
+            Dim sqlCnn As SqlConnection = GetMasterConnection(dbs, dbu, dbp)
+            sqlCnn.Open()
+            Dim sqlCmd As New SqlCommand(sqlQuery, sqlCnn)
+            SqlCmdScalarExecute = sqlCmd.ExecuteScalar() IsNot Nothing
+            sqlCnn.Close()
+        Catch ex As Exception
+            Return False
+        End Try
     End Function
 
 #End Region
@@ -115,13 +132,12 @@ Partial Public Class FPCDatabaseHelper
         Dim nweTime As Date = New Date(1958, 1, 17)
         Dim ts As TimeSpan
 
-        ' TimeSpan.Minutes is only the minute component of the span, from -59 to 59. So the
-        ' result is either 0 to 59 or -1.
+        ' Shift times are kept on 17 Jan 1958; a time on the next day gives 1440 or more.
         ts = shiftTime.Subtract(nweTime)
-        If ts.Minutes < 0 Then
+        If ts.TotalMinutes < 0 Then
             Return -1
         Else
-            Return ts.Minutes
+            Return CInt(ts.TotalMinutes)
         End If
     End Function
 
@@ -131,7 +147,7 @@ Partial Public Class FPCDatabaseHelper
             ' than the start is then moved one day forward. For example, start 1320 (22:00),
             ' end 1800 (06:00 next day), test 300 (05:00): 300 + 1440 = 1740, which is within
             ' 1800.
-            If (endTime > 1440) AndAlso (testTime + 1440 <= endTime) Then
+            If (endTime > 1440) AndAlso (testTime + 1440 >= startTime) AndAlso (testTime + 1440 <= endTime) Then
                 Return True
             Else
                 Return False
