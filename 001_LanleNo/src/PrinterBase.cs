@@ -1,5 +1,6 @@
 using System;
 using System.Drawing;
+using System.Drawing.Drawing2D;
 using System.Drawing.Printing;
 using C1.C1Pdf;
 
@@ -40,6 +41,8 @@ namespace LanleNo
 		/// </summary>
 		protected Graphics replG;
 		protected Logo logos;
+		private Margins margins;
+		private static bool OnMono = Type.GetType("Mono.Runtime") != null;
 
 		public bool PrintToPDF
 		{
@@ -86,21 +89,48 @@ namespace LanleNo
 			if (pdfDoc == null)
 				pdfDoc = new C1PdfDocument();
 			PrintDoc = new PrintDocument();
-			PrintDoc.QueryPageSettings += new QueryPageSettingsEventHandler(PreviewLandscape);
+			// Mono's PageSettings.Bounds leaves the margins out, where .NET's is the whole page:
+			// the printers take their scale from Bounds, so the margins are put back only when
+			// printing begins.
+			margins = PrintDoc.DefaultPageSettings.Margins;
+			PrintDoc.DefaultPageSettings.Margins = new Margins(0, 0, 0, 0);
+			PrintDoc.BeginPrint += new PrintEventHandler(RestoreMargins);
+			PrintDoc.QueryPageSettings += new QueryPageSettingsEventHandler(LandscapeAsPortrait);
+			PrintDoc.PrintPage += new PrintPageEventHandler(PrintInPoints);
 			logos = new Logo();
 		}
 
-		/// <summary>
-		/// Mono's preview draws each page on a bitmap of the paper's portrait size whatever the
-		/// orientation, so a landscape page is previewed as a portrait page of the swapped size.
-		/// </summary>
-		private void PreviewLandscape(object sender, QueryPageSettingsEventArgs e)
+		private void RestoreMargins(object sender, PrintEventArgs e)
 		{
-			if (PrintDoc.PrintController.IsPreview && e.PageSettings.Landscape)
+			PrintDoc.DefaultPageSettings.Margins = margins;
+		}
+
+		/// <summary>
+		/// Mono draws each previewed page on a bitmap of the paper's portrait size, and gives each
+		/// printed page PageBounds of that size, whatever the orientation, so a landscape page
+		/// goes as a portrait page of the swapped size.
+		/// </summary>
+		private void LandscapeAsPortrait(object sender, QueryPageSettingsEventArgs e)
+		{
+			if (OnMono && e.PageSettings.Landscape)
 			{
 				PaperSize paper = e.PageSettings.PaperSize;
 				e.PageSettings.PaperSize = new PaperSize(paper.PaperName, paper.Height, paper.Width);
 				e.PageSettings.Landscape = false;
+			}
+		}
+
+		/// <summary>
+		/// On a printer page Mono places and sizes text in points whatever the page unit, while it
+		/// scales lines from 1/100 inch: the page is set in points scaled to 1/100 inch, which
+		/// both follow. Mono hands every page the same Graphics, so the scale is set, not added.
+		/// </summary>
+		private void PrintInPoints(object sender, PrintPageEventArgs e)
+		{
+			if (OnMono && !PrintDoc.PrintController.IsPreview)
+			{
+				e.Graphics.PageUnit = GraphicsUnit.Point;
+				e.Graphics.Transform = new Matrix(0.72f, 0, 0, 0.72f, 0, 0);
 			}
 		}
 
