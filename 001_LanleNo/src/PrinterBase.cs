@@ -91,10 +91,13 @@ namespace LanleNo
 			PrintDoc = new PrintDocument();
 			// Mono's PageSettings.Bounds leaves the margins out, where .NET's is the whole page:
 			// the printers take their scale from Bounds, so the margins are put back only when
-			// printing begins.
-			margins = PrintDoc.DefaultPageSettings.Margins;
-			PrintDoc.DefaultPageSettings.Margins = new Margins(0, 0, 0, 0);
-			PrintDoc.BeginPrint += new PrintEventHandler(RestoreMargins);
+			// printing begins. There are page settings only where a printer is set up.
+			if (PrintDoc.PrinterSettings.IsValid)
+			{
+				margins = PrintDoc.DefaultPageSettings.Margins;
+				PrintDoc.DefaultPageSettings.Margins = new Margins(0, 0, 0, 0);
+				PrintDoc.BeginPrint += new PrintEventHandler(RestoreMargins);
+			}
 			PrintDoc.QueryPageSettings += new QueryPageSettingsEventHandler(LandscapeAsPortrait);
 			PrintDoc.PrintPage += new PrintPageEventHandler(PrintInPoints);
 			logos = new Logo();
