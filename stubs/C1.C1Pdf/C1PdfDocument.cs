@@ -178,13 +178,14 @@ namespace C1.C1Pdf
 		/// <summary>
 		/// Breaks the text at its newlines and, when the rectangle has a width, between words to
 		/// fit it; each line is placed by the format's Alignment, the block by its LineAlignment.
+		/// The font has no tab glyph: a tab goes as four spaces.
 		/// </summary>
 		public void DrawString(string text, Font font, Brush brush, RectangleF rc, StringFormat fmt)
 		{
 			XFont xf = ToXFont(font);
 			XBrush xb = ToXBrush(brush);
 			List<string> lines = new List<string>();
-			foreach (string para in text.Replace("\r", "").Split('\n'))
+			foreach (string para in text.Replace("\r", "").Replace("\t", "    ").Split('\n'))
 				WrapLine(para, xf, rc.Width, lines);
 			double lineHeight = xf.GetHeight();
 			double y = rc.Y;
