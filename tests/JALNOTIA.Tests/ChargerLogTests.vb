@@ -7,7 +7,7 @@ Public Class ChargerLogTests
     ' charge start (MMDDYYHHMMSS), 07:30:45 of charge, mixing time 00:45, voltages 37.2 and 44.1,
     ' low electrolyte at the start, temperatures, SOC 20 to 95, 150 A, the amp hours, the five
     ' stage times (trickle 10, CC 150, CV 90, finish 45, equalize 0) and the termination code.
-    Private Shared Function Rec(ByVal bid As String, ByVal start As String, ByVal ahr As String, ByVal term As String) As String
+    Friend Shared Function Rec(ByVal bid As String, ByVal start As String, ByVal ahr As String, ByVal term As String) As String
         Return bid & "0012345678" & "0308ABCD" & "36" & "0750" & "07" & "080115" & "00123" & start & "073045" & "004500" _
             & "372" & "441" & "10" & "025041" & "020095" & "150" & ahr & "00100230013000450000" & term
     End Function
