@@ -177,7 +177,7 @@ Public Class ChargerLogV1
             End While
 
         End If
-        recCnt = Recs.Count
+        recCnt = Recs.Count + failCnt
         ir.Close()
 
         Return True

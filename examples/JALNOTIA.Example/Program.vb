@@ -20,7 +20,7 @@ Module Program
         stgs.SQLUserName = DataManagerSettings.DEFAULT_SQLUSER
         stgs.SQLUserPassword = DataManagerSettings.DEFAULT_SQLPASSWORD
 
-        If Not FPCDatabaseHelper.DBExists(stgs.SQLDBName, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword) Then
+        If Not FPCDatabaseHelper.IsDBAttached(stgs.SQLDBName, stgs) Then
             FPCDatabaseHelper.CreateEmptyDatabase(stgs.SQLFilePath, stgs.SQLDBName, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
             Console.WriteLine("Created database " & stgs.SQLDBName)
         End If

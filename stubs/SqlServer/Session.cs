@@ -37,7 +37,8 @@ namespace SqlServer
 			stream = client.GetStream();
 		}
 
-		public void Kill() { try { client.Close(); } catch { } }
+		// Ends the session at once: it leaves the server before the statement that killed it returns.
+		public void Kill() { server.Left(this); try { client.Close(); } catch { } }
 
 		public void Run()
 		{
