@@ -16,7 +16,7 @@ Module Program
         Dim stgs As New DataManagerSettings
         stgs.SQLDBServer = args(0)
         stgs.SQLDBName = args(1)
-        stgs.SQLFilePath = Path.GetFullPath(args(2)) & "\"
+        stgs.SQLFilePath = Directory.CreateDirectory(args(2)).FullName & "\"
         stgs.SQLUserName = DataManagerSettings.DEFAULT_SQLUSER
         stgs.SQLUserPassword = DataManagerSettings.DEFAULT_SQLPASSWORD
 

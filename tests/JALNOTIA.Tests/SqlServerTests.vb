@@ -42,7 +42,7 @@ Public Class SqlServerTests
     Public Sub CreatedDatabaseReportsItsStatus()
         Assert.Equal(stgs.SQLDBName & " Batteries: 0  Chargers: 0  Records: 0", FPCDatabaseHelper.GetDatabaseStatus(stgs.SQLDBName, stgs))
         Assert.Equal(FPCDatabaseHelper.SQL_DATABASE_VERSION, FPCDatabaseHelper.GetDBInfoRow(stgs).Version)
-        Assert.True(FPCDatabaseHelper.GetWholeSchedule(stgs, 1).Shifts.Rows.Count = 1)
+        Assert.Equal(1, FPCDatabaseHelper.GetWholeSchedule(stgs, 1).Shifts.Rows.Count)
     End Sub
 
     <Fact>
