@@ -1,6 +1,7 @@
 // Stand-in for ComponentOne C1.Win.C1Input (C1NumericEdit), a commercial library that cannot be had:
 // a numeric TextBox with the members the program calls. The value is parsed from the text as it is
-// typed and shown in the FormatType format when the field is left. Up/Down keys and the mouse wheel
+// typed and shown in the FormatType format when the field is left; text that is no number (or none)
+// leaves the value as it was, raising ValidationError (Value = DBNull) when the field is left. Up/Down keys and the mouse wheel
 // step by Increment (UpDown buttons); F4 or Alt+Down opens a small numeric drop-down (DropDown buttons).
 using System;
 using System.ComponentModel;
@@ -134,8 +135,7 @@ namespace C1.Win.C1Input
 			if (!formatting)
 			{
 				edited = true;
-				if (Text.Trim() == "" || Text == nullText) SetValue(DBNull.Value);
-				else if (Parse(Text, out d)) SetValue(d);
+				if (Parse(Text, out d)) SetValue(d);
 			}
 			base.OnTextChanged(e);
 		}
@@ -143,10 +143,9 @@ namespace C1.Win.C1Input
 		protected override void OnValidating(CancelEventArgs e)
 		{
 			decimal d;
-			if (edited && Text.Trim() != "" && Text != nullText && !Parse(Text, out d))
+			if (edited && !Parse(Text, out d))
 			{
 				if (ErrorInfo.BeepOnError) System.Media.SystemSounds.Beep.Play();
-				SetValue(DBNull.Value);
 				if (ValidationError != null) ValidationError(this, new ValidationErrorEventArgs(DBNull.Value));
 			}
 			ShowText();
