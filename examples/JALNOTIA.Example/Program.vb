@@ -5,8 +5,9 @@
 ' through PowerLoggerMerge.
 Module Program
 
-    ' The devices each merge may add, in place of the count the host's licence allows.
-    Private Const DEVICES_TO_ADD As Integer = 10
+    ' The new devices each merge may add: a host takes this count from its licence
+    ' (DataManagerSettings.License), and the licence stand-in grants none.
+    Private Const DEVICES_TO_ADD As Integer = 0
 
     Function Main(ByVal args As String()) As Integer
         If args.Length < 3 Then
@@ -29,11 +30,16 @@ Module Program
             Dim fn As String = Path.GetFileName(args(i))
             Dim dir As String = Path.GetDirectoryName(Path.GetFullPath(args(i))) & "\"
             Dim mr As MergeResults
-            If DataManagerSettings.IsFastLinkFile(fn) Then
-                mr = New PowerLoggerMerge(stgs, fn, dir).Merge(DEVICES_TO_ADD)
-            Else
-                mr = New ChargerLogV1(stgs, fn, dir).Merge(DEVICES_TO_ADD)
-            End If
+            Try
+                If DataManagerSettings.IsFastLinkFile(fn) Then
+                    mr = New PowerLoggerMerge(stgs, fn, dir).Merge(DEVICES_TO_ADD)
+                Else
+                    mr = New ChargerLogV1(stgs, fn, dir).Merge(DEVICES_TO_ADD)
+                End If
+            Catch ex As Exception
+                Console.WriteLine(fn & ": " & ex.Message)
+                Continue For
+            End Try
             Console.WriteLine(mr.DeviceType & " " & mr.DeviceName & " " & mr.FileName & ": " & mr.Status)
             For Each er As MergeResults.ErrorRecord In mr.Errors
                 Console.WriteLine("  " & er.EvDate & " " & er.EvType & " " & er.ErrMessage)
