@@ -285,9 +285,9 @@ namespace LanleNo
       try
         {
         RegistryKey keys = Microsoft.Win32.Registry.CurrentUser;
-        keys = keys.OpenSubKey("Software");
+        keys = keys.OpenSubKey("Software", true);
 
-        keys = keys.OpenSubKey(Manufacturer, true);
+        keys = keys.CreateSubKey(Manufacturer);
         keys.SetValue("Salesman", sname);
         }
       catch {};
@@ -1845,7 +1845,7 @@ namespace LanleNo
     #region PDF, & Print stuffs
 		public string FilenameFromPath(string FullPath)
 		{
-			string[] parts = FullPath.Split(new char[] {'\\'});
+			string[] parts = FullPath.Split(new char[] {'\\', '/'});
 			return parts[parts.GetUpperBound(0)];
 		}
 
@@ -2121,13 +2121,13 @@ namespace LanleNo
 
 		/// <summary>
 		/// A bare name is joined to filePath. If filePath is empty, the stored fileName is returned
-		/// rather than the argument. A name that already contains a backslash is returned
+		/// rather than the argument. A name that already contains a backslash or slash is returned
 		/// unchanged.
 		/// </summary>
 		private string MakeFullName(string sfn)
 		{
 			string full;
-			int pos = sfn.LastIndexOf("\\");
+			int pos = sfn.LastIndexOfAny(new char[] {'\\', '/'});
 			if(pos == -1)
 				{	// Just a file name... check
 				if(filePath != "")

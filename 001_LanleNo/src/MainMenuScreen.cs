@@ -30,6 +30,7 @@ namespace LanleNo
 		public MainMenuScreen()
 		{
 			InitializeComponent();
+			SalesmanName = MainForm.getMainForm().Salesman;
 		}
 
 		public string CustomerName
@@ -98,7 +99,11 @@ namespace LanleNo
 
 		private void MainMenuScreen_VisibleChanged(object sender, EventArgs e)
 		{
-			if (Visible) RefreshVehicles();
+			if (!Visible) return;
+			MainForm mf = MainForm.getMainForm();
+			CustomerName = mf.contact.customer.Company.Name;
+			ProjectName = mf.contact.customer.Project.Name;
+			RefreshVehicles();
 		}
 
 		private void btnCustomer_Click(object sender, EventArgs e)

@@ -100,5 +100,72 @@ namespace LanleNo.Tests
 				mf.Dispose();
 			}
 		}
+
+		static object Field(object o, string name)
+		{
+			return o.GetType().GetField(name, BindingFlags.NonPublic | BindingFlags.Instance).GetValue(o);
+		}
+
+		/// <summary>
+		/// A company typed on the customer screen is in the contact at once (the name Save
+		/// suggests) and on the main menu when it shows again.
+		/// </summary>
+		[Fact]
+		public void CustomerTypedOnTheCustomerScreenReachesTheContactAndTheMainMenu()
+		{
+			MainForm mf = new MainForm();
+			try
+			{
+				mf.Show();
+				mf.ShowCustomerScreen();
+				((TextBox)Field(Field(Field(mf, "customerScreen"), "Company"), "txtName")).Text = "Acme Hoist";
+				Assert.Equal("Acme Hoist", mf.contact.customer.Company.Name);
+				mf.ShowMainMenuScreen();
+				Assert.Equal("Acme Hoist", mf.getMainMenuScreen().CustomerName);
+			}
+			finally
+			{
+				mf.Dispose();
+			}
+		}
+
+		/// <summary>
+		/// File > New builds the main menu anew, still showing the sales contact.
+		/// </summary>
+		[Fact]
+		public void NewContactKeepsTheSalesContactOnTheMainMenu()
+		{
+			MainForm mf = new MainForm();
+			try
+			{
+				mf.Salesman = "Pat";
+				typeof(MainForm).GetMethod("mNew_Click", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(mf, new object[] { null, EventArgs.Empty });
+				Assert.Equal("Pat", mf.getMainMenuScreen().SalesmanName);
+			}
+			finally
+			{
+				mf.Dispose();
+			}
+		}
+
+		/// <summary>
+		/// A full path with slashes (as the dialogs give here) is kept whole: the project
+		/// manager's Email attaches the picked file, and its folder is remembered.
+		/// </summary>
+		[Fact]
+		public void ContactPathWithSlashesIsKeptWhole()
+		{
+			MainForm mf = new MainForm();
+			try
+			{
+				MethodInfo makeFullName = typeof(MainForm).GetMethod("MakeFullName", BindingFlags.NonPublic | BindingFlags.Instance, null, new[] { typeof(string) }, null);
+				Assert.Equal(contactFile, makeFullName.Invoke(mf, new object[] { contactFile }));
+				Assert.Equal("Acme.fxc", mf.FilenameFromPath(contactFile));
+			}
+			finally
+			{
+				mf.Dispose();
+			}
+		}
 	}
 }

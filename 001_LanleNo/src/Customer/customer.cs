@@ -20,12 +20,13 @@ namespace LanleNo.Customer
 		private custContactTab PrimaryContact;
 		private custContactTab Contact2;
 		private custContactTab Contact3;
-		private customerTabControl[] tabs;
+		private System.Windows.Forms.PictureBox pbReturn;
+		private custFieldsTab[] tabs;
 
 		public customer()
 		{
 			InitializeComponent();
-			tabs = new customerTabControl[] { Company, Project, PrimaryContact, Contact2, Contact3 };
+			tabs = new custFieldsTab[] { Company, Project, PrimaryContact, Contact2, Contact3 };
 		}
 
 		/// <summary>
@@ -33,7 +34,12 @@ namespace LanleNo.Customer
 		/// </summary>
 		public void ReloadData()
 		{
-			foreach (customerTabControl tab in tabs) tab.LoadFromData();
+			foreach (custFieldsTab tab in tabs)
+			{
+				tab.LoadingControl = true;
+				tab.LoadFromData();
+				tab.LoadingControl = false;
+			}
 		}
 
 		/// <summary>
@@ -42,6 +48,12 @@ namespace LanleNo.Customer
 		public void SaveData()
 		{
 			foreach (customerTabControl tab in tabs) tab.SaveToData();
+		}
+
+		private void pbReturn_Click(object sender, EventArgs e)
+		{
+			SaveData();
+			MainForm.getMainForm().ShowMainMenuScreen();
 		}
 
 		private void AddTab(string title, customerTabControl tab)
@@ -56,6 +68,7 @@ namespace LanleNo.Customer
 		private void InitializeComponent()
 		{
 			this.tabCustomer = new System.Windows.Forms.TabControl();
+			this.pbReturn = new System.Windows.Forms.PictureBox();
 			this.Company = new custCompanyTab();
 			this.Project = new custProjectTab();
 			this.PrimaryContact = new custContactTab(delegate { return MainForm.getMainForm().contact.customer.PrimaryContact; });
@@ -73,9 +86,19 @@ namespace LanleNo.Customer
 			AddTab("Contact 2", this.Contact2);
 			AddTab("Contact 3", this.Contact3);
 			// 
+			// pbReturn
+			// 
+			this.pbReturn.Image = new Bitmap(typeof(MainForm), "linkReturn.bmp");
+			// Beside the tab headers.
+			this.pbReturn.Location = new System.Drawing.Point(380, 2);
+			this.pbReturn.Name = "pbReturn";
+			this.pbReturn.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize;
+			this.pbReturn.Click += new System.EventHandler(this.pbReturn_Click);
+			// 
 			// customer
 			// 
 			this.BackColor = System.Drawing.Color.Gray;
+			this.Controls.Add(this.pbReturn);
 			this.Controls.Add(this.tabCustomer);
 			this.Name = "customer";
 			this.Size = new System.Drawing.Size(856, 608);
@@ -90,6 +113,7 @@ namespace LanleNo.Customer
 	{
 		protected custTabBase Base;
 		protected NoteBase Note;
+		public bool LoadingControl = false;
 		private int nextRow = 56;
 
 		public custFieldsTab()
@@ -116,8 +140,18 @@ namespace LanleNo.Customer
 			field.Size = new System.Drawing.Size(260, 20);
 			this.Controls.Add(lbl);
 			this.Controls.Add(field);
+			if (field is TextBox) field.TextChanged += new EventHandler(field_TextChanged);
 			nextRow += 26;
 			return field;
+		}
+
+		/// <summary>
+		/// A typed field reaches the contact at once, so the main menu and the suggested file name
+		/// read what the screen shows.
+		/// </summary>
+		private void field_TextChanged(object sender, EventArgs e)
+		{
+			if (!LoadingControl) SaveToData();
 		}
 
 		protected void AddNote()

@@ -15,7 +15,7 @@ namespace LanleNo.Forms
 		public About()
 		{
 			InitializeComponent();
-			lblVersion.Text = MainForm.getMainForm().ProgramVariant + "  Version " + Application.ProductVersion;
+			lblVersion.Text = MainForm.getMainForm().ProgramVariant + "  Version " + MainForm.getMainForm().Version;
 		}
 
 		#region Windows Form Designer generated code

@@ -22,6 +22,7 @@ namespace LanleNo.Forms
 		private void btnOK_Click(object sender, EventArgs e)
 		{
 			MainForm.getMainForm().SaveSalesman(txtSalesman.Text);
+			MainForm.getMainForm().getMainMenuScreen().SalesmanName = txtSalesman.Text;
 			Close();
 		}
 
