@@ -2,6 +2,7 @@ using System;
 using System.Collections;
 using System.Reflection;
 using System.Windows.Forms;
+using LanleNo.BaseControls;
 using LanleNo.User_Classes;
 using LanleNo.User_Controls;
 using LanleNo.XML;
@@ -53,14 +54,11 @@ namespace LanleNo.Tests
 			truck.Ahr = 750;
 			truck.AmpPower = 40;
 			truck.Chargers.Add("DR3-20-1Y");
-			Vehicle screen = new Vehicle();
-			screen.Dock = DockStyle.Fill;
-			mf.Controls.Add(screen);
-			screen.BringToFront();
 			mf.Show();
+			Vehicle screen = (Vehicle)Find(mf, "vehicle");
 			try
 			{
-				screen.VehicleIndex = 0;
+				mf.ShowVehicle(0);
 				Find(screen, "AmpPower").Text = "60";
 				screen.SaveToData();
 				Assert.Equal(60, truck.AmpPower);
@@ -71,6 +69,35 @@ namespace LanleNo.Tests
 				Assert.Single(curves);
 				FeasibilityModel.DataSetObject expected = FeasibilityModel.Calculate(truck, new grphShiftSchedule(feas.shiftData), MainForm.Chargers.Find("DR3-20-1Y"), feas.shiftData.finish, feas);
 				Assert.Equal(expected.DataSet, ((GraphRenderPDF.GraphData)curves[0]).DataSet.DataSet);
+			}
+			finally
+			{
+				mf.Dispose();
+			}
+		}
+
+		[Fact]
+		public void VehicleOpenedFromTheMainMenuShowsItsOwnFinancialTab()
+		{
+			MainForm mf = new MainForm();
+			RentaLiaModelData feas = mf.contact.feasibility;
+			feas.NextVehicle();
+			feas.vehicleData[0].VehicleName = "Reach";
+			feas.NextVehicle();
+			feas.vehicleData[1].VehicleName = "Tugger";
+			feas.vehicleData[1].UseCustomFinancial = true;
+			feas.vehicleData[1].customROI.Labor.NumEmployee = 5;
+			mf.Show();
+			try
+			{
+				// Mono validates every control of the window when it closes, the vehicle screen's too.
+				Assert.True(mf.ValidateChildren());
+				mf.ShowVehicle(1);
+				TabControl tabs = (TabControl)Find(mf, "tabVehicle");
+				Assert.Equal("Financial", tabs.TabPages[tabs.TabCount - 1].Text);
+				Assert.Equal(250000m, ((TotalBase)Find(Find(mf, "roiLabor"), "Total")).Total);
+				mf.ShowVehicle(0);
+				Assert.Equal(3, tabs.TabCount);
 			}
 			finally
 			{

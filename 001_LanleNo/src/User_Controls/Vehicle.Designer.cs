@@ -428,13 +428,18 @@ namespace LanleNo.User_Controls {
         }
 
         /// <summary>
-        /// Sets the index of the vehicle shown on the vehicle panel
-        /// and refreshes the vehicle labels.
+        /// Sets the index of the vehicle shown on the vehicle panel, loads its tabs (its own
+        /// Financial tab when it has one) and refreshes the vehicle labels.
         /// </summary>
         public int VehicleIndex {
             set {
+                RemoveFinancialTabs();
                 feasVehicle.VehicleIndex = value;
+                vehicle = mf.contact.feasibility.vehicleData[value];
+                feasShift.LoadFromData(vehicle);
+                feasEnergy.LoadFromData(vehicle);
                 RefreshVehicleLabels();
+                if (vehicle.UseCustomFinancial) AddFinancialTabs();
             }
         }
 
@@ -625,6 +630,7 @@ namespace LanleNo.User_Controls {
             ROIinvestment.DefaultFinancial = false;
             ROIinvestment.SetCustomROI(vehicle);
             ROIinvestment.LoadFromData();
+            UpdateAllTabs();
         }
         private void RemoveRoiTabs() {
             customFinancial.TabPages.Remove(tabRoiProductivity);

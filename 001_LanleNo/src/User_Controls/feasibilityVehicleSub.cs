@@ -1107,10 +1107,13 @@ namespace LanleNo.User_Controls
 
         /// <summary>
         /// Empty, non-numeric or out-of-range text stores 1. The count goes to this vehicle under a
-        /// custom financial model and to the contact otherwise.
+        /// custom financial model and to the contact otherwise; nothing is stored before a vehicle
+        /// is loaded (Mono validates every control of the window when it closes).
         /// </summary>
         private void SaveFleetNumber()
         {
+            if (this.vdata == null)
+                return;
             if(this.vdata.UseCustomFinancial) {
                 try {
                     this.vdata.NumFleet = Convert.ToInt32(this.NumFleet.Text);
