@@ -124,8 +124,13 @@ namespace LanleNo
 			MainForm.getMainForm().ShowProposalScreen();
 		}
 
+		/// <summary>
+		/// A vehicle's Financial tab holds the tabs of the scenario it was built for, so it goes
+		/// before the scenario changes (the vehicle screen builds it again when it next shows).
+		/// </summary>
 		private void cbScenario_SelectedIndexChanged(object sender, EventArgs e)
 		{
+			MainForm.getMainForm().RemoveCustomFinancial();
 			MainForm.getMainForm().contact.customer.Project.Scenario =
 				cbScenario.SelectedIndex == 1 ? General.ScenarioType.CostOfOwnership : General.ScenarioType.FastStandardROI;
 		}

@@ -96,6 +96,13 @@ namespace LanleNo.Tests
 				TabControl tabs = (TabControl)Find(mf, "tabVehicle");
 				Assert.Equal("Financial", tabs.TabPages[tabs.TabCount - 1].Text);
 				Assert.Equal(250000m, ((TotalBase)Find(Find(mf, "roiLabor"), "Total")).Total);
+				// Built again after a visit under the other scenario of the main menu.
+				ComboBox scenario = mf.getMainMenuScreen().cbScenario;
+				scenario.SelectedIndex = 1;
+				mf.ShowVehicle(1);
+				scenario.SelectedIndex = 0;
+				mf.ShowVehicle(1);
+				Assert.False(Find(mf, "roiLabor").IsDisposed);
 				mf.ShowVehicle(0);
 				Assert.Equal(3, tabs.TabCount);
 			}
