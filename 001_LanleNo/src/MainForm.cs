@@ -1291,7 +1291,7 @@ namespace LanleNo
 				sContactName = MakeFullName();
 			}
 			// Load file
-      contact = new LanleNo.XML.RentaLiaData();
+      LanleNo.XML.RentaLiaData loaded = new LanleNo.XML.RentaLiaData();
 			if (System.IO.File.Exists(sContactName) == false)
 			  {
         RemoveFromProjectsList(sContactName);
@@ -1302,13 +1302,14 @@ namespace LanleNo
 				// The file is recorded in the recent list before parsing, so it stays listed even
 				// if LoadData fails.
 				AddToProjectList(sContactName);
-				if(contact.LoadData(sContactName))
+				if(loaded.LoadData(sContactName))
 					{
 					// Delete and recreate stuff
 					fileName = sContactName;
+					contact = loaded;
 
-					// Screens are rebuilt only after a successful parse. A failed load keeps the
-					// old screens but leaves the new, empty contact in place.
+					// The contact and the screens change only after a successful parse. A failed
+					// load keeps the open contact and its screens.
 					ManualRemove();
 					ManualInitialize();
 					ResetAllForms();

@@ -29,12 +29,60 @@ namespace LanleNo.Tests
 			contact.customer.Project.Scenario = General.ScenarioType.CostOfOwnership;
 			contact.feasibility.NextVehicle();
 			contact.feasibility.vehicleData[0].VehicleName = "Reach";
+			contact.roi.Labor.NumEmployee = 3;
+			contact.roi.Labor.SaveEmployee = 40000;
+			contact.roi.Labor.TotalSavings = 120000;
 			Assert.True(contact.SaveData(contactFile));
 		}
 
 		public void Dispose()
 		{
+			FileName.SetValue(null, "");
 			Directory.Delete(dir, true);
+		}
+
+		static readonly FieldInfo FileName = typeof(MainForm).GetField("fileName", BindingFlags.NonPublic | BindingFlags.Static);
+
+		/// <summary>
+		/// The main window as Main builds it for a contact named on the command line.
+		/// </summary>
+		MainForm Open(string file)
+		{
+			FileName.SetValue(null, file);
+			MainForm mf = new MainForm();
+			mf.Show();
+			return mf;
+		}
+
+		internal static object Call(MainForm mf, string method, params object[] args)
+		{
+			return typeof(MainForm).GetMethod(method, BindingFlags.NonPublic | BindingFlags.Instance, null, Array.ConvertAll(args, a => a.GetType()), null).Invoke(mf, args);
+		}
+
+		/// <summary>
+		/// Runs the action, closing the message box it shows; returns the message, or null.
+		/// </summary>
+		internal static string Answered(Action action)
+		{
+			string shown = null;
+			Timer timer = new Timer();
+			timer.Interval = 50;
+			timer.Tick += delegate
+			{
+				foreach (Form f in Application.OpenForms)
+				{
+					FieldInfo msg = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance);
+					if (msg == null)
+						continue;
+					shown = (string)msg.GetValue(f);
+					f.Close();
+					return;
+				}
+			};
+			timer.Start();
+			action();
+			timer.Stop();
+			return shown;
 		}
 
 		/// <summary>
@@ -82,12 +130,9 @@ namespace LanleNo.Tests
 		[Fact]
 		public void MainMenuShowsTheContactsCustomerProjectAndScenario()
 		{
-			FieldInfo fileName = typeof(MainForm).GetField("fileName", BindingFlags.NonPublic | BindingFlags.Static);
-			fileName.SetValue(null, contactFile);
-			MainForm mf = new MainForm();
+			MainForm mf = Open(contactFile);
 			try
 			{
-				mf.Show();
 				MainMenuScreen menu = mf.getMainMenuScreen();
 				Assert.True(menu.Visible);
 				Assert.Equal("Acme Hoist", menu.CustomerName);
@@ -96,7 +141,48 @@ namespace LanleNo.Tests
 			}
 			finally
 			{
-				fileName.SetValue(null, "");
+				mf.Dispose();
+			}
+		}
+
+		/// <summary>
+		/// Saved without the ROI screen shown, the contact keeps its computed ROI totals.
+		/// </summary>
+		[Fact]
+		public void SaveWithoutShowingTheROIScreenKeepsTheROITotals()
+		{
+			MainForm mf = Open(contactFile);
+			try
+			{
+				Call(mf, "mSave_Click", this, EventArgs.Empty);
+				RentaLiaData saved = new RentaLiaData();
+				Assert.True(saved.LoadData(contactFile));
+				Assert.Equal(120000, saved.roi.Labor.TotalSavings);
+			}
+			finally
+			{
+				mf.Dispose();
+			}
+		}
+
+		/// <summary>
+		/// A file that is not a contact is refused and leaves the open contact as it was, so the
+		/// next Save does not empty the open file.
+		/// </summary>
+		[Fact]
+		public void RefusedFileLeavesTheOpenContact()
+		{
+			MainForm mf = Open(contactFile);
+			try
+			{
+				string bad = Path.Combine(dir, "Notes.fxc");
+				File.WriteAllText(bad, "Company: Acme");
+				FileName.SetValue(null, bad);
+				Assert.Equal("File not opened.", Answered(() => Assert.False((bool)Call(mf, "LoadData", false))));
+				Assert.Equal("Acme Hoist", mf.contact.customer.Company.Name);
+			}
+			finally
+			{
 				mf.Dispose();
 			}
 		}

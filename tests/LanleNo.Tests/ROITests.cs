@@ -56,5 +56,27 @@ namespace LanleNo.Tests
 				mf.Dispose();
 			}
 		}
+
+		/// <summary>
+		/// A net investment typed on the ROI screen's Investment tab reaches the contact on Save.
+		/// </summary>
+		[Fact]
+		public void NetInvestmentTypedOnTheROIScreenIsKeptOnSave()
+		{
+			MainForm mf = new MainForm();
+			mf.Show();
+			try
+			{
+				mf.ShowROIScreen();
+				Find(Find(Find(mf, "Investment"), "Total"), "TotalField").Text = "90000";
+				MainFormTests.Call(mf, "SaveToData");
+				Assert.True(mf.contact.roi.Investment.TotalOverride);
+				Assert.Equal(90000, mf.contact.roi.Investment.TotalInvestment);
+			}
+			finally
+			{
+				mf.Dispose();
+			}
+		}
 	}
 }

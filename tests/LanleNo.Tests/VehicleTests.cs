@@ -112,6 +112,58 @@ namespace LanleNo.Tests
 			}
 		}
 
+		/// <summary>
+		/// Custom Financial Model ticked on the vehicle screen: the Financial tab edits the
+		/// contact's own vehicle entry.
+		/// </summary>
+		[Fact]
+		public void CustomFinancialTickedOnTheVehicleScreenEditsTheContactsVehicle()
+		{
+			MainForm mf = new MainForm();
+			RentaLiaModelData feas = mf.contact.feasibility;
+			feas.NextVehicle();
+			feas.vehicleData[0].VehicleName = "Reach";
+			mf.Show();
+			try
+			{
+				mf.ShowVehicle(0);
+				((CheckBox)Find(mf, "chkCustomFinancial")).Checked = true;
+				Control labor = Find(mf, "roiLabor");
+				Find(labor, "numEmployee").Text = "4";
+				Find(labor, "numSaveEmployee").Text = "30000";
+				Assert.Equal(4, feas.vehicleData[0].customROI.Labor.NumEmployee);
+				Assert.Equal(120000, feas.vehicleData[0].customROI.Labor.TotalSavings);
+			}
+			finally
+			{
+				mf.Dispose();
+			}
+		}
+
+		/// <summary>
+		/// The fleet size typed on the vehicle screen is the contact's vehicle count, and Save
+		/// keeps it.
+		/// </summary>
+		[Fact]
+		public void FleetSizeTypedOnTheVehicleScreenIsKeptOnSave()
+		{
+			MainForm mf = new MainForm();
+			mf.contact.feasibility.NextVehicle();
+			mf.contact.feasibility.vehicleData[0].VehicleName = "Reach";
+			mf.Show();
+			try
+			{
+				mf.ShowVehicle(0);
+				Find(mf, "NumFleet").Text = "3";
+				MainFormTests.Call(mf, "SaveToData");
+				Assert.Equal(3, mf.contact.NumVehicles);
+			}
+			finally
+			{
+				mf.Dispose();
+			}
+		}
+
 		[Fact]
 		public void ShiftScheduleGivesTimeBetweenShiftsAndBreakTime()
 		{
@@ -142,27 +194,13 @@ namespace LanleNo.Tests
 		// message shown, closing its box, or null.
 		static string EnterBattery(C1.Win.C1FlexGrid.C1FlexGrid grid, string text)
 		{
-			string shown = null;
-			Timer timer = new Timer();
-			timer.Interval = 50;
-			timer.Tick += delegate
+			string shown = MainFormTests.Answered(() =>
 			{
-				foreach (Form f in Application.OpenForms)
-				{
-					FieldInfo msg = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance);
-					if (msg == null)
-						continue;
-					shown = (string)msg.GetValue(f);
-					f.Close();
-					return;
-				}
-			};
-			timer.Start();
-			grid.CurrentCell = ((DataGridView)grid).Rows[0].Cells[3];
-			grid.BeginEdit(true);
-			grid.Editor.Text = text;
-			grid.EndEdit();
-			timer.Stop();
+				grid.CurrentCell = ((DataGridView)grid).Rows[0].Cells[3];
+				grid.BeginEdit(true);
+				grid.Editor.Text = text;
+				grid.EndEdit();
+			});
 			grid.CancelEdit();
 			return shown;
 		}

@@ -218,6 +218,7 @@ namespace LanleNo.Customer
 		private NumericUpDown nudVehicles;
 		private ComboBox cbScenario;
 		private bool loading = false;
+		private int shownVehicles;
 
 		public custProjectTab()
 		{
@@ -258,6 +259,7 @@ namespace LanleNo.Customer
 			CustProject p = MainForm.getMainForm().contact.customer.Project;
 			txtName.Text = p.Name;
 			nudVehicles.Value = Math.Max(nudVehicles.Minimum, Math.Min(nudVehicles.Maximum, p.nv));
+			shownVehicles = (int)nudVehicles.Value;
 			ShowScenario();
 			Note.LoadFromData(p.Detail);
 		}
@@ -267,8 +269,9 @@ namespace LanleNo.Customer
 			MainForm mf = MainForm.getMainForm();
 			CustProject p = mf.contact.customer.Project;
 			p.Name = txtName.Text;
-			bool countChanged = p.nv != (int)nudVehicles.Value;
-			p.nv = (int)nudVehicles.Value;
+			// Only a count changed on this tab goes back: another screen may have changed it since.
+			bool countChanged = shownVehicles != (int)nudVehicles.Value;
+			if (countChanged) p.nv = shownVehicles = (int)nudVehicles.Value;
 			Note.SaveToData();
 			if (countChanged) mf.ChangeVehicleCount();
 		}

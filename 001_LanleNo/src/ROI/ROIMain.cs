@@ -408,8 +408,7 @@ namespace LanleNo.ROI
             tabROI.Size = size;
         }
         /// <summary>
-        /// Writes the category tabs back to the data. The Investment tab is not included in this
-        /// list.
+        /// Writes the category tabs and the Investment tab back to the data.
         /// </summary>
         public void SaveToData()
         {
@@ -421,6 +420,7 @@ namespace LanleNo.ROI
             Maintenance.SaveToData();
             Inventory.SaveToData();
             Safety.SaveToData();
+            Investment.SaveToData();
         }
 
         private void UpdateInvestment()

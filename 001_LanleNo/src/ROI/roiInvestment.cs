@@ -492,6 +492,8 @@ namespace LanleNo.ROI
             LoadingControl = false;
 
             Note.LoadFromData(roiData.Detail);
+
+            UpdateCalcs();
         }
 
         public override void SaveToData()

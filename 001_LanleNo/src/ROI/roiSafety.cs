@@ -265,6 +265,8 @@ namespace LanleNo.ROI
             Note.LoadFromData(roiData.Detail);
 
             Base.InitialState(roiData.Active);
+
+            UpdateCalcs();
         }
 
         public override void SaveToData()

@@ -630,7 +630,6 @@ namespace LanleNo.User_Controls {
             ROIinvestment.DefaultFinancial = false;
             ROIinvestment.SetCustomROI(vehicle);
             ROIinvestment.LoadFromData();
-            UpdateAllTabs();
         }
         private void RemoveRoiTabs() {
             customFinancial.TabPages.Remove(tabRoiProductivity);

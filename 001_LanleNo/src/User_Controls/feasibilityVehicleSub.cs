@@ -1210,7 +1210,7 @@ namespace LanleNo.User_Controls
 
             MainForm mf = LanleNo.MainForm.getMainForm();
             if(chkCustomFinancial.Checked) {
-                mf.AddCustomFinancial(vdata);
+                mf.AddCustomFinancial(this.srcData.vehicleData[VehicleIndex]);
                 this.NumFleet.Text = vdata.NumFleet.ToString();
             }
             else {
