@@ -478,6 +478,8 @@ Partial Public Class FPCDatabaseHelper
             File.SetAccessControl(fn, myFileSeurity)
         Catch ex As UnauthorizedAccessException
 
+        Catch ex As PlatformNotSupportedException
+
         End Try
     End Sub
 

@@ -329,7 +329,11 @@ Partial Public Class FPCDatabaseHelper
     ''' </summary>
     Shared Function TestSQLFilePath(ByVal stgs As DataManagerSettings) As Boolean
         'Try to allow access to the physical database path.
-        AddFolderAccessRule(stgs.SQLFilePath)
+        Try
+            AddFolderAccessRule(stgs.SQLFilePath)
+        Catch ex As PlatformNotSupportedException
+
+        End Try
 
         'Delete the test database if it exists.
 

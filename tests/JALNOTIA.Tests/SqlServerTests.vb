@@ -117,6 +117,15 @@ Public Class SqlServerTests
     End Sub
 
     <Fact>
+    Public Sub DetachedDatabaseAttachesWithItsData()
+        MergeChargerLog()
+        Assert.True(FPCDatabaseHelper.DetachDatabase(stgs.SQLDBName, stgs))
+
+        Assert.True(FPCDatabaseHelper.AttachDatabase(dir & stgs.SQLDBName & ".mdf", stgs.SQLDBName, stgs))
+        Assert.Equal(stgs.SQLDBName & " Batteries: 2  Chargers: 1  Records: 3", FPCDatabaseHelper.GetDatabaseStatus(stgs.SQLDBName, stgs))
+    End Sub
+
+    <Fact>
     Public Sub ShiftScheduleSavedReadsBack()
         Dim day As New Date(1958, 1, 17)
         Dim fc As New FPCDatabaseHelper
