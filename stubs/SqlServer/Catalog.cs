@@ -18,12 +18,14 @@ namespace SqlServer
 	{
 		public readonly string Folder, MasterFile;
 		public readonly object Gate = new object();
+		static string dataFolder;
 
 		public Catalog(string folder)
 		{
 			Folder = Path.GetFullPath(folder);
 			Directory.CreateDirectory(Folder);
 			MasterFile = Path.Combine(Folder, "master.mdf");
+			dataFolder = Folder;
 			using var c = Open();
 			Exec(c, "CREATE TABLE IF NOT EXISTS sysdatabases_store (name nvarchar(128) PRIMARY KEY COLLATE NOCASE, dbid int, filename nvarchar(260), logfile nvarchar(260), crdate datetime)");
 			Exec(c, "CREATE TABLE IF NOT EXISTS syslogins_store (name nvarchar(128) PRIMARY KEY COLLATE NOCASE, password nvarchar(128), createdate datetime, dbname nvarchar(128))");
@@ -48,11 +50,16 @@ namespace SqlServer
 			cmd.ExecuteNonQuery();
 		}
 
-		// A path as the client wrote it (perhaps with backslashes) as this machine reads it.
+		// A path as the client wrote it (perhaps with backslashes) as this machine reads it. A Windows
+		// drive path (X:\...) lies in the data folder's folder X, whose missing folders are made.
 		public static string Local(string path)
 		{
 			if (string.IsNullOrEmpty(path)) return path;
-			return Path.GetFullPath(path.Replace('\\', '/'));
+			path = path.Replace('\\', '/');
+			if (path.Length < 3 || path[1] != ':' || path[2] != '/' || !char.IsAsciiLetter(path[0])) return Path.GetFullPath(path);
+			path = Path.GetFullPath(Path.Combine(dataFolder, char.ToUpperInvariant(path[0]) + path.Substring(2)));
+			Directory.CreateDirectory(Path.GetDirectoryName(path));
+			return path;
 		}
 
 		public DbEntry Find(string name)

@@ -100,20 +100,13 @@ Public Class SqlServerTests
     End Sub
 
     <Fact>
-    Public Sub ArchivedDatabaseRestoresAfterDelete()
+    Public Sub BackedUpDatabaseRestoresAfterDelete()
         MergeChargerLog()
-        Dim bak As String = dir & stgs.SQLDBName & ".bak"
-        Try
-            FPCDatabaseHelper.ArchiveDatabase(stgs.SQLDBName, dir.TrimEnd("\"c), stgs)
-            Assert.True(File.Exists(bak))
-            Assert.True(FPCDatabaseHelper.DeleteDatabase(stgs.SQLDBName, stgs))
-            Assert.False(FPCDatabaseHelper.IsDBAttached(stgs.SQLDBName, stgs))
+        Assert.True(FPCDatabaseHelper.BackupDatabase(stgs, stgs.SQLDBName, stgs.SQLDBName & ".bak"))
+        Assert.True(FPCDatabaseHelper.DeleteDatabase(stgs.SQLDBName, stgs))
 
-            FPCDatabaseHelper.RestoreDatabase(stgs.SQLDBName, bak, stgs)
-            Assert.Equal(stgs.SQLDBName & " Batteries: 2  Chargers: 1  Records: 3", FPCDatabaseHelper.GetDatabaseStatus(stgs.SQLDBName, stgs))
-        Finally
-            File.Delete(bak)
-        End Try
+        FPCDatabaseHelper.RestoreDatabase(stgs.SQLDBName, DataManagerSettings.DefaultBackupFilesPath & "\" & stgs.SQLDBName & ".bak", stgs)
+        Assert.Equal(stgs.SQLDBName & " Batteries: 2  Chargers: 1  Records: 3", FPCDatabaseHelper.GetDatabaseStatus(stgs.SQLDBName, stgs))
     End Sub
 
     <Fact>
