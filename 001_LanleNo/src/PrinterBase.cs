@@ -98,7 +98,7 @@ namespace LanleNo
 				PrintDoc.DefaultPageSettings.Margins = new Margins(0, 0, 0, 0);
 				PrintDoc.BeginPrint += new PrintEventHandler(RestoreMargins);
 			}
-			PrintDoc.QueryPageSettings += new QueryPageSettingsEventHandler(LandscapeAsPortrait);
+			PrintDoc.BeginPrint += new PrintEventHandler(LandscapeAsPortrait);
 			PrintDoc.PrintPage += new PrintPageEventHandler(PrintInPoints);
 			logos = new Logo();
 		}
@@ -110,16 +110,17 @@ namespace LanleNo
 
 		/// <summary>
 		/// Mono draws each previewed page on a bitmap of the paper's portrait size, and gives each
-		/// printed page PageBounds of that size, whatever the orientation, so a landscape page
-		/// goes as a portrait page of the swapped size.
+		/// printed page PageBounds of that size, whatever the orientation, so a landscape document
+		/// goes as a portrait document of the swapped size, set once for all of its pages.
 		/// </summary>
-		private void LandscapeAsPortrait(object sender, QueryPageSettingsEventArgs e)
+		private void LandscapeAsPortrait(object sender, PrintEventArgs e)
 		{
-			if (OnMono && e.PageSettings.Landscape)
+			PageSettings page = PrintDoc.DefaultPageSettings;
+			if (OnMono && page.Landscape)
 			{
-				PaperSize paper = e.PageSettings.PaperSize;
-				e.PageSettings.PaperSize = new PaperSize(paper.PaperName, paper.Height, paper.Width);
-				e.PageSettings.Landscape = false;
+				PaperSize paper = page.PaperSize;
+				page.PaperSize = new PaperSize(paper.PaperName, paper.Height, paper.Width);
+				page.Landscape = false;
 			}
 		}
 
