@@ -7,18 +7,12 @@ namespace Franson.BlueTools
 	/// <summary>An address of a remote Bluetooth device.</summary>
 	public class Address
 	{
-		private readonly string text;
-		public Address(string text) { this.text = text; }
-		public override string ToString() { return text; }
 	}
 
-	/// <summary>A remote Bluetooth device: its name and address.</summary>
+	/// <summary>A remote Bluetooth device and its address.</summary>
 	public class RemoteDevice
 	{
-		public RemoteDevice(string name, Address address) { Name = name; Address = address; }
-		public string Name { get; private set; }
 		public Address Address { get; private set; }
-		public override string ToString() { return Name; }
 	}
 
 	/// <summary>A service offered by a remote device.</summary>

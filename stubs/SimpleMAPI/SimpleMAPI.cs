@@ -15,10 +15,10 @@ namespace SimpleMAPI
 		public const int MAPI_E_ATTACHMENT_NOT_FOUND = 11;
 		public const int MAPI_E_INVALID_SESSION = 19;
 
-		public enum RecipientType { ORIG = 0, TO = 1, CC = 2, BCC = 3 }
+		public enum RecipientType { TO = 1 }
 
 		[Flags]
-		public enum SendMailFlags { MAPI_LOGON_UI = 1, MAPI_DIALOG = 8 }
+		public enum SendMailFlags { MAPI_DIALOG = 8 }
 
 		public class MapiMessage
 		{

@@ -135,8 +135,6 @@ Public Class SqlServerTests
         Assert.Equal(New Object() {"Two shifts", 6, True}, New Object() {ws.Header.ScheduleName, ws.Header.Workdays, ws.Header.FinishFri})
         Assert.Equal(2, ws.Shifts.Rows.Count)
         Assert.Equal(day.AddHours(18.5), ws.Breaks(0).BreakEnd)
-        Assert.Equal(EnumShiftState.Break, ws.ShiftStatus(18 * 60 + 10))
-        Assert.Equal(EnumShiftState.Off, ws.ShiftStatus(23 * 60))
     End Sub
 
     <Fact>

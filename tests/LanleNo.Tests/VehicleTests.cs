@@ -165,29 +165,38 @@ namespace LanleNo.Tests
 		}
 
 		[Fact]
-		public void ShiftScheduleGivesTimeBetweenShiftsAndBreakTime()
+		public void ShiftTabGivesTimeBetweenShiftsAndBreakTime()
 		{
 			MainForm mf = new MainForm();
-			ShiftScheduleData data = new ShiftScheduleData();
+			RentaLiaModelData feas = mf.contact.feasibility;
+			ShiftScheduleData data = feas.shiftData;
 			TwoShifts(data);
-			feasibilityShiftSchedule schedule = new feasibilityShiftSchedule();
-			schedule.LoadFromData(data);
-			Assert.Equal("8:00", schedule.TimeBetweenShifts);
-			Assert.Equal("0:30", schedule.TotalBreakTime);
-			Assert.Equal("8:30", schedule.TimeAvailableForCharging);
+			feas.NextVehicle();
+			feas.vehicleData[0].VehicleName = "Reach";
+			mf.Show();
+			try
+			{
+				mf.ShowVehicle(0);
+				Assert.Equal("8:00", Find(mf, "BetweenField").Text);
+				Assert.Equal("0:30", Find(mf, "BreakTimeField").Text);
+				Assert.Equal("8:30", Find(mf, "DowntimeField").Text);
 
-			// A shift over midnight ends the next day; shifts are saved in use first, by start.
-			data.ClearData();
-			data.shiftData[2].InUse = true;
-			data.shiftData[2].Start = At(22, 0);
-			data.shiftData[2].End = At(6, 0);
-			schedule.LoadFromData(data);
-			schedule.SaveToData();
-			Assert.Equal("16:00", schedule.TimeBetweenShifts);
-			Assert.Equal(1, data.NumberOfShifts);
-			Assert.True(data.shiftData[0].InUse);
-			Assert.Equal(480, data.shiftData[0].Duration);
-			mf.Dispose();
+				// A shift over midnight ends the next day; shifts are saved in use first, by start.
+				data.ClearData();
+				data.shiftData[2].InUse = true;
+				data.shiftData[2].Start = At(22, 0);
+				data.shiftData[2].End = At(6, 0);
+				mf.ShowVehicle(0);
+				MainFormTests.Call(mf, "SaveToData");
+				Assert.Equal("16:00", Find(mf, "BetweenField").Text);
+				Assert.Equal(1, data.NumberOfShifts);
+				Assert.True(data.shiftData[0].InUse);
+				Assert.Equal(480, data.shiftData[0].Duration);
+			}
+			finally
+			{
+				mf.Dispose();
+			}
 		}
 
 		// Types the text into the battery cell of the first vehicle and ends the edit; returns the
