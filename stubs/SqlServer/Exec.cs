@@ -77,9 +77,6 @@ namespace SqlServer
 			cmd.Parameters.AddWithValue("@__error", 0L);
 			cmd.Parameters.AddWithValue("@__trancount", tranId != 0 ? 1L : 0L);
 			cmd.Parameters.AddWithValue("@__spid", (long)spid);
-			cmd.Parameters.AddWithValue("@__dbname", Db);
-			cmd.Parameters.AddWithValue("@__user", user);
-			cmd.Parameters.AddWithValue("@__host", Environment.MachineName);
 			cmd.Parameters.AddWithValue("@__servername", server.Name);
 			cmd.Parameters.AddWithValue("@__version", "Microsoft SQL Server 2016 (SP2) - 13.0.5000.0 (stand-in over SQLite " + conn.ServerVersion + ")");
 			return cmd;
@@ -341,7 +338,7 @@ namespace SqlServer
 		}
 
 		// The result columns with their SQL Server types: the declared type of the column they come
-		// from, the type a CAST/CONVERT names, or else the type of the values.
+		// from, the type a CONVERT names, or else the type of the values.
 		List<Column> Columns(SqliteDataReader r, List<SelectItem> items, out List<object[]> rows)
 		{
 			int n = r.FieldCount;

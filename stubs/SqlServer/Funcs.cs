@@ -1,5 +1,5 @@
 // Stand-in for Microsoft SQL Server: the built-in T-SQL functions that SQLite lacks
-// (CONVERT/CAST, DATEADD, DATEDIFF, DATEPART, CHARINDEX, ...), added to each SQLite connection.
+// (CONVERT, and + by the types of its operands), added to each SQLite connection.
 using System;
 using System.Globalization;
 using System.Linq;
@@ -17,85 +17,6 @@ namespace SqlServer
 		{
 			c.CreateFunction("tsql_add", (object[] a) => Add(a[0], a[1]), true);
 			c.CreateFunction("tsql_convert", (object[] a) => Convert(Values.ToText(a[0]), a[1], a.Length > 2 && !Null(a[2]) ? (int)Values.ToLong(a[2]) : -1), true);
-			c.CreateFunction("tsql_dateadd", (object[] a) => Null(a[1]) || Null(a[2]) ? (object)DBNull.Value : DateAdd((string)a[0], Values.ToLong(a[1]), Values.ToDate(a[2])).ToString(Values.DateFormat, Inv), true);
-			c.CreateFunction("tsql_datediff", (object[] a) => Null(a[1]) || Null(a[2]) ? (object)DBNull.Value : DateDiff((string)a[0], Values.ToDate(a[1]), Values.ToDate(a[2])), true);
-			c.CreateFunction("tsql_datepart", (object[] a) => Null(a[1]) ? (object)DBNull.Value : DatePart((string)a[0], Values.ToDate(a[1])), true);
-			c.CreateFunction("tsql_datename", (object[] a) => Null(a[1]) ? (object)DBNull.Value : DateName((string)a[0], Values.ToDate(a[1])), true);
-			c.CreateFunction("tsql_charindex", (object[] a) =>
-			{
-				if (Null(a[0]) || Null(a[1])) return (object)DBNull.Value;
-				int start = a.Length > 2 && !Null(a[2]) ? Math.Max(1, (int)Values.ToLong(a[2])) : 1;
-				string hay = Values.ToText(a[1]);
-				if (start > hay.Length) return 0L;
-				return (long)(hay.IndexOf(Values.ToText(a[0]), start - 1, StringComparison.OrdinalIgnoreCase) + 1);
-			}, true);
-			c.CreateFunction("tsql_left", (object[] a) => Null(a[0]) ? (object)DBNull.Value : Left(Values.ToText(a[0]), (int)Values.ToLong(a[1])), true);
-			c.CreateFunction("tsql_right", (object[] a) =>
-			{
-				if (Null(a[0])) return (object)DBNull.Value;
-				string s = Values.ToText(a[0]); int n = Math.Min(s.Length, Math.Max(0, (int)Values.ToLong(a[1])));
-				return s.Substring(s.Length - n);
-			}, true);
-			c.CreateFunction("tsql_space", (object[] a) => new string(' ', Math.Max(0, (int)Values.ToLong(a[0]))), true);
-			c.CreateFunction("tsql_replicate", (object[] a) => Null(a[0]) ? (object)DBNull.Value : string.Concat(Enumerable.Repeat(Values.ToText(a[0]), Math.Max(0, (int)Values.ToLong(a[1])))), true);
-			c.CreateFunction("tsql_reverse", (object[] a) => Null(a[0]) ? (object)DBNull.Value : new string(Values.ToText(a[0]).Reverse().ToArray()), true);
-			c.CreateFunction("tsql_isnumeric", (object[] a) => !Null(a[0]) && (a[0] is long || a[0] is double || double.TryParse(Values.ToText(a[0]), NumberStyles.Any, Inv, out _)) ? 1L : 0L, true);
-			c.CreateFunction("tsql_isdate", (object[] a) => !Null(a[0]) && (Values.LooksLikeDate(a[0]) || (a[0] is string s && Values.ParseDate(s) != null)) ? 1L : 0L, true);
-			c.CreateFunction("tsql_str", (object[] a) =>
-			{
-				if (Null(a[0])) return (object)DBNull.Value;
-				int len = a.Length > 1 ? (int)Values.ToLong(a[1]) : 10, dec = a.Length > 2 ? (int)Values.ToLong(a[2]) : 0;
-				string s = Math.Round(Values.ToDouble(a[0]), dec, MidpointRounding.AwayFromZero).ToString("F" + dec, Inv);
-				return s.Length > len ? new string('*', len) : s.PadLeft(len);
-			}, true);
-			c.CreateFunction("tsql_square", (object[] a) => Null(a[0]) ? (object)DBNull.Value : Values.ToDouble(a[0]) * Values.ToDouble(a[0]), true);
-			c.CreateFunction("tsql_log10", (object[] a) => Null(a[0]) ? (object)DBNull.Value : Math.Log10(Values.ToDouble(a[0])), true);
-			c.CreateFunction("tsql_char", (object[] a) => Null(a[0]) ? (object)DBNull.Value : ((char)Values.ToLong(a[0])).ToString(), true);
-			c.CreateFunction("tsql_nchar", (object[] a) => Null(a[0]) ? (object)DBNull.Value : ((char)Values.ToLong(a[0])).ToString(), true);
-			c.CreateFunction("tsql_ascii", (object[] a) => Null(a[0]) || Values.ToText(a[0]).Length == 0 ? (object)DBNull.Value : (long)Values.ToText(a[0])[0], true);
-			c.CreateFunction("tsql_unicode", (object[] a) => Null(a[0]) || Values.ToText(a[0]).Length == 0 ? (object)DBNull.Value : (long)Values.ToText(a[0])[0], true);
-			c.CreateFunction("tsql_stuff", (object[] a) =>
-			{
-				if (Null(a[0])) return (object)DBNull.Value;
-				string s = Values.ToText(a[0]); int at = (int)Values.ToLong(a[1]) - 1, n = (int)Values.ToLong(a[2]);
-				if (at < 0 || at >= s.Length) return DBNull.Value;
-				return s.Substring(0, at) + (Null(a[3]) ? "" : Values.ToText(a[3])) + s.Substring(Math.Min(s.Length, at + n));
-			}, true);
-			c.CreateFunction("tsql_patindex", (object[] a) =>
-			{
-				if (Null(a[0]) || Null(a[1])) return (object)DBNull.Value;
-				string pat = Values.ToText(a[0]).Trim('%').Replace("_", "?");
-				return (long)(Values.ToText(a[1]).IndexOf(pat, StringComparison.OrdinalIgnoreCase) + 1);
-			}, true);
-			c.CreateFunction("tsql_eomonth", (object[] a) =>
-			{
-				if (Null(a[0])) return (object)DBNull.Value;
-				var d = Values.ToDate(a[0]).Date;
-				return new DateTime(d.Year, d.Month, DateTime.DaysInMonth(d.Year, d.Month)).ToString(Values.DateFormat, Inv);
-			}, true);
-			c.CreateFunction("tsql_datefromparts", (object[] a) => new DateTime((int)Values.ToLong(a[0]), (int)Values.ToLong(a[1]), (int)Values.ToLong(a[2])).ToString(Values.DateFormat, Inv), true);
-			c.CreateFunction("tsql_datalength", (object[] a) => Null(a[0]) ? (object)DBNull.Value : a[0] is byte[] b ? b.Length : a[0] is string s ? 2L * s.Length : 8L, true);
-			c.CreateFunction("tsql_newid", (object[] a) => Guid.NewGuid().ToString("D").ToUpperInvariant(), false);
-			c.CreateFunction("tsql_serverproperty", (object[] a) =>
-			{
-				switch (Values.ToText(a[0]).ToLowerInvariant())
-				{
-					case "productversion": return (object)"13.0.5000.0";
-					case "productlevel": return "SP2";
-					case "edition": return "Express Edition (64-bit)";
-					case "engineedition": return 4L;
-					case "servername": case "machinename": return Environment.MachineName;
-					case "collation": return "SQL_Latin1_General_CP1_CI_AS";
-					case "isfulltextinstalled": return 0L;
-					default: return DBNull.Value;
-				}
-			}, true);
-			c.CreateFunction("tsql_objname", (object[] a) =>
-			{
-				if (Null(a[0])) return (object)DBNull.Value;
-				var parts = Values.ToText(a[0]).Split('.');
-				return parts[parts.Length - 1].Trim().Trim('[', ']', '"');
-			}, true);
 			c.CreateFunction("tsql_hash", (object[] a) =>
 			{
 				uint h = 2166136261;
@@ -140,9 +61,7 @@ namespace SqlServer
 			return Values.ToText(a) + Values.ToText(b);
 		}
 
-		static string Left(string s, int n) => s.Substring(0, Math.Min(s.Length, Math.Max(0, n)));
-
-		// CONVERT(type, value, style) and CAST(value AS type), giving the value as it is stored.
+		// CONVERT(type, value, style), giving the value as it is stored.
 		public static object Convert(string typeText, object v, int style)
 		{
 			if (Null(v)) return DBNull.Value;
@@ -230,88 +149,6 @@ namespace SqlServer
 				case 21: case 121: return d.ToString("yyyy-MM-dd HH:mm:ss.fff", Inv);
 				case 126: return d.ToString("yyyy-MM-ddTHH:mm:ss.fff", Inv);
 				default: return d.ToString("MMM", Inv) + " " + d.Day.ToString(Inv).PadLeft(2) + " " + d.ToString("yyyy h:mmtt", Inv);
-			}
-		}
-
-		static string Part(string p)
-		{
-			switch (p.ToLowerInvariant())
-			{
-				case "year": case "yy": case "yyyy": return "year";
-				case "quarter": case "qq": case "q": return "quarter";
-				case "month": case "mm": case "m": return "month";
-				case "dayofyear": case "dy": case "y": return "dayofyear";
-				case "day": case "dd": case "d": return "day";
-				case "week": case "wk": case "ww": return "week";
-				case "weekday": case "dw": case "w": return "weekday";
-				case "hour": case "hh": return "hour";
-				case "minute": case "mi": case "n": return "minute";
-				case "second": case "ss": case "s": return "second";
-				case "millisecond": case "ms": return "millisecond";
-				default: throw new SqlError(155, "'" + p + "' is not a recognized datepart option.");
-			}
-		}
-
-		static DateTime DateAdd(string part, long n, DateTime d)
-		{
-			switch (Part(part))
-			{
-				case "year": return d.AddYears((int)n);
-				case "quarter": return d.AddMonths((int)n * 3);
-				case "month": return d.AddMonths((int)n);
-				case "dayofyear": case "day": case "weekday": return d.AddDays(n);
-				case "week": return d.AddDays(7 * n);
-				case "hour": return d.AddHours(n);
-				case "minute": return d.AddMinutes(n);
-				case "second": return d.AddSeconds(n);
-				default: return d.AddMilliseconds(n);
-			}
-		}
-
-		// Counts the boundaries of the part crossed between a and b, as SQL Server does.
-		static long DateDiff(string part, DateTime a, DateTime b)
-		{
-			switch (Part(part))
-			{
-				case "year": return b.Year - a.Year;
-				case "quarter": return (b.Year - a.Year) * 4 + (b.Month - 1) / 3 - (a.Month - 1) / 3;
-				case "month": return (b.Year - a.Year) * 12 + b.Month - a.Month;
-				case "dayofyear": case "day": case "weekday": return (long)(b.Date - a.Date).TotalDays;
-				case "week": return (long)((b.Date.AddDays(-(int)b.DayOfWeek) - a.Date.AddDays(-(int)a.DayOfWeek)).TotalDays / 7);
-				case "hour": return (long)(Trunc(b, TimeSpan.TicksPerHour) - Trunc(a, TimeSpan.TicksPerHour)) / TimeSpan.TicksPerHour;
-				case "minute": return (long)(Trunc(b, TimeSpan.TicksPerMinute) - Trunc(a, TimeSpan.TicksPerMinute)) / TimeSpan.TicksPerMinute;
-				case "second": return (long)(Trunc(b, TimeSpan.TicksPerSecond) - Trunc(a, TimeSpan.TicksPerSecond)) / TimeSpan.TicksPerSecond;
-				default: return (long)(Trunc(b, TimeSpan.TicksPerMillisecond) - Trunc(a, TimeSpan.TicksPerMillisecond)) / TimeSpan.TicksPerMillisecond;
-			}
-		}
-
-		static long Trunc(DateTime d, long unit) => d.Ticks / unit * unit;
-
-		static long DatePart(string part, DateTime d)
-		{
-			switch (Part(part))
-			{
-				case "year": return d.Year;
-				case "quarter": return (d.Month - 1) / 3 + 1;
-				case "month": return d.Month;
-				case "dayofyear": return d.DayOfYear;
-				case "day": return d.Day;
-				case "week": return CultureInfo.InvariantCulture.Calendar.GetWeekOfYear(d, CalendarWeekRule.FirstDay, DayOfWeek.Sunday);
-				case "weekday": return (int)d.DayOfWeek + 1;
-				case "hour": return d.Hour;
-				case "minute": return d.Minute;
-				case "second": return d.Second;
-				default: return d.Millisecond;
-			}
-		}
-
-		static string DateName(string part, DateTime d)
-		{
-			switch (Part(part))
-			{
-				case "month": return d.ToString("MMMM", Inv);
-				case "weekday": return d.DayOfWeek.ToString();
-				default: return DatePart(part, d).ToString(Inv);
 			}
 		}
 	}

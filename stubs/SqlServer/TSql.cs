@@ -198,7 +198,7 @@ namespace SqlServer
 	class SelectItem
 	{
 		public bool Unnamed;   // an expression with no alias: SQL Server gives it no name
-		public SqlType Type;   // from CAST / CONVERT
+		public SqlType Type;   // from CONVERT
 		public string Alias;
 	}
 
@@ -210,8 +210,6 @@ namespace SqlServer
 		readonly StringBuilder sb = new StringBuilder();
 		List<Token> t;
 		int p;
-
-		public const string Now = "(strftime('%Y-%m-%d %H:%M:%f','now','localtime'))";
 
 		public static string Quote(string name) => "\"" + name.Replace("\"", "\"\"") + "\"";
 		public static string Lit(string s) => "'" + s.Replace("'", "''") + "'";
@@ -482,7 +480,6 @@ namespace SqlServer
 		bool Keyword(Token k)
 		{
 			string u = k.Upper;
-			if (u == "CURRENT_TIMESTAMP") { Emit(Now); p++; return true; }
 			if (u == "WITH" && p + 1 < t.Count && t[p + 1].IsOp("("))
 			{
 				// table hints WITH (NOLOCK) and the like
@@ -514,71 +511,15 @@ namespace SqlServer
 			string A(int i) => Sub(args[i]);
 			switch (u)
 			{
-				case "GETDATE": case "SYSDATETIME": case "CURRENT_TIMESTAMP":
-					Args(t, open, args); p = Close(t, open) + 1; Emit(Now); return true;
-				case "GETUTCDATE": case "SYSUTCDATETIME":
-					p = Close(t, open) + 1; Emit("(strftime('%Y-%m-%d %H:%M:%f','now'))"); return true;
-				case "SCOPE_IDENTITY": case "IDENT_CURRENT":
+				case "SCOPE_IDENTITY":
 					p = Close(t, open) + 1; Emit("@__identity"); return true;
-				case "DB_NAME": p = Args(t, open, args) + 1; Emit(args.Count == 0 ? "@__dbname" : "(SELECT name FROM " + Quote(CatalogView("sys.databases")) + " WHERE database_id = " + A(0) + ")"); return true;
-				case "DB_ID": p = Args(t, open, args) + 1; Emit(args.Count == 0 ? "(SELECT database_id FROM " + Quote(CatalogView("sys.databases")) + " WHERE name = @__dbname)" : "(SELECT database_id FROM " + Quote(CatalogView("sys.databases")) + " WHERE name = " + A(0) + ")"); return true;
-				case "OBJECT_ID": p = Args(t, open, args) + 1; Emit("(SELECT object_id FROM " + Quote(CatalogView("sys.objects")) + " WHERE name = tsql_objname(" + A(0) + "))"); return true;
-				case "OBJECTPROPERTY":
-					{
-						p = Args(t, open, args) + 1;
-						string prop = args[1].Count == 1 ? args[1][0].Text.ToUpperInvariant() : "";
-						string test = prop == "ISUSERTABLE" || prop == "ISTABLE" ? "type = 'U'" : prop == "ISVIEW" ? "type = 'V'" : prop == "ISPROCEDURE" ? "type = 'P'" : "0";
-						Emit("(SELECT CASE WHEN " + test + " THEN 1 ELSE 0 END FROM " + Quote(CatalogView("sys.objects")) + " WHERE object_id = " + A(0) + ")");
-						return true;
-					}
-				case "ISNULL": p = Args(t, open, args) + 1; Emit("ifnull(" + A(0) + ", " + A(1) + ")"); return true;
-				case "LEN": p = Args(t, open, args) + 1; Emit("length(rtrim(" + A(0) + "))"); return true;
-				case "DATALENGTH": p = Args(t, open, args) + 1; Emit("tsql_datalength(" + A(0) + ")"); return true;
-				case "SUBSTRING": p = Args(t, open, args) + 1; Emit("substr(" + A(0) + ", " + A(1) + ", " + A(2) + ")"); return true;
-				case "CEILING": p = Args(t, open, args) + 1; Emit("ceil(" + A(0) + ")"); return true;
-				case "POWER": p = Args(t, open, args) + 1; Emit("pow(" + A(0) + ", " + A(1) + ")"); return true;
-				case "FULLTEXTSERVICEPROPERTY":
-					p = Args(t, open, args) + 1; Emit("0"); return true;
-				case "NEWID": p = Close(t, open) + 1; Emit("tsql_newid()"); return true;
-				case "USER_NAME": case "SUSER_SNAME": case "SUSER_NAME": case "CURRENT_USER": case "SYSTEM_USER":
-					p = Close(t, open) + 1; Emit("@__user"); return true;
-				case "HOST_NAME": p = Close(t, open) + 1; Emit("@__host"); return true;
-				case "YEAR": case "MONTH": case "DAY":
-					p = Args(t, open, args) + 1; Emit("tsql_datepart('" + u.ToLowerInvariant() + "', " + A(0) + ")"); return true;
-				case "DATEADD": case "DATEDIFF": case "DATEPART": case "DATENAME":
-					{
-						p = Args(t, open, args) + 1;
-						string part = args[0].Count == 1 ? (args[0][0].Kind == Tk.Str ? args[0][0].Text : args[0][0].Text) : Sub(args[0]);
-						Emit("tsql_" + u.ToLowerInvariant() + "(" + Lit(part.ToLowerInvariant()) + string.Concat(args.Skip(1).Select(a => ", " + Sub(a))) + ")");
-						return true;
-					}
-				case "CONVERT": case "TRY_CONVERT":
+				case "CONVERT":
 					{
 						p = Args(t, open, args) + 1;
 						string ty = TypeText(args[0], 0, out _);
 						Emit("tsql_convert(" + Lit(ty) + ", " + A(1) + (args.Count > 2 ? ", " + A(2) : "") + ")");
 						return true;
 					}
-				case "CAST": case "TRY_CAST":
-					{
-						int close = Close(t, open);
-						int asAt = -1, d = 0;
-						for (int i = open + 1; i < close; i++)
-						{
-							if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--;
-							else if (d == 0 && t[i].Is("AS")) asAt = i;
-						}
-						if (asAt < 0) return false;
-						string ty = TypeText(t, asAt + 1, out _);
-						string e = new Translator { CatalogView = CatalogView, DbName = DbName }.Translate(t, open + 1, asAt);
-						p = close + 1;
-						Emit("tsql_convert(" + Lit(ty) + ", " + e + ")");
-						return true;
-					}
-				case "CHARINDEX": case "LEFT": case "RIGHT": case "SPACE": case "REPLICATE": case "ISNUMERIC": case "STR": case "PATINDEX": case "REVERSE": case "SERVERPROPERTY": case "ISDATE": case "SQUARE": case "LOG10": case "CHAR": case "NCHAR": case "ASCII": case "UNICODE": case "STUFF": case "EOMONTH": case "DATEFROMPARTS":
-					p = Args(t, open, args) + 1;
-					Emit("tsql_" + u.ToLowerInvariant() + "(" + string.Join(", ", args.Select(a => Sub(a))) + ")");
-					return true;
 			}
 			return false;
 		}
@@ -632,16 +573,11 @@ namespace SqlServer
 				for (int j = 0; j < body; j++)
 					if (!(it[j].IsName || it[j].IsOp("."))) plainColumn = false;
 				si.Unnamed = si.Alias == null && !plainColumn;
-				if (body > 0 && it[0].Kind == Tk.Ident && (it[0].Is("CAST") || it[0].Is("CONVERT")) && body > 1 && it[1].IsOp("(") && Close(it, 1) == body - 1)
+				if (body > 0 && it[0].Kind == Tk.Ident && it[0].Is("CONVERT") && body > 1 && it[1].IsOp("(") && Close(it, 1) == body - 1)
 				{
 					var args = new List<List<Token>>();
 					Args(it, 1, args);
-					if (it[0].Is("CONVERT")) si.Type = SqlType.Parse(TypeText(args[0], 0, out _));
-					else
-					{
-						int asAt = args[0].FindLastIndex(x => x.Is("AS"));
-						if (asAt >= 0) si.Type = SqlType.Parse(TypeText(args[0], asAt + 1, out _));
-					}
+					si.Type = SqlType.Parse(TypeText(args[0], 0, out _));
 				}
 				else if (body == 1 && it[0].Kind == Tk.SysVar && it[0].Text.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase))
 					si.Type = new SqlType { Name = "decimal", Precision = 38, Scale = 0 };
