@@ -233,48 +233,12 @@ namespace SqlServer
 						return 0;
 					}
 				case "sp_helpdb": HelpDb(ArgText(args, 0, "@dbname")); return 0;
-				case "sp_attach_db": case "sp_attach_single_file_db":
-					AddDatabase(ArgText(args, 0, "@dbname"), ArgText(args, 1, "@filename1") ?? ArgText(args, 1, "@physname"), ArgText(args, 2, "@filename2"), true);
+				case "sp_attach_db":
+					AddDatabase(ArgText(args, 0, "@dbname"), ArgText(args, 1, "@filename1"), ArgText(args, 2, "@filename2"), true);
 					return 0;
 				case "sp_detach_db": Detach(ArgText(args, 0, "@dbname")); return 0;
-				case "sp_renamedb":
-					{
-						var st = Lexer.Read("ALTER DATABASE x MODIFY NAME = y");
-						st[2] = new Token { Kind = Tk.QIdent, Text = ArgText(args, 0, "@dbname") };
-						st[6] = new Token { Kind = Tk.QIdent, Text = ArgText(args, 1, "@newname") };
-						AlterDatabase(st);
-						return 0;
-					}
-				case "sp_rename":
-					{
-						string obj = ArgText(args, 0, "@objname"), to = ArgText(args, 1, "@newname"), type = ArgText(args, 2, "@objtype");
-						var parts = obj.Split('.').Select(x => x.Trim('[', ']')).ToArray();
-						if (type != null && type.Equals("COLUMN", StringComparison.OrdinalIgnoreCase))
-							Sqlite("ALTER TABLE " + Translator.Quote(parts[parts.Length - 2]) + " RENAME COLUMN " + Translator.Quote(parts[parts.Length - 1]) + " TO " + Translator.Quote(to));
-						else
-						{
-							Sqlite("ALTER TABLE " + Translator.Quote(parts[parts.Length - 1]) + " RENAME TO " + Translator.Quote(to));
-							try { Sqlite("UPDATE main.__tsql_identity SET tbl = " + Translator.Lit(to) + " WHERE tbl = " + Translator.Lit(parts[parts.Length - 1])); } catch (SqliteException) { }
-						}
-						Info(15477, "Caution: Changing any part of an object name could break scripts and stored procedures.");
-						return 0;
-					}
-				case "sp_delete_database_backuphistory":
-					using (var c = server.Catalog.Open())
-					using (var cmd = c.CreateCommand())
-					{
-						cmd.CommandText = "DELETE FROM backupset_store WHERE database_name = @d";
-						cmd.Parameters.AddWithValue("@d", ArgText(args, 0, "@database_name") ?? "");
-						cmd.ExecuteNonQuery();
-					}
-					return 0;
-				case "sp_addlogin": server.Catalog.AddLogin(ArgText(args, 0, "@loginame"), ArgText(args, 1, "@passwd"), ArgText(args, 2, "@defdb")); return 0;
-				case "sp_droplogin": server.Catalog.DropLogin(ArgText(args, 0, "@loginame")); return 0;
-				// Users, roles and options: this server keeps no permissions, so these change nothing.
-				case "sp_grantlogin": case "sp_grantdbaccess": case "sp_addrolemember": case "sp_addsrvrolemember": case "sp_defaultdb":
-				case "sp_changedbowner": case "sp_dboption": case "sp_fulltext_database": case "sp_configure": case "sp_dbcmptlevel":
-				case "sp_adduser": case "sp_password": case "sp_change_users_login": case "sp_droprolemember": case "sp_revokedbaccess":
-				case "sp_dropuser": case "sp_dropsrvrolemember": case "sp_denylogin": case "sp_revokelogin":
+				// A server role: this server keeps no permissions, so it changes nothing.
+				case "sp_addsrvrolemember":
 					return 0;
 			}
 			throw new SqlError(2812, "Could not find stored procedure '" + proc + "'.");
