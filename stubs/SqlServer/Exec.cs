@@ -90,22 +90,13 @@ namespace SqlServer
 				case "USE": UseDb(Name(st, 1)); Done(0, 0, false); return;
 				case "SET": Set(st); return;
 				case "DECLARE": Declare(st); return;
-				case "PRINT": Info(0, Values.ToText(Eval(st.GetRange(1, st.Count - 1)))); return;
-				case "RAISERROR": RaiseError(st); return;
 				case "RETURN": throw new Return();
-				case "GRANT": case "DENY": case "REVOKE": case "CHECKPOINT": Done(0, 0, false); return;
-				case "DBCC":
-					if (k2.StartsWith("SHRINK")) Sqlite("VACUUM");
-					Done(0, 0, false);
-					return;
 				case "BEGIN": if (k2 == "TRAN" || k2 == "TRANSACTION") { Begin(); Done(0, 0, false); return; } break;
 				case "COMMIT": Commit(); Done(0, 0, false); return;
 				case "ROLLBACK": Rollback(); Done(0, 0, false); return;
-				case "SAVE": Done(0, 0, false); return;
 				case "EXEC": case "EXECUTE": Exec(st); return;
 				case "BACKUP": Backup(st); return;
 				case "RESTORE": Restore(st); return;
-				case "TRUNCATE": Query(new List<Token> { new Token { Kind = Tk.Ident, Text = "DELETE" }, new Token { Kind = Tk.Ident, Text = "FROM" } }.Concat(st.Skip(2)).ToList()); return;
 				case "CREATE": Create(st); return;
 				case "DROP": Drop(st); return;
 				case "ALTER": Alter(st); return;
@@ -191,17 +182,6 @@ namespace SqlServer
 				if (end < it.Count && it[end].IsOp("=")) Assign(name, Eval(it.GetRange(end + 1, it.Count - end - 1)));
 			}
 			Done(0, 0, false);
-		}
-
-		void RaiseError(List<Token> st)
-		{
-			var args = new List<List<Token>>();
-			int open = st.FindIndex(t => t.IsOp("("));
-			Translator.Args(st, open, args);
-			string msg = Values.ToText(Eval(args[0]));
-			int sev = args.Count > 1 ? (int)Values.ToLong(Eval(args[1])) : 16;
-			if (sev > 10) throw new SqlError(50000, msg, sev);
-			Info(50000, msg);
 		}
 
 		// SELECT, INSERT, UPDATE, DELETE.

@@ -120,8 +120,8 @@ namespace SqlServer
 		static readonly HashSet<string> Starts = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
 		{
 			"SELECT", "INSERT", "UPDATE", "DELETE", "CREATE", "DROP", "ALTER", "USE", "EXEC", "EXECUTE", "SET", "DECLARE",
-			"IF", "ELSE", "BEGIN", "END", "BACKUP", "RESTORE", "PRINT", "TRUNCATE", "GRANT", "DENY", "REVOKE", "RETURN",
-			"WHILE", "RAISERROR", "DBCC", "COMMIT", "ROLLBACK", "SAVE", "CHECKPOINT"
+			"IF", "ELSE", "BEGIN", "END", "BACKUP", "RESTORE", "RETURN",
+			"WHILE", "COMMIT", "ROLLBACK"
 		};
 
 		public static List<List<Token>> Split(List<Token> toks)
@@ -186,9 +186,9 @@ namespace SqlServer
 			}
 			if (k == "UPDATE" || k == "DELETE") return prev.Is("ON") || prev.Is("FOR") || prev.Is("OF") || prev.IsOp(",");
 			if (k == "INSERT") return prev.Is("FOR") || prev.Is("OF") || prev.IsOp(",");
-			if (k == "EXEC" || k == "EXECUTE") return (first.Is("INSERT") && !seenBody) || first.Is("GRANT") || first.Is("DENY") || first.Is("REVOKE");
-			if (k == "DROP" || k == "ALTER" || k == "CREATE") return first.Is("GRANT") || first.Is("DENY") || first.Is("REVOKE") || prev.IsOp(",") || (first.Is("ALTER") && (prev.Is("ADD") || prev.Is("WITH") || prev.Is("SET")));
-			if (k == "BACKUP" || k == "RESTORE") return first.Is("GRANT") || first.Is("DENY") || first.Is("REVOKE") || prev.IsOp(",");
+			if (k == "EXEC" || k == "EXECUTE") return first.Is("INSERT") && !seenBody;
+			if (k == "DROP" || k == "ALTER" || k == "CREATE") return prev.IsOp(",") || (first.Is("ALTER") && (prev.Is("ADD") || prev.Is("WITH") || prev.Is("SET")));
+			if (k == "BACKUP" || k == "RESTORE") return prev.IsOp(",");
 			if (k == "ROLLBACK" || k == "COMMIT") return first.Is("ALTER") || prev.Is("WITH");
 			return false;
 		}
