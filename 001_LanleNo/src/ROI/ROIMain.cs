@@ -479,8 +479,8 @@ namespace LanleNo.ROI
             UpdateInventory();
         }
         /// <summary>
-        /// Binds to the current contact's ROI data and marks it as in use, then reloads every tab
-        /// without recalculating.
+        /// Binds to the current contact's ROI data and marks it as in use, then reloads every tab,
+        /// each computing its total.
         /// </summary>
         public void LoadFromData()
         {
@@ -496,7 +496,7 @@ namespace LanleNo.ROI
             Safety.LoadFromData();
         }
         /// <summary>
-        /// Reloads only the Inventory and Maintenance tabs, and does not run their calculations.
+        /// Reloads only the Inventory and Maintenance tabs, each computing its total.
         /// </summary>
         public void ReloadVehicleNum()
         {
