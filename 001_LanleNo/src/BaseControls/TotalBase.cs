@@ -35,7 +35,7 @@ namespace LanleNo.BaseControls
 
         private void TotalField_ValueChanged(object sender, EventArgs e)
         {
-            
+            if (!nooverride && !(TotalField.Value is DBNull)) ttotal = Convert.ToDecimal(TotalField.Value);
         }
 
         #endregion
@@ -151,6 +151,7 @@ namespace LanleNo.BaseControls
                 {
                     nooverride = true;
                     TotalField.Value = value;
+                    ttotal = value;
                     nooverride = false;
                 }
             }
