@@ -428,12 +428,11 @@ namespace LanleNo
 			}
 
 
-			// These helpers are always built from the standard energy data (ac.coo.Energy),
-			// whatever the page ID.
-			COOEnergyAnnualHoursSummary one = new COOEnergyAnnualHoursSummary(ac.coo.Energy);
-			COOEnergyAnnualSummary two = new COOEnergyAnnualSummary(ac.coo.Energy);
-			COOEnergyPerTankSummary three = new COOEnergyPerTankSummary(ac.coo.Energy);
-			COOEnergyPerPoundSummary four = new COOEnergyPerPoundSummary(ac.coo.Energy);
+			// These helpers are built from the energy data chosen above for this page ID.
+			COOEnergyAnnualHoursSummary one = new COOEnergyAnnualHoursSummary(Energy);
+			COOEnergyAnnualSummary two = new COOEnergyAnnualSummary(Energy);
+			COOEnergyPerTankSummary three = new COOEnergyPerTankSummary(Energy);
+			COOEnergyPerPoundSummary four = new COOEnergyPerPoundSummary(Energy);
 				decimal TotalMaintICCalc, TotalMaintFCCalc,
 								TotalOwnICCalc, TotalOwnFCCalc,
 								TotalEnICCalc, TotalEnFCCalc,
@@ -621,9 +620,9 @@ namespace LanleNo
 					DrawText8(NumPrint.PDecCurrency(Ownership.ICVPrice));
 					rect.X += SmallColWidth;
 					DrawText8(NumPrint.PDecYears(Ownership.ICVLife));
-					// Per vehicle per year is price over life. Example: 30000 / 10 = 3000. ICVLife
-					// must not be zero, or the decimal division throws.
-					TotalOwnICCalc = Ownership.ICVPrice / Ownership.ICVLife;
+					// Per vehicle per year is price over life. Example: 30000 / 10 = 3000. A zero
+					// life gives 0, as on the screen.
+					TotalOwnICCalc = COOCalc.COOOwnershipAnnual(Ownership.ICVPrice, Ownership.ICVLife);
 					rect.X += SmallColWidth * 6;
 					DrawText8(NumPrint.PDecCurrency(TotalOwnICCalc));
 					rect.X += SmallColWidth;
@@ -661,9 +660,9 @@ namespace LanleNo
 					DrawText8(NumPrint.PDecYears(Ownership.FCCLife));
 					// Per vehicle, the charger cost is spread over the fleet. Example: 30000/10 +
 					// 6000/5 + 4 * 10000 / 10 / 8 vehicles = 3000 + 1200 + 500 = 4700 a year, or
-					// 37600 for 8 vehicles. All three lives and VehicleCount must be non-zero.
-					TotalOwnICCalc = (Ownership.FCVPrice / Ownership.FCVLife) + (Ownership.FCBPrice / Ownership.FCBLife) + 
-						Ownership.FCChargers * Ownership.FCCPrice / Ownership.FCCLife / VehicleCount;
+					// 37600 for 8 vehicles. A zero life or VehicleCount gives 0 for its part.
+					TotalOwnICCalc = COOCalc.COOOwnershipFCPerYear(VehicleCount, Ownership.FCVPrice, Ownership.FCVLife,
+						Ownership.FCBPrice, Ownership.FCBLife, Ownership.FCChargers, Ownership.FCCPrice, Ownership.FCCLife);
 					rect.X += SmallColWidth;
 					DrawText8(NumPrint.PDecCurrency(TotalOwnICCalc));
 					rect.X += SmallColWidth;
@@ -725,10 +724,11 @@ namespace LanleNo
 						if (noteHeight > 0)
 							noteHeight += LineDepth;
 						// The estimate adds the note, two header bands and one data row to the
-						// current Y. When it passes the limit, the entry point is stored and the
-						// rest of the page is left to the next call.
+						// current Y. When it passes the limit on a page that did not already start
+						// with this section, the entry point is stored and the rest of the page is
+						// left to the next call.
 						sectionHeight = noteHeight + HeaderLargeHeight * 2 + DataHeight + WritePos.Y;
-						if (sectionHeight > PageHeightLimit)
+						if (sectionHeight > PageHeightLimit && printingEntryPoint != PrintPosition.pEnergy)
 						{
 							printingEntryPoint = PrintPosition.pEnergy;
 							return;
@@ -946,7 +946,7 @@ namespace LanleNo
 						if (noteHeight > 0)
 							noteHeight += LineDepth;
 						sectionHeight = noteHeight + HeaderLargeHeight * 2 + DataHeight + WritePos.Y;
-						if (sectionHeight > PageHeightLimit)
+						if (sectionHeight > PageHeightLimit && printingEntryPoint != PrintPosition.pMaintenance)
 						{ 
 							printingEntryPoint = PrintPosition.pMaintenance;
 							return;
@@ -1068,7 +1068,7 @@ namespace LanleNo
 						if (noteHeight > 0)
 							noteHeight += LineDepth;
 						sectionHeight = noteHeight + HeaderLargeHeight * 2 + DataHeight + WritePos.Y;
-						if (sectionHeight > PageHeightLimit)
+						if (sectionHeight > PageHeightLimit && printingEntryPoint != PrintPosition.pProductivity)
 						{
 							printingEntryPoint = PrintPosition.pProductivity;
 							return;
@@ -1169,7 +1169,7 @@ namespace LanleNo
 						if (noteHeight > 0)
 							noteHeight += LineDepth;
 						sectionHeight = noteHeight + HeaderLargeHeight * 2 + DataHeight + WritePos.Y;
-						if (sectionHeight > PageHeightLimit)
+						if (sectionHeight > PageHeightLimit && printingEntryPoint != PrintPosition.pSafety)
 						{
 							printingEntryPoint = PrintPosition.pSafety;
 							return;

@@ -1,10 +1,12 @@
 using System;
 using System.IO;
 using System.Linq;
+using System.Threading.Tasks;
 using LanleNo.BaseControls;
 using LanleNo.User_Classes;
 using LanleNo.XML;
 using UglyToad.PdfPig;
+using XMLData.XMLCostOfOwnership;
 using Xunit;
 
 namespace LanleNo.Tests
@@ -116,6 +118,36 @@ namespace LanleNo.Tests
 			Assert.Contains(NumPrint.PDecCurrency(5600), page);
 			Assert.Contains(NumPrint.PDecCurrency(1400), page);
 			Assert.Contains(NumPrint.PDecCurrency(4200), page);
+		}
+
+		/// <summary>
+		/// A vehicle page takes the vehicle's own energy data, takes an ownership total typed with
+		/// no vehicle life, and a note longer than a page ends on the next page.
+		/// </summary>
+		[Fact]
+		public void CooVehiclePageUsesTheVehiclesOwnDataAndEnds()
+		{
+			VehicleData tugger = contact.feasibility.vehicleData[1];
+			tugger.UseCustomFinancial = true;
+			tugger.customCOO.Energy.ICCalc = COOEnergyData.ICEnergyCalc.perAnnual;
+			tugger.customCOO.Energy.AnnualCost = 12345;
+			tugger.customCOO.Energy.Detail.UseNoteInSummary = true;
+			tugger.customCOO.Energy.Detail.Note = string.Join("\r\n", Enumerable.Repeat("Fuel delivered weekly", 80));
+			tugger.customCOO.Ownership.ICOverride = true;
+			tugger.customCOO.Ownership.ICTotal = 4321;
+			tugger.customCOO.Ownership.ICVLife = 0;
+			COOPrinter cp = new COOPrinter(true);
+			cp.SetDefaultVehicles(contact.NumVehicles);
+			WritePdf(cp, () =>
+			{
+				Task<bool> print = Task.Run(() => cp.Print());
+				return print.Wait(60000) && print.Result;
+			});
+
+			string[] pages = Pages();
+			Assert.Contains("Vehicle: Tugger", pages[1]);
+			Assert.Contains(NumPrint.PDecCurrency(4321), pages[1]);
+			Assert.Contains(pages, p => p.Contains(12345m.ToString("C")));
 		}
 
 		[Fact]
