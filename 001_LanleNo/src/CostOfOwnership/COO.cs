@@ -628,6 +628,7 @@ namespace LanleNo.CostOfOwnership
                 position = position + ownershipNote.AddNote(data.Detail.Note);
                 ownershipNote.Visible = true;
             }
+            else ownershipNote.Visible = false;
 
 
         }
@@ -649,6 +650,7 @@ namespace LanleNo.CostOfOwnership
                         position = position + energyNote.AddNote(data.Detail.Note);
                         energyNote.Visible = true;
                     }
+                    else energyNote.Visible = false;
 
         }
 
@@ -670,6 +672,7 @@ namespace LanleNo.CostOfOwnership
                 position = position + maintenanceNote.AddNote(data.Detail.Note);
                 maintenanceNote.Visible = true;
             }
+            else maintenanceNote.Visible = false;
         }
 
         /// <summary>
@@ -691,6 +694,7 @@ namespace LanleNo.CostOfOwnership
                 position = position + productivityNote.AddNote(data.Detail.Note);
                 productivityNote.Visible = true;
             }
+            else productivityNote.Visible = false;
 
         }
 
@@ -714,6 +718,7 @@ namespace LanleNo.CostOfOwnership
                 position = position + safetyNote.AddNote(data.Detail.Note);
                 safetyNote.Visible = true;
             }
+            else safetyNote.Visible = false;
 
 
         }
