@@ -16,6 +16,7 @@ namespace LanleNo.CostOfOwnership
 
         public void LoadFromData(XMLData.RentaLiaCOO coo)
         {
+            LoadingControl = true;
             Annual.Value = coo.Energy.AnnualCost;
             MainForm main = MainForm.getMainForm();
             Trucks.Value = main.contact.NumVehicles;
