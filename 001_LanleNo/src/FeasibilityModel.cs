@@ -468,7 +468,7 @@ namespace LanleNo
                                     break;
                             }
                             int intervDuration = interv[0].Duration;
-                            for (int j = 1; j < ScheduleDefaults.NUMBREAKS; j++)
+                            for (int j = 1; j <= ScheduleDefaults.NUMBREAKS; j++)
                             {
                                 intervDuration = intervDuration - interv[j].Duration;
                             }
