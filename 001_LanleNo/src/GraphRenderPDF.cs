@@ -16,7 +16,7 @@ namespace LanleNo
             public GraphData(FeasibilityModel.DataSetObject dataSet, float lineThickness, Brush brush)
             {
                 DataSet = dataSet;
-                LineThickness = 1.0f;
+                LineThickness = lineThickness;
                 CurrentBrush = brush;
             }
         }
