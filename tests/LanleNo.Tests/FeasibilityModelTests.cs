@@ -1,3 +1,4 @@
+using System;
 using System.Linq;
 using LanleNo.PritatorChargers;
 using LanleNo.User_Classes;
@@ -13,11 +14,17 @@ namespace LanleNo.Tests
 		// minute 0; one point is 2 minutes.
 		static double[] Run(int shiftHours, ChargerDefinition charger)
 		{
+			return Run(ScheduleDefaults.DefaultStart, ScheduleDefaults.DefaultStart.AddHours(shiftHours), charger);
+		}
+
+		static double[] Run(DateTime start, DateTime end, ChargerDefinition charger)
+		{
 			var truck = new VehicleData("Reach", 1, 0, 75.0, false, 600.0, 36, 0.2, 0.9, 0, 0.0, 0, 1);
 			var shifts = new ShiftScheduleData();
 			shifts.NumberOfShifts = 1;
 			shifts.shiftData[0].InUse = true;
-			shifts.shiftData[0].End = ScheduleDefaults.DefaultStart.AddHours(shiftHours);
+			shifts.shiftData[0].Start = start;
+			shifts.shiftData[0].End = end;
 			return FeasibilityModel.Calculate(truck, new grphShiftSchedule(shifts), charger, shifts.finish, new RentaLiaModelData()).DataSet;
 		}
 
@@ -38,6 +45,11 @@ namespace LanleNo.Tests
 			Assert.True(fast.Last() >= 0.9);
 			double[] standard = Run(4, new ChargerDefinition("Standard Rate", 480, 24, 20, true));
 			Assert.Equal(0.5, standard.Last(), 6);
+
+			// The day starts with the first shift, so a 10 hour night shift, 22:00 to 08:00 kept on
+			// one date, drains like the long shift.
+			DateTime day = ScheduleDefaults.DefaultStart.Date;
+			Assert.Equal(longShift, Run(day.AddHours(22), day.AddHours(8), new PritatorModels().Find("DR3-30-1Y")));
 		}
 	}
 }

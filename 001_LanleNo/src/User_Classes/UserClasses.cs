@@ -125,13 +125,17 @@ namespace LanleNo.User_Classes
 		}
 		private int DTDur(DateTime st, DateTime et)
 		{
+			if(DateTime.Compare(st, et) > 0) // interval crosses midnight, end falls on the next day
+			{
+				et += new TimeSpan(1,0,0,0);
+			}
 			if(DateTime.Compare(st, et) < 0)
 			{
 
 				TimeSpan ts = new TimeSpan(0,0,0);
 				ts = et.Subtract(st);
 				// Days are dropped here as well, so a span of 24 hours or more wraps. An interval
-				// that crosses midnight has its end before its start and gets a duration of 0.
+				// that crosses midnight has its end moved forward one day before the span is taken.
 				return (ts.Hours*60+ts.Minutes);
 			}
 			return 0; // start is after end, bad data, ignore....
