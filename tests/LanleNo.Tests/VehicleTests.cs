@@ -54,6 +54,8 @@ namespace LanleNo.Tests
 			truck.Ahr = 750;
 			truck.AmpPower = 40;
 			truck.Chargers.Add("DR3-20-1Y");
+			// The power draw of a third shift, which the two-shift schedule leaves out.
+			truck.customShift.SetPowerDraw(2, 55);
 			mf.Show();
 			Vehicle screen = (Vehicle)Find(mf, "vehicle");
 			try
@@ -62,6 +64,7 @@ namespace LanleNo.Tests
 				Find(screen, "AmpPower").Text = "60";
 				screen.SaveToData();
 				Assert.Equal(60, truck.AmpPower);
+				Assert.Equal(55, truck.customShift.GetPowerDraw(2));
 
 				GraphPanel graph = ((chargeGraph)Find(screen, "internalGraph")).PowerGraphPanel;
 				object render = typeof(GraphPanel).GetField("render", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(graph);

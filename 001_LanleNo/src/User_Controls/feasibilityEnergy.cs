@@ -388,9 +388,9 @@ namespace LanleNo.User_Controls
 			// Fill in each value
 			chkPowerDrawPerShift.Checked = srcData.UsePowerDrawPerShift;
 			chkBatteriesPerShift.Checked = srcData.UseBatteriesPerShift;
-			// Only the active schedule's shifts are filled, so boxes past NumberOfShifts keep
-			// their earlier text and SaveToData still writes all NUMSHIFTS of them back.
-			for( int c=0; c<NumberOfShifts; c++ )
+			RefreshPowerDrawAndBatteries();
+			// All NUMSHIFTS boxes are filled, since SaveToData writes all of them back.
+			for( int c=0; c<ScheduleDefaults.NUMSHIFTS; c++ )
 			{
 				powerDraw[c].Text		 = srcData.GetPowerDraw(c).ToString();
 				batteriesPerShift[c].Text= srcData.GetBatteriesPerShift(c).ToString();
