@@ -20,7 +20,7 @@ namespace LanleNo.Tests
 			saved.NumVehicles = 12;
 			saved.roi.Labor.NumEmployee = 3;
 			saved.coo.Safety.ICIncidents = 4.5m;
-			foreach (string name in new[] { "Reach", "Tugger" })
+			foreach (string name in new[] { "Sweeper", "Reach", "Tugger" })
 			{
 				saved.feasibility.NextVehicle();
 				var v = saved.feasibility.vehicleData[saved.feasibility.VehicleCount - 1];
@@ -29,6 +29,7 @@ namespace LanleNo.Tests
 				v.Ahr = 750;
 				v.Chargers.Add("DR3-20-1Y");
 			}
+			saved.feasibility.RemoveVehicle(0);
 			saved.feasibility.vehicleData[1].UseCustomFinancial = true;
 			saved.feasibility.vehicleData[1].customCOO.Safety.ICIncidents = 7m;
 			string path = Path.GetTempFileName();

@@ -670,15 +670,17 @@ namespace LanleNo.XML
         private int WriteVehicleData(XmlTextWriter tw)
         {
             int vCount = 0;
+            int slot = 0;
 
             //Write out all the verhice data that was set for the feasabilitty study
             foreach (VehicleData tVehicle in vehicleData)
             {
-                if (tVehicle == null)
+                bool beyondCount = slot++ >= VehicleCount && vCount > 0;
+                if (tVehicle == null || beyondCount)
                     continue;
                 // The first slot is always written even when unnamed, so a file never loses its
                 // leading vehicle; later unnamed slots are skipped. Slots beyond VehicleCount are
-                // written too if they have names.
+                // skipped.
                 if (tVehicle.VehicleName == "" && vCount > 0)
                 {
                     continue;
