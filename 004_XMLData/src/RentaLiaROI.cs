@@ -31,7 +31,7 @@ namespace XMLData
 			Lease				= new roiLeaseData();
 		}
 		/// <summary>
-		/// Only Labor, Productivity, Facility, Maintenance and Lease are reset here.
+		/// All sections are reset here.
 		/// </summary>
 		public override void ClearData()
 		{
@@ -39,6 +39,9 @@ namespace XMLData
 			Productivity.ClearData();
 			Facility.ClearData();
 			Maintenance.ClearData();
+			Safety.ClearData();
+			Inventory.ClearData();
+			Investment.ClearData();
 			Lease.ClearData();
 		}
 
