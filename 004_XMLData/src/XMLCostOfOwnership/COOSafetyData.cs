@@ -12,7 +12,7 @@ namespace XMLData.XMLCostOfOwnership
 		public ContactDetail		Detail;
 		public decimal		ICIncidents;
 		/// <summary>
-		/// ICReduction is not reset in ClearData, so it keeps its value across a clear.
+		/// ICReduction is reset to zero in ClearData.
 		/// </summary>
 		public decimal		ICReduction;
 		public decimal		ICIncidentCost;
@@ -36,6 +36,7 @@ namespace XMLData.XMLCostOfOwnership
 			Detail.ClearData();
 			ICIncidents		= (decimal)InitialValues.COO.ICIncidents;
 			ICIncidentCost	= (decimal)InitialValues.COO.ICIncidentCost;
+			ICReduction		= 0;
 			ICTotal			= 0;
 			ICOverride		= false;
 		}
