@@ -44,13 +44,13 @@ namespace XMLData.XMLFEASIBILITY
 		}
 		/// <summary>
 		///     Duration just calculates how long the break is based on the difference between the
-		///    start and end
+		///    start and end; an end before the start falls on the next day
 		/// </summary>
 		public int Duration
 		{
 			get
 			{
-				System.TimeSpan theLength=this.End.Subtract(this.Start);
+				System.TimeSpan theLength=(this.End < this.Start ? this.End.AddDays(1) : this.End).Subtract(this.Start);
 				return (theLength.Hours*60)+theLength.Minutes;
 			}
 		}
