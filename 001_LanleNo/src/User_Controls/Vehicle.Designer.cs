@@ -982,6 +982,7 @@ namespace LanleNo.User_Controls {
             position += ownershipNote.AddNote( data.Detail.Note ); ;
             ownershipNote.Visible = true;
         }
+        else ownershipNote.Visible = false;
     }
     private void AddEnergySummary( XMLCostOfOwnership.COOEnergyData data ) {
         COOenergySummary.Location = new Point( 0, position );
@@ -995,6 +996,7 @@ namespace LanleNo.User_Controls {
             position += energyNote.AddNote( data.Detail.Note );
             energyNote.Visible = true;
         }
+        else energyNote.Visible = false;
     }
     private void AddMaintenanceSummary( XMLCostOfOwnership.COOMaintenanceData data ) {
         COOmaintenanceSummary.Location = new Point( 0, position );
@@ -1008,6 +1010,7 @@ namespace LanleNo.User_Controls {
             position += maintenanceNote.AddNote( data.Detail.Note ); ;
             maintenanceNote.Visible = true;
         }
+        else maintenanceNote.Visible = false;
     }
     private void AddProductivitySummary( XMLCostOfOwnership.COOProductivityData data ) {
         COOproductivitySummary.Location = new Point( 0, position );
@@ -1021,6 +1024,7 @@ namespace LanleNo.User_Controls {
             position += productivityNote.AddNote( data.Detail.Note ); ;
             productivityNote.Visible = true;
         }
+        else productivityNote.Visible = false;
     }
     private void AddSafetySummary( XMLCostOfOwnership.COOSafetyData data ) {
         COOsafetySummary.Location = new Point( 0, position );
@@ -1034,6 +1038,7 @@ namespace LanleNo.User_Controls {
             position += safetyNote.AddNote( data.Detail.Note ); ;
             safetyNote.Visible = true;
         }
+        else safetyNote.Visible = false;
     }
 
     private void HideSafetySummary() {
