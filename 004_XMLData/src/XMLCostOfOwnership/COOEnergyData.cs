@@ -48,8 +48,7 @@ namespace XMLData.XMLCostOfOwnership
 		}
 
 		/// <summary>
-		/// ICCalc is not reset here, so it keeps its current value, which is perTank on a new
-		/// object.
+		/// ICCalc is reset to perTank here, its value on a new object.
 		/// </summary>
 		public override void ClearData()
 		{
@@ -57,6 +56,7 @@ namespace XMLData.XMLCostOfOwnership
 			Touched			= false;
 			ICTotalCost		= 0;
 			ICOverride		= false;
+			ICCalc			= ICEnergyCalc.perTank;
 			Detail.ClearData();
 			// The defaults come from InitialValues.COO, and the casts convert them to decimal.
 			TanksUsed		= (decimal)InitialValues.COO.TanksUsed;
