@@ -789,10 +789,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += laborSummary.GetSavings();
 
             if (vehicle.customROI.Labor.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Labor.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Labor.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -809,10 +809,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += productivitySummary.GetSavings();
 
             if (vehicle.customROI.Productivity.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Productivity.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Productivity.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -829,10 +829,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += facilitySummary.GetSavings();
 
             if (vehicle.customROI.Facility.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Facility.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Facility.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -849,10 +849,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += maintenanceSummary.GetSavings();
 
             if (vehicle.customROI.Maintenance.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Maintenance.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Maintenance.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -869,10 +869,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += safetySummary.GetSavings();
 
             if (vehicle.customROI.Safety.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Safety.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Safety.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -889,10 +889,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += inventorySummary.GetSavings();
 
             if (vehicle.customROI.Inventory.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Inventory.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Inventory.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
 
@@ -912,10 +912,10 @@ namespace LanleNo.User_Controls {
             NetInvestmentIncrease = investmentSummary.GetNetIncrease();
 
             if (vehicle.customROI.Investment.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Investment.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Investment.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -933,10 +933,10 @@ namespace LanleNo.User_Controls {
             SummaryPos.Y += leaseSummary.Size.Height;
 
             if (vehicle.customROI.Lease.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Lease.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Lease.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
 
