@@ -1,2 +1,0 @@
-Partial Public Class FastwareSQL
-End Class
