@@ -178,9 +178,7 @@ namespace LanleNo
 				PdfDoc.PaperKind = PaperKind.LetterRotated;
 				PgWidth = 1100;
 				RectangleF PageRect = PdfDoc.PageRectangle;
-				float PageHeight = PageRect.Height;
-				float PageWidth = PageRect.Width;
-				transPoint = new PointF(PageWidth / PgWidth, PageHeight / PgHeight);
+				transPoint = new PointF(PageRect.Width / PgWidth, PageRect.Height / PgHeight);
 			}
 			else
 			{
@@ -366,7 +364,7 @@ namespace LanleNo
  
 
 		/// <summary>
-		/// Prints the iron on the PDF report.
+		/// Prints the header of the report.
 		/// </summary>
 		public void PrintReportHeader(int pageID)
 		{
@@ -429,10 +427,10 @@ namespace LanleNo
 
 
 			// These helpers are built from the energy data chosen above for this page ID.
-			COOEnergyAnnualHoursSummary one = new COOEnergyAnnualHoursSummary(Energy);
-			COOEnergyAnnualSummary two = new COOEnergyAnnualSummary(Energy);
-			COOEnergyPerTankSummary three = new COOEnergyPerTankSummary(Energy);
-			COOEnergyPerPoundSummary four = new COOEnergyPerPoundSummary(Energy);
+			COOEnergyAnnualHoursSummary annualHours = new COOEnergyAnnualHoursSummary(Energy);
+			COOEnergyAnnualSummary annual = new COOEnergyAnnualSummary(Energy);
+			COOEnergyPerTankSummary perTank = new COOEnergyPerTankSummary(Energy);
+			COOEnergyPerPoundSummary perPound = new COOEnergyPerPoundSummary(Energy);
 				decimal TotalMaintICCalc, TotalMaintFCCalc,
 								TotalOwnICCalc, TotalOwnFCCalc,
 								TotalEnICCalc, TotalEnFCCalc,
@@ -476,11 +474,11 @@ namespace LanleNo
 					{
 						switch (Energy.ICCalc)
 						{
-							case COOEnergyData.ICEnergyCalc.perTank: TotalEnICCalc = three.VCalc(); break;
-							case COOEnergyData.ICEnergyCalc.perPound: TotalEnICCalc = four.VCalc(); break;
-							case COOEnergyData.ICEnergyCalc.perAnnual: TotalEnICCalc = two.VCalc(); break;
-							case COOEnergyData.ICEnergyCalc.perAnnualHours: TotalEnICCalc = one.VCalc(); break;
-							default: TotalEnICCalc = three.VCalc(); break;
+							case COOEnergyData.ICEnergyCalc.perTank: TotalEnICCalc = perTank.VCalc(); break;
+							case COOEnergyData.ICEnergyCalc.perPound: TotalEnICCalc = perPound.VCalc(); break;
+							case COOEnergyData.ICEnergyCalc.perAnnual: TotalEnICCalc = annual.VCalc(); break;
+							case COOEnergyData.ICEnergyCalc.perAnnualHours: TotalEnICCalc = annualHours.VCalc(); break;
+							default: TotalEnICCalc = perTank.VCalc(); break;
 						}
 						// The chosen per-vehicle energy figure becomes annual here, for the whole
 						// fleet. Overrides skip this step.
@@ -763,44 +761,44 @@ namespace LanleNo
 					switch (Energy.ICCalc)
 					{
 						case COOEnergyData.ICEnergyCalc.perTank: 
-							Col1Title = three.Title1; 
-							Col2Title = three.Title2; 
-							Col3Title = three.Title3;
-							CalcDesc = three.CalcDesc;
-							Col1Value = three.Value1;
-							Col2Value = three.Value2;
-							Col3Value = three.Value3;
-							TotalCalc = three.VCalc();
+							Col1Title = perTank.Title1; 
+							Col2Title = perTank.Title2; 
+							Col3Title = perTank.Title3;
+							CalcDesc = perTank.CalcDesc;
+							Col1Value = perTank.Value1;
+							Col2Value = perTank.Value2;
+							Col3Value = perTank.Value3;
+							TotalCalc = perTank.VCalc();
 							break;
 						case COOEnergyData.ICEnergyCalc.perPound: 
-							Col1Title = four.Title1; 
-							Col2Title = four.Title2; 
-							Col3Title = four.Title3;
-							CalcDesc = four.CalcDesc;
-							Col1Value = four.Value1;
-							Col2Value = four.Value2;
-							Col3Value = four.Value3;
-							TotalCalc = four.VCalc();
+							Col1Title = perPound.Title1; 
+							Col2Title = perPound.Title2; 
+							Col3Title = perPound.Title3;
+							CalcDesc = perPound.CalcDesc;
+							Col1Value = perPound.Value1;
+							Col2Value = perPound.Value2;
+							Col3Value = perPound.Value3;
+							TotalCalc = perPound.VCalc();
 							break;
 						case COOEnergyData.ICEnergyCalc.perAnnual: 
-							Col1Title = two.Title1; 
-							Col2Title = two.Title2; 
-							Col3Title = two.Title3;
-							CalcDesc = two.CalcDesc;
-							Col1Value = two.Value1;
-							Col2Value = two.Value2;
-							Col3Value = two.Value3;
-							TotalCalc = two.VCalc();
+							Col1Title = annual.Title1; 
+							Col2Title = annual.Title2; 
+							Col3Title = annual.Title3;
+							CalcDesc = annual.CalcDesc;
+							Col1Value = annual.Value1;
+							Col2Value = annual.Value2;
+							Col3Value = annual.Value3;
+							TotalCalc = annual.VCalc();
 							break;
 						case COOEnergyData.ICEnergyCalc.perAnnualHours: 
-							Col1Title = one.Title1; 
-							Col2Title = one.Title2; 
-							Col3Title = one.Title3;
-							CalcDesc = one.CalcDesc;
-							Col1Value = one.Value1;
-							Col2Value = one.Value2;
-							Col3Value = one.Value3;
-							TotalCalc = one.VCalc();
+							Col1Title = annualHours.Title1; 
+							Col2Title = annualHours.Title2; 
+							Col3Title = annualHours.Title3;
+							CalcDesc = annualHours.CalcDesc;
+							Col1Value = annualHours.Value1;
+							Col2Value = annualHours.Value2;
+							Col3Value = annualHours.Value3;
+							TotalCalc = annualHours.VCalc();
 							break;
 					}
 					SetRect(WritePos.X, WritePos.Y + SmVOffset, SmallColWidth, HeaderSmallHeight - SmVOffset);

@@ -549,9 +549,9 @@ namespace LanleNo.CostOfOwnership
         {
             if (this.Parent == null) return;
 
-            COO pageTabs = tabCOO.Parent as COO;
-            Size clientSize = pageTabs.ClientSize;
-            clientSize.Height -= pageTabs.topBanner.Height;
+            COO owner = tabCOO.Parent as COO;
+            Size clientSize = owner.ClientSize;
+            clientSize.Height -= owner.topBanner.Height;
             tabCOO.Size = clientSize;
 
             foreach (TabPage tab in tabCOO.TabPages)

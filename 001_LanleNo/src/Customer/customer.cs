@@ -258,7 +258,7 @@ namespace LanleNo.Customer
 		{
 			CustProject p = MainForm.getMainForm().contact.customer.Project;
 			txtName.Text = p.Name;
-			nudVehicles.Value = Math.Max(nudVehicles.Minimum, Math.Min(nudVehicles.Maximum, p.nv));
+			nudVehicles.Value = Math.Max(nudVehicles.Minimum, Math.Min(nudVehicles.Maximum, p.NumVehicles));
 			shownVehicles = (int)nudVehicles.Value;
 			ShowScenario();
 			Note.LoadFromData(p.Detail);
@@ -271,7 +271,7 @@ namespace LanleNo.Customer
 			p.Name = txtName.Text;
 			// Only a count changed on this tab goes back: another screen may have changed it since.
 			bool countChanged = shownVehicles != (int)nudVehicles.Value;
-			if (countChanged) p.nv = shownVehicles = (int)nudVehicles.Value;
+			if (countChanged) p.NumVehicles = shownVehicles = (int)nudVehicles.Value;
 			Note.SaveToData();
 			if (countChanged) mf.ChangeVehicleCount();
 		}

@@ -16,7 +16,7 @@ namespace LanleNo.Forms
 		private System.Windows.Forms.Button btnClose;
 		private System.Windows.Forms.Button btnBrowse;
 		private System.Windows.Forms.Button btnEmailProject;
-		private System.Windows.Forms.ColumnHeader lcCoHeader3;
+		private System.Windows.Forms.ColumnHeader lvColHeader3;
 		private System.Windows.Forms.ToolTip ttProject;
 		/// <summary>
 		/// Required designer variable.
@@ -288,7 +288,7 @@ namespace LanleNo.Forms
 			this.lvProject = new System.Windows.Forms.ListView();
 			this.lvColHeader1 = new System.Windows.Forms.ColumnHeader();
 			this.lvColHeader2 = new System.Windows.Forms.ColumnHeader();
-			this.lcCoHeader3 = new System.Windows.Forms.ColumnHeader();
+			this.lvColHeader3 = new System.Windows.Forms.ColumnHeader();
 			this.btnEmailProject = new System.Windows.Forms.Button();
 			this.btnOpenProject = new System.Windows.Forms.Button();
 			this.btnBrowse = new System.Windows.Forms.Button();
@@ -312,7 +312,7 @@ namespace LanleNo.Forms
 			this.lvProject.Columns.AddRange(new System.Windows.Forms.ColumnHeader[] {
             this.lvColHeader1,
             this.lvColHeader2,
-            this.lcCoHeader3});
+            this.lvColHeader3});
 			this.lvProject.FullRowSelect = true;
 			this.lvProject.HideSelection = false;
 			this.lvProject.HoverSelection = true;
@@ -335,10 +335,10 @@ namespace LanleNo.Forms
 			this.lvColHeader2.Text = "Last Modified";
 			this.lvColHeader2.Width = 131;
 			// 
-			// lcCoHeader3
+			// lvColHeader3
 			// 
-			this.lcCoHeader3.Text = "Last Emailed";
-			this.lcCoHeader3.Width = 122;
+			this.lvColHeader3.Text = "Last Emailed";
+			this.lvColHeader3.Width = 122;
 			// 
 			// btnEmailProject
 			// 

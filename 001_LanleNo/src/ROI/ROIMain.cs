@@ -484,8 +484,8 @@ namespace LanleNo.ROI
         /// </summary>
         public void LoadFromData()
         {
-            MainForm contact = MainForm.getMainForm();
-            this.roidata = contact.contact.roi;
+            MainForm form = MainForm.getMainForm();
+            this.roidata = form.contact.roi;
             roidata.InUse = true;
             Labor.LoadFromData();
             Productivity.LoadFromData();

@@ -159,9 +159,7 @@ namespace LanleNo.User_Classes
         }
         public void SetCharger(string cname)
         {
-            ChargerDefinition c = null;
-            c = MainForm.Chargers.Find(cname);
-            _activecharger = c;
+            _activecharger = MainForm.Chargers.Find(cname);
         }
         public string ChargerName
         {
@@ -487,9 +485,9 @@ namespace LanleNo.User_Classes
         {
             get
             {
-                int test = selectedBattery % MAX_BATTERY_COLOURS;
+                int colourIndex = selectedBattery % MAX_BATTERY_COLOURS;
                 Brush b = Brushes.Turquoise;
-                switch (test)
+                switch (colourIndex)
                 {
                     case 0:
                         b = Brushes.Blue;

@@ -1152,11 +1152,11 @@ namespace LanleNo.User_Controls
             if (this.Parent == null)
                 return;
 
-            feasibilityVehicle tabPage = (this.Parent as feasibilityVehicle);
+            feasibilityVehicle vehicleTab = (this.Parent as feasibilityVehicle);
 
-            Size newSize = tabPage.ClientSize;
-            Size margin = tabPage.Base.Size;
-            newSize.Height -= margin.Height;
+            Size newSize = vehicleTab.ClientSize;
+            Size headerSize = vehicleTab.Base.Size;
+            newSize.Height -= headerSize.Height;
             this.ClientSize = newSize;
         }
 

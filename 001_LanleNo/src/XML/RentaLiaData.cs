@@ -45,8 +45,8 @@ namespace LanleNo.XML
         /// </summary>
         public int NumVehicles
         {
-            get { return customer.Project.nv; }
-            set { customer.Project.nv = value; }
+            get { return customer.Project.NumVehicles; }
+            set { customer.Project.NumVehicles = value; }
         }
 
         /// <summary>

@@ -12,20 +12,19 @@ namespace XMLData.XMLCUSTOMER
 	{
 		public ContactDetail	Detail;
 		public string Name = "";
-		private int NumVehicles;
+		private int numVehicles;
 		/// <summary>
-		/// Exposes the private vehicle count under this name; the XML element is still
-		/// "NumVehicles".
+		/// The project's vehicle count, kept in the XML element "NumVehicles".
 		/// </summary>
-		public int nv
+		public int NumVehicles
 		{
 			get
 			{
-				return NumVehicles;
+				return numVehicles;
 			}
 			set
 			{
-				NumVehicles = value;
+				numVehicles = value;
 			}
 		}
 
@@ -41,7 +40,7 @@ namespace XMLData.XMLCUSTOMER
 		{
 			Name = "";
 			// A fresh project counts one vehicle, not zero.
-			NumVehicles = 1;
+			numVehicles = 1;
 			Scenario = General.ScenarioType.FastStandardROI;
 			Detail.ClearData();
 		}
@@ -58,7 +57,7 @@ namespace XMLData.XMLCUSTOMER
 							Name = child.InnerText;
 							break;
 						case "NumVehicles":
-							NumVehicles = Int32.Parse(child.InnerText);
+							numVehicles = Int32.Parse(child.InnerText);
 							break;
 						case "Detail":
 							Detail.LoadData(child);
@@ -79,7 +78,7 @@ namespace XMLData.XMLCUSTOMER
 			tw.WriteStartElement("Project");
 
 				WriteElem(tw, "Name", Name);
-			WriteElem(tw, "NumVehicles", NumVehicles);
+			WriteElem(tw, "NumVehicles", numVehicles);
 			WriteElem(tw, "Scenario", SaveScenario(Scenario));
 			Detail.SaveData(tw);
 			
