@@ -106,8 +106,7 @@ namespace LanleNo
 
         private float AdjustConstant(float orig, float trans)
         {
-            float val = (float)Math.Ceiling(orig * trans);
-            return val;
+            return (float)Math.Ceiling(orig * trans);
         }
 
         /// <summary>

@@ -1130,10 +1130,7 @@ namespace LanleNo
 
 		public grphShiftSchedule GetShiftSchedule()
 		{
-			grphShiftSchedule grphShiftSched = new grphShiftSchedule(contact.feasibility.shiftData);
-	
-
-			return grphShiftSched;
+			return new grphShiftSchedule(contact.feasibility.shiftData);
 		}
 
 		public string GetFacilityName()
@@ -1537,7 +1534,6 @@ namespace LanleNo
         msg.Reserved = 0;
 
         int ret;
-        Exception e;
         if (mapiSession == 0)
         {
             try
@@ -1553,8 +1549,7 @@ namespace LanleNo
             }
             catch (Exception ee)
             {
-                e = ee;
-                MessageBox.Show("Error accessing email client : " + e.Message, "Error",
+                MessageBox.Show("Error accessing email client : " + ee.Message, "Error",
                     MessageBoxButtons.OK);
                 return false;
             }
@@ -1606,8 +1601,7 @@ namespace LanleNo
             }
             catch (Exception ex)
             {
-                e = ex;
-                MessageBox.Show("Error sending email : " + e.Message, "Error",
+                MessageBox.Show("Error sending email : " + ex.Message, "Error",
                     MessageBoxButtons.OK);
                 return false;
             }
@@ -2127,12 +2121,11 @@ namespace LanleNo
 		/// </summary>
 		private string MakeFullName(string sfn)
 		{
-			string full;
 			int pos = sfn.LastIndexOfAny(new char[] {'\\', '/'});
 			if(pos == -1)
 				{	// Just a file name... check
 				if(filePath != "")
-					return full = filePath + "\\" + sfn;
+					return filePath + "\\" + sfn;
 				else
 					return fileName;
 				}

@@ -151,9 +151,7 @@ namespace LanleNo
                 // transPoint scales page coordinates to the PDF page size, as the ratio of the PDF
                 // page rectangle to PgWidth and PgHeight.
                 RectangleF rect = PdfDoc.PageRectangle;
-                float tmpHeight = rect.Height;
-                float tmpWidth = rect.Width;
-                transPoint = new PointF(tmpWidth / PgWidth, tmpHeight / PgHeight);
+                transPoint = new PointF(rect.Width / PgWidth, rect.Height / PgHeight);
             }
             else
             {
@@ -754,15 +752,14 @@ namespace LanleNo
             DrawImage(logos.RentaLia, 50, 50);
             StrToPrint = "Project Notes for " + customerName + " : " + projectName;
 
-            int extraLines;
             Rectangle rect = new Rectangle(LeftMargin, TopMargin, RightMargin - LeftMargin, 40);
             DrawString(StrToPrint, tahoma20pt, Brushes.Black, rect, Centred);
 
             // Notes start 40 units below the top margin to leave room for the heading drawn just
             // above.
-            extraLines = TopMargin + 40;
-            Rectangle noteRect = new Rectangle( LeftMargin, extraLines, RightMargin - LeftMargin, BottomMargin - extraLines);
-            Rectangle availRect = new Rectangle( LeftMargin, extraLines, RightMargin - LeftMargin, BottomMargin - extraLines);
+            int notesTop = TopMargin + 40;
+            Rectangle noteRect = new Rectangle( LeftMargin, notesTop, RightMargin - LeftMargin, BottomMargin - notesTop);
+            Rectangle availRect = new Rectangle( LeftMargin, notesTop, RightMargin - LeftMargin, BottomMargin - notesTop);
 
             MainForm mf = MainForm.getMainForm();
             RentaLiaData contact = mf.contact;
@@ -1123,7 +1120,6 @@ namespace LanleNo
         bool CheckBlock(string title, ContactDetail dtl, ref Rectangle avail, Font selFont, Font titleFont, Brush selBrush)
         {
             int Height = 0;
-            Rectangle paddedRect = new Rectangle( 0, 0, 0, 0);
 
             if (dtl.UseNoteInSummary)
             {
@@ -1154,7 +1150,6 @@ namespace LanleNo
         bool AddBlock(string title, ContactDetail dtl, ref Rectangle avail, Font selFont, Font titleFont, Brush selBrush)
         {
             int Height = 0;
-            Rectangle paddedRect = new Rectangle(0, 0, 0, 0);
 
             if (dtl.UseNoteInSummary)
             {

@@ -98,8 +98,7 @@ namespace C1.C1Pdf
 
 		public void Save(string fileName)
 		{
-			XGraphics g = Gfx;
-			g.Dispose();
+			Gfx.Dispose();
 			gfx = null;
 			doc.Info.Author = info.Author;
 			doc.Info.Creator = info.Creator;

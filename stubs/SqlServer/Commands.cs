@@ -382,7 +382,7 @@ namespace SqlServer
 			{
 				case "VERIFYONLY":
 					if (fileNo > sets.Count) throw new SqlError(3013, "VERIFY DATABASE is terminating abnormally.");
-					foreach (var s in sets) using (var ms = new MemoryStream(s.Data)) if (s.Data.Length < 16 || Encoding.ASCII.GetString(s.Data, 0, 15) != "SQLite format 3") throw new SqlError(3241, "The media family on device '" + disk + "' is incorrectly formed.");
+					foreach (var s in sets) if (s.Data.Length < 16 || Encoding.ASCII.GetString(s.Data, 0, 15) != "SQLite format 3") throw new SqlError(3241, "The media family on device '" + disk + "' is incorrectly formed.");
 					Info(3262, "The backup set on file " + fileNo + " is valid.");
 					Done(0, 0, false);
 					return;

@@ -440,7 +440,6 @@ namespace SqlServer
 				case Tk.Op: Emit(k.Text); p++; return;
 			}
 			// a name, perhaps qualified: a.b.c or a..b
-			int s = p;
 			var parts = new List<string> { k.Text };
 			var quoted = new List<bool> { k.Kind == Tk.QIdent };
 			int q = p + 1;

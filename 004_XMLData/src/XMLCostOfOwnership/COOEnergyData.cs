@@ -58,20 +58,20 @@ namespace XMLData.XMLCostOfOwnership
 			ICOverride		= false;
 			ICCalc			= ICEnergyCalc.perTank;
 			Detail.ClearData();
-			// The defaults come from InitialValues.COO, and the casts convert them to decimal.
-			TanksUsed		= (decimal)InitialValues.COO.TanksUsed;
-			TankCost		= (decimal)InitialValues.COO.TankCost;
-			PoundsPerTank	= (decimal)InitialValues.COO.PoundsPerTank;
-			PoundCost		= (decimal)InitialValues.COO.PoundCost;
-			AnnualCost		= (decimal)InitialValues.COO.AnnualCost;
-			FCHours			= (decimal)InitialValues.COO.FCEnergyHours;
-			FCRate			= (decimal)InitialValues.COO.FCEnergyRate;
+			// The defaults come from InitialValues.COO; the cast converts the int FCEnergyAmps to decimal.
+			TanksUsed		= InitialValues.COO.TanksUsed;
+			TankCost		= InitialValues.COO.TankCost;
+			PoundsPerTank	= InitialValues.COO.PoundsPerTank;
+			PoundCost		= InitialValues.COO.PoundCost;
+			AnnualCost		= InitialValues.COO.AnnualCost;
+			FCHours			= InitialValues.COO.FCEnergyHours;
+			FCRate			= InitialValues.COO.FCEnergyRate;
 			FCVoltage		= InitialValues.COO.Voltage;
 			FCAmps			= (decimal)InitialValues.COO.FCEnergyAmps;
 			FCTotalCost		= 0;
 			FCOverride		= false;
 			AnnualHours		= InitialValues.COO.AnnualHours;
-			PricePerHour	= (decimal)InitialValues.COO.PricePerHour;
+			PricePerHour	= InitialValues.COO.PricePerHour;
 			Workdays		= InitialValues.COO.Workdays;
 
 		}

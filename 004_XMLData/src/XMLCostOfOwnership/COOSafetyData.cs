@@ -34,8 +34,8 @@ namespace XMLData.XMLCostOfOwnership
 			Active			= true;
 			Touched			= false;
 			Detail.ClearData();
-			ICIncidents		= (decimal)InitialValues.COO.ICIncidents;
-			ICIncidentCost	= (decimal)InitialValues.COO.ICIncidentCost;
+			ICIncidents		= InitialValues.COO.ICIncidents;
+			ICIncidentCost	= InitialValues.COO.ICIncidentCost;
 			ICReduction		= 0;
 			ICTotal			= 0;
 			ICOverride		= false;
