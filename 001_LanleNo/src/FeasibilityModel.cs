@@ -16,8 +16,8 @@ namespace LanleNo
         private const int TIMESTEP = 2;
         private const int MINUTES_PER_DAY = 1440;
         /// <summary>
-        /// Steps per hour is (1440 / 2) / 24 = 30, so every "/ 30.0" below turns a per-hour amount
-        /// into the amount for one 2-minute step.
+        /// Steps per hour is (1440 / 2) / 24 = 30, so dividing by it turns a per-hour amount into
+        /// the amount for one 2-minute step.
         /// </summary>
         private const int STEPS_PER_HOUR = (MINUTES_PER_DAY / TIMESTEP) / 24;
 
@@ -395,7 +395,7 @@ namespace LanleNo
             double trkAmps = 0.0;
             double trkAmperesHours = 0.0;
             double energyProfilePower = 0.0;
-            double dropPerAmpetesHour = 0.0;
+            double chargeAmps = 0.0;
 
             // There is one point per 2-minute step, e.g. 7 days * 30 * 24 = 5040 points.
             int DataPoints = VehicleData.GraphLengthDays * STEPS_PER_HOUR * 24;
@@ -481,14 +481,14 @@ namespace LanleNo
                         {
                             // The profile value is per step, so it is multiplied by 30 here to
                             // undo the / 30 below.
-                            watts = feas.AmpPower(VehicleData.EnergyProfile, numminutes, 2) * 30;
+                            watts = feas.AmpPower(VehicleData.EnergyProfile, numminutes, TIMESTEP) * STEPS_PER_HOUR;
                         }
                         else
                             watts = VehicleData.AmpPower;
 
                         // watts holds Ah per hour at this point, so dividing by 30 gives the Ah
                         // drawn in one step.
-                        trkA = trkA - (watts / 30.0);
+                        trkA = trkA - (watts / STEPS_PER_HOUR);
 
                     }
                     else if (isCustomDefinition) // Between Shifts or during a break
@@ -509,14 +509,14 @@ namespace LanleNo
                             // Above 0%-50% Charge Battery Charges at full rate for time specified
                             if (charge <= 0.5 && charge > 0.0)
                             {
-                                trkA = trkA + ((totalChargeRate / 30.0));
-                                trkAmps = (totalChargeRate / 30.0) / VehicleData.Ahr;
+                                trkA = trkA + ((totalChargeRate / STEPS_PER_HOUR));
+                                trkAmps = (totalChargeRate / STEPS_PER_HOUR) / VehicleData.Ahr;
                             }
 
                             // Above 50% and Below 90% Taper Charge on the Battery between Shifts
                             if (charge > 0.5 && charge <= 0.9)
                             {
-                                chargerAmps = ((totalChargeRate / 30.0) / (Ahr));
+                                chargerAmps = ((totalChargeRate / STEPS_PER_HOUR) / (Ahr));
                                 // The taper meets the full rate at 50%: (0.4^2) / 0.1827 + 0.125 ≈
                                 // 1.0. It falls to the 0.125 floor at 90%.
                                 trkAmps = (((0.9 - charge) * (0.9 - charge))
@@ -530,7 +530,7 @@ namespace LanleNo
                             // Above 90% and less then 100% Taper charge on the battery between Shifts
                             if (charge > 0.9 && charge < 1.0)
                             {
-                                chargerAmps = ((totalChargeRate / 30.0) / (Ahr));
+                                chargerAmps = ((totalChargeRate / STEPS_PER_HOUR) / (Ahr));
                                 trkAmps = chargerAmps * (0.125);
                                 trkA = ((charge + trkAmps) * Ahr);
 
@@ -540,9 +540,9 @@ namespace LanleNo
 
                             // This goes back from Ah per step to amps over an hour, and then to
                             // watts using volts times 1.2.
-                            dropPerAmpetesHour = trkAmperesHours * 30;
+                            chargeAmps = trkAmperesHours * STEPS_PER_HOUR;
                             // 1.2 Typical DropFactor10 
-                            energyProfilePower = (dropPerAmpetesHour) * ((VehicleData.Volts) * 1.200);
+                            energyProfilePower = (chargeAmps) * ((VehicleData.Volts) * 1.200);
 
                             // 0.819 is an OFF LINE CALCULATION for efficiency 
                             output.DataSetPower[i] = (energyProfilePower / 0.819) / 1000.0;

@@ -177,10 +177,10 @@ namespace LanleNo
 		/// </summary>
 		public void AddVehicle(VehicleData vehicle, int graphdays)
 		{
-			int c = vehicle.GraphLengthDays;
+			int savedLength = vehicle.GraphLengthDays;
 			vehicle.GraphLengthDays = graphdays;
 			AddVehicle(vehicle);
-			vehicle.GraphLengthDays = c;
+			vehicle.GraphLengthDays = savedLength;
 		}
 		public void AddVehicle(VehicleData vehicle)
 		{
@@ -192,7 +192,7 @@ namespace LanleNo
 		/// </summary>
 		public void Print(Graphics g)
 		{
-			// just like code on ProductPrinter.cs
+			// just like code on ProposalPrinter.cs
 			if(!PrinterBase.currentlyPrinting && vehicleQueue.Count > 0 && shiftSchedule != null)
 			{
 				// Keeps PrintReportPage from replacing replG with e.Graphics.
@@ -281,7 +281,7 @@ namespace LanleNo
 			{
 				if (!OKToPrint)
 					return false;
-				// just like code on ProductPrinter.cs
+				// just like code on ProposalPrinter.cs
 				if(!PrinterBase.currentlyPrinting && vehicleQueue.Count > 0 && shiftSchedule != null)
 					PrintDoc.Print();
 				return true;
@@ -498,7 +498,7 @@ namespace LanleNo
 			else
 				fs += ".";
 			fs = string.Format(fs, idx + 1, sd.Start, sd.End);
-			return fs.ToString();
+			return fs;
 		}
 		private string FormatBreakTime(XMLData.XMLFEASIBILITY.ScheduleData sd, int idx, int bdx)
 		{
@@ -512,7 +512,7 @@ namespace LanleNo
 					s += " Finish during break.";
 				fs = string.Format(s, bdx + 1, sd.BreakData[bdx].Start, sd.BreakData[bdx].Duration);
 			}
-			return fs.ToString();
+			return fs;
 		}
 
 		private void PrintReportHeader()
@@ -752,7 +752,7 @@ namespace LanleNo
 			}
 			int startOfX  = EnergyProfile.IndexFromTime(startOfDay);
 			int xv = startOfX;
-			for (int i = 0; i < 1440; i++)
+			for (int i = 0; i < EnergyProfile.MinutesInDay; i++)
 			{
 				sc[0].X.Add(i);
 				// Per-minute draw times 60 gives the plotted AHR value.
@@ -768,7 +768,7 @@ namespace LanleNo
 					chartAvg.ChartArea.AxisX.ValueLabels.Add(vl);
 				}
 				xv++;
-				if (xv >= 1440)
+				if (xv >= EnergyProfile.MinutesInDay)
 					xv = 0;
 			}
 
@@ -814,16 +814,16 @@ namespace LanleNo
 			// Set Alarm zones to display working/non-working time
 			int starti = EnergyProfile.IndexFromTime(StartTime) - EnergyProfile.IndexFromTime(StartOfWorking);
 			if (starti < 0)
-				starti += 1440;
+				starti += EnergyProfile.MinutesInDay;
 			int endi = EnergyProfile.IndexFromTime(EndTime) - EnergyProfile.IndexFromTime(StartOfWorking);
 			if (endi < 0)
-				endi += 1440;
+				endi += EnergyProfile.MinutesInDay;
 			// A span that crosses the chart's end is split into a zone up to 1439 and another from
 			// 0.
 			if (starti > endi)
 			{
 				// Split into 2 pieces
-				CreateAlarmZone(starti, 1439);
+				CreateAlarmZone(starti, EnergyProfile.MinutesInDay - 1);
 				starti = 0;
 			}
 			CreateAlarmZone(starti, endi);

@@ -226,7 +226,7 @@ namespace LanleNo.User_Controls
             proposalData = mf.contact.proposal;
             // Row 0 is the header; vehicle vdx is shown on row vdx + 1, and AfterEdit relies on
             // that mapping.
-            PropGrid.Rows.Count = 9;
+            PropGrid.Rows.Count = ScheduleDefaults.MAXVEHICLES + 1;
             for (int vdx = 0; vdx < ScheduleDefaults.MAXVEHICLES; vdx++)
             {
                 try

@@ -154,8 +154,8 @@ namespace LanleNo.XML
             // each fill their own index in file order.
             int vCount = 0;
             int sCount = 0;
-            int bCount = 0;
-            int iCount = 0;
+            int powerDrawCount = 0;
+            int batteriesCount = 0;
             foreach (XmlNode node in docNode.ChildNodes)
             {
                 if (node.NodeType == XmlNodeType.Element)
@@ -198,13 +198,13 @@ namespace LanleNo.XML
                         case "PowerDraw":
                             // PowerDraw elements carry no index; their order in the file decides
                             // which shift each value belongs to.
-                            shiftData.SetPowerDraw(bCount++, double.Parse(node.InnerText));
+                            shiftData.SetPowerDraw(powerDrawCount++, double.Parse(node.InnerText));
                             break;
                         case "UseBatteriesPerShift":
                             shiftData.UseBatteriesPerShift = bool.Parse(node.InnerText);
                             break;
                         case "BatteriesPerShift":
-                            shiftData.SetBatteriesPerShift(iCount++, double.Parse(node.InnerText));
+                            shiftData.SetBatteriesPerShift(batteriesCount++, double.Parse(node.InnerText));
                             break;
                         case "EnergyProfile":
                             LoadEnergyProfile(node);
@@ -572,8 +572,8 @@ namespace LanleNo.XML
         {
             ShiftScheduleData cs = new ShiftScheduleData();
             int sCount = 0;
-            int bCount = 0;
-            int iCount = 0;
+            int powerDrawCount = 0;
+            int batteriesCount = 0;
             foreach (XmlNode node in customShiftNode.ChildNodes)
             {
                 if (node.NodeType == XmlNodeType.Element)
@@ -605,13 +605,13 @@ namespace LanleNo.XML
                             // Custom shifts are saved with NUMSHIFTS PowerDraw entries but the
                             // main schedule with NumberOfShifts; the index counter follows
                             // whichever count the file holds.
-                            cs.SetPowerDraw(bCount++, double.Parse(node.InnerText));
+                            cs.SetPowerDraw(powerDrawCount++, double.Parse(node.InnerText));
                             break;
                         case "UseBatteriesPerShift":
                             cs.UseBatteriesPerShift = bool.Parse(node.InnerText);
                             break;
                         case "BatteriesPerShift":
-                            cs.SetBatteriesPerShift(iCount++, double.Parse(node.InnerText));
+                            cs.SetBatteriesPerShift(batteriesCount++, double.Parse(node.InnerText));
                             break;
                         default:
                             break;
@@ -798,7 +798,7 @@ namespace LanleNo.XML
             if (currentProfile != null)
             {
                 // Wraps the start into one day of 1440 minutes, e.g. minute 1500 becomes 60.
-                Minute %= 1440;
+                Minute %= EnergyProfile.MinutesInDay;
                 for (int i = 0; i < Period; i++)
                 {
                     int idx = Minute + i;
