@@ -81,7 +81,7 @@ Partial Public Class ChargerLogRecord
         Get
             ' This is the begin SOC as it came from the recorder, kept apart from the computed
             ' iSOCCalc.
-            Return CInt(Me.BeginState)
+            Return BeginState
         End Get
     End Property
 
@@ -156,7 +156,7 @@ Partial Public Class ChargerLogRecord
                 tmpInt = Me.ChargeStartTimeAfterMidnight
                 tmpSTime = CDbl(tmpInt)
                 ' Convert minutes since midnight to days
-                tmpSTime = CDbl(tmpSTime / (24 * 60))
+                tmpSTime = tmpSTime / (24 * 60)
                 tmpSDate += tmpSTime
                 Return Date.FromOADate(tmpSDate)
             Catch ex As Exception
@@ -184,10 +184,10 @@ Partial Public Class ChargerLogRecord
                                     ByVal cap As Integer, _
                                     ByVal eff As Integer) As Integer
         Dim ans As Double
-        Dim ddd As Double = CDbl(ahr)
-        Dim cccap As Double = CDbl(cap)
-        Dim sssoc As Double = CDbl(ssoc)
-        ans = sssoc + ddd / cccap * CDbl(eff)
+        Dim ahrD As Double = CDbl(ahr)
+        Dim capD As Double = CDbl(cap)
+        Dim startSoc As Double = CDbl(ssoc)
+        ans = startSoc + ahrD / capD * CDbl(eff)
         Try
             Return CInt(ans)
         Catch ex As Exception
@@ -203,11 +203,11 @@ Partial Public Class ChargerLogRecord
                                     ByVal ahr As Integer, _
                                     ByVal cap As Integer, _
                                     ByVal eff As Integer) As Integer
-        Dim ddd, cccap As Double
-        Dim eeesoc As Double = CDbl(esoc)
-        ddd = CDbl(ahr)
-        cccap = CDbl(cap)
-        Dim ans As Double = eeesoc - ddd / cccap * CDbl(eff)
+        Dim ahrD, capD As Double
+        Dim endSoc As Double = CDbl(esoc)
+        ahrD = CDbl(ahr)
+        capD = CDbl(cap)
+        Dim ans As Double = endSoc - ahrD / capD * CDbl(eff)
         Try
             Return CInt(ans)
         Catch ex As Exception

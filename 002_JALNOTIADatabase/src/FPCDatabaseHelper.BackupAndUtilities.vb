@@ -129,11 +129,11 @@ Partial Public Class FPCDatabaseHelper
 #End Region
 
     Public Shared Function NormalizeShiftTimeToMinutes(ByVal shiftTime As Date) As Integer
-        Dim nweTime As Date = New Date(1958, 1, 17)
+        Dim shiftBaseDate As Date = New Date(1958, 1, 17)
         Dim ts As TimeSpan
 
         ' Shift times are kept on 17 Jan 1958; a time on the next day gives 1440 or more.
-        ts = shiftTime.Subtract(nweTime)
+        ts = shiftTime.Subtract(shiftBaseDate)
         If ts.TotalMinutes < 0 Then
             Return -1
         Else

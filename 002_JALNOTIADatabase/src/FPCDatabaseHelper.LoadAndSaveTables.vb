@@ -164,10 +164,10 @@ Partial Public Class FPCDatabaseHelper
 
     Private Sub LoadLogAudit()
 
-        Dim daExceptionReport As New LogAuditTableAdapter
-        daExceptionReport.Connection = dbc
+        Dim daLogAudit As New LogAuditTableAdapter
+        daLogAudit.Connection = dbc
         Try
-            daExceptionReport.Fill(ds.LogAudit)
+            daLogAudit.Fill(ds.LogAudit)
         Catch exConstraint As System.Data.ConstraintException
             Throw New Exception("Constraint error: " & ds.LogAudit.Rows(0).RowError)
         End Try
@@ -485,32 +485,32 @@ Partial Public Class FPCDatabaseHelper
     ''' from the settings and opens it before running.
     ''' </summary>
     Public Shared Sub ClearExceptionLogDateRange(ByVal stgs As Settings.DataManagerSettings, ByVal sd As Date, ByVal ed As Date)
-        Dim sqlDeleteExportLog As New SqlClient.SqlCommand
+        Dim sqlDeleteExceptionLog As New SqlClient.SqlCommand
 
-        sqlDeleteExportLog.Connection = GetDBConnection(stgs.SQLDBName, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
+        sqlDeleteExceptionLog.Connection = GetDBConnection(stgs.SQLDBName, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
         ' Both bounds are set to midnight, so the range covers sd 00:00:00 through ed 00:00:00.
         ' For example, a row at 09:00 on ed is kept, while one at 09:00 on sd is deleted. The
         ' dates are written as yyyy-MM-dd so the text does not follow the current culture's date
         ' format.
-        sqlDeleteExportLog.CommandText = "DELETE FROM ExceptionLog WHERE ((excdate >= CONVERT(DATETIME, '" & _
+        sqlDeleteExceptionLog.CommandText = "DELETE FROM ExceptionLog WHERE ((excdate >= CONVERT(DATETIME, '" & _
                sd.ToString("yyyy-MM-dd") & " 00:00:00', 102)) AND " & _
                " (excdate <= CONVERT(DATETIME, '" & _
                ed.ToString("yyyy-MM-dd") & " 00:00:00', 102)))"
 
-        sqlDeleteExportLog.Connection.Open()
-        sqlDeleteExportLog.ExecuteNonQuery()
+        sqlDeleteExceptionLog.Connection.Open()
+        sqlDeleteExceptionLog.ExecuteNonQuery()
     End Sub
     ''' <summary>
     ''' Deletes every ExceptionLog row, with no date limit.
     ''' </summary>
     Public Shared Sub ClearExceptionLog(ByVal stgs As Settings.DataManagerSettings)
-        Dim sqlDeleteExportLog As New SqlClient.SqlCommand
+        Dim sqlDeleteExceptionLog As New SqlClient.SqlCommand
 
-        sqlDeleteExportLog.Connection = GetDBConnection(stgs.SQLDBName, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
-        sqlDeleteExportLog.CommandText = "DELETE FROM ExceptionLog "
+        sqlDeleteExceptionLog.Connection = GetDBConnection(stgs.SQLDBName, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
+        sqlDeleteExceptionLog.CommandText = "DELETE FROM ExceptionLog "
 
-        sqlDeleteExportLog.Connection.Open()
-        sqlDeleteExportLog.ExecuteNonQuery()
+        sqlDeleteExceptionLog.Connection.Open()
+        sqlDeleteExceptionLog.ExecuteNonQuery()
     End Sub
 
     Public Sub SaveExceptionParameters(ByVal parameters As FastwareSQL.ExceptionParameterDataTable)
@@ -579,7 +579,7 @@ Partial Public Class FPCDatabaseHelper
     ''' GetFirstRecordDate_BIN_Charger.
     ''' </summary>
     Shared Function GetOldestChargerDataBIN(ByVal stgs As Settings.DataManagerSettings, ByVal cList As List(Of String)) As Date
-        Dim cid As String
+        Dim bin As String
         Dim dbc As SqlClient.SqlConnection = GetDBConnection(stgs.SQLDBName, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
         Dim oldestDate As Date = Date.Now
         Dim firstDate As Date
@@ -589,8 +589,8 @@ Partial Public Class FPCDatabaseHelper
             dbc.Open()
             da = New MaxDataExpTableAdapter
             da.Connection = dbc
-            For Each cid In cList
-                firstDate = da.GetFirstRecordDate_BIN_Charger(cid)
+            For Each bin In cList
+                firstDate = da.GetFirstRecordDate_BIN_Charger(bin)
                 If firstDate.Ticks > 0 AndAlso firstDate < oldestDate Then
                     oldestDate = firstDate
                 End If

@@ -371,7 +371,7 @@ Partial Public Class FPCDatabaseHelper
 
     Public Function CheckDBVersionUpgrade(ByVal stgs As DataManagerSettings) As Boolean
         Dim rv As Boolean = True
-        Dim [continue] As Boolean = False
+        Dim unknownVersion As Boolean = False
         Dim v3_00 As Boolean = False
         Dim v3_01 As Boolean = False
         Dim v3_10 As Boolean = False
@@ -413,9 +413,9 @@ Partial Public Class FPCDatabaseHelper
             End If
 
             Try
-                ' continue stays True when InfoID is not 1, when Version is null, or when the
+                ' unknownVersion stays True when InfoID is not 1, when Version is null, or when the
                 ' version is unknown. Those cases return False below without upgrading.
-                [continue] = True
+                unknownVersion = True
                 ' The throws for 3.42 and 3.43 below are caught by this inner handler. It then
                 ' treats the database as 3.00 and runs every step. A missing info row (InfoID
                 ' read on Nothing) ends up there too.
@@ -423,7 +423,7 @@ Partial Public Class FPCDatabaseHelper
                     If oldinforow.IsVersionNull Then
                         v3_00 = True
                     Else
-                        [continue] = False
+                        unknownVersion = False
                         oldversion = oldinforow.Version
                         Select Case oldversion
                             Case "3.00"
@@ -457,7 +457,7 @@ Partial Public Class FPCDatabaseHelper
                             Case SQL_DATABASE_VERSION
                                 up2date = True
                             Case Else
-                                [continue] = True
+                                unknownVersion = True
                         End Select
                     End If
                 End If
@@ -491,7 +491,7 @@ Partial Public Class FPCDatabaseHelper
                 End Try
                 Return True
 
-            ElseIf [continue] Then    'hungup during build step
+            ElseIf unknownVersion Then    'hungup during build step
                 Try
                     dbc.Close()
                 Catch e As Exception
@@ -585,13 +585,13 @@ Partial Public Class FPCDatabaseHelper
 
     Private Function CreateDatasetSub() As FastwareSQL
         Dim msg As String = String.Empty
-        Dim mustUpdate As Boolean = False
+        Dim updated As Boolean = False
 
         Try
-            mustUpdate = MakeDBCurrent(Me.DBName)
+            updated = MakeDBCurrent(Me.DBName)
             ' Here a False from MakeDBCurrent makes CreateDataset return Nothing.
             ' CreateDatasetDateRange throws instead.
-            If mustUpdate = False Then
+            If updated = False Then
                 Return Nothing
             End If
 

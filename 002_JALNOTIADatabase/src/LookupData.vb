@@ -23,7 +23,7 @@ Friend Class LookupData
         Dim spos As Integer = 0
         Dim lim As Integer = rec.Length - 1
         Dim fieldcount As Integer = 0
-        Dim tf As Integer = 0
+        Dim sepPos As Integer = 0
         Dim s As String = ""
         Dim fldlen As Integer = 0
 
@@ -31,16 +31,16 @@ Friend Class LookupData
         ' skip field if comment marker at start
         If rec.Length < 1 Or rec.Substring(0, 1) = "#" Then Return False
 
-        tf = rec.IndexOf(",")
-        While tf <> -1 And cpos < (rec.Length - 1)
-            s = rec.Substring(cpos, tf - cpos)
+        sepPos = rec.IndexOf(",")
+        While sepPos <> -1 And cpos < (rec.Length - 1)
+            s = rec.Substring(cpos, sepPos - cpos)
             Select Case fieldcount
                 Case 0 : id = CType(s, Integer)
                 Case 1 : name = s
                 Case Else : GoTo bFound
             End Select
             fieldcount += 1
-            cpos = tf + 1
+            cpos = sepPos + 1
             If cpos >= rec.Length Then
                 If fieldcount > 1 Then
                     Exit While
@@ -48,8 +48,8 @@ Friend Class LookupData
                     Return False
                 End If
             End If
-            tf = rec.IndexOf(",", cpos)
-            If tf = -1 Then tf = rec.Length
+            sepPos = rec.IndexOf(",", cpos)
+            If sepPos = -1 Then sepPos = rec.Length
         End While
 bFound:
         Return True

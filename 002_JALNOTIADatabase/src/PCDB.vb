@@ -208,7 +208,7 @@ newInfo:
         Try
             ' add a new record into the database info
             Dim strSQL As String = "INSERT INTO DATABASEINFO VALUES ( '1' , ? , ? , " & _
-                   strNow & " , " & strNow & " , '" & "3.00" & "' ); "
+                   strNow & " , " & strNow & " , '" & DATABASE_VERSION & "' ); "
             Dim cmd As OleDbCommand = New OleDbCommand(strSQL, dbc)
             ' OLE DB parameters are bound by position, not by name. These two must stay in the
             ' same order as the ? marks: customer first, then description.
@@ -234,7 +234,7 @@ newInfo:
         Try
             ' add a new record into the database info
             Dim strSQL As String = "INSERT INTO DATABASEINFO VALUES ( '1' , '' , '' , " & _
-                   strNow & " , " & strNow & " , '" & "3.00" & "' ); "
+                   strNow & " , " & strNow & " , '" & DATABASE_VERSION & "' ); "
             ' Runs on the module connection db, not on a passed connection.
             Dim cmd As OleDbCommand = New OleDbCommand(strSQL, db)
             cmd.ExecuteNonQuery()
@@ -467,23 +467,22 @@ newInfo:
         Return LastError
     End Function
 
-    Private Function ReplaceTable(ByVal dbname As String, ByVal dbc As OleDb.OleDbConnection, ByVal ddlname As String) As Boolean
+    Private Function ReplaceTable(ByVal tbname As String, ByVal dbc As OleDb.OleDbConnection, ByVal ddlname As String) As Boolean
         Try
-            ' The parameter named dbname is the table name here. An existing table is dropped
-            ' before it is recreated, so its data is not kept.
-            If TableExists(dbname, dbc) Then
-                DeleteTable(dbname, dbc)
+            ' An existing table is dropped before it is recreated, so its data is not kept.
+            If TableExists(tbname, dbc) Then
+                DeleteTable(tbname, dbc)
             End If
-            Return CreateTable(dbname, ddlname, dbc)
+            Return CreateTable(tbname, ddlname, dbc)
         Catch e As Exception
             LastError = "Replace Table : " & e.Message
             Return False
         End Try
 
     End Function
-    Private Sub DeleteTable(ByVal dbname As String, ByVal dbc As OleDb.OleDbConnection)
+    Private Sub DeleteTable(ByVal tbname As String, ByVal dbc As OleDb.OleDbConnection)
         ' Exceptions are not caught here; the caller's Try handles them.
-        Dim sqlstring As String = "DROP TABLE " & dbname & ";"
+        Dim sqlstring As String = "DROP TABLE " & tbname & ";"
         Dim cmd1 As OleDbCommand = New OleDbCommand(sqlstring, dbc)
         cmd1.ExecuteNonQuery()
     End Sub
@@ -492,9 +491,9 @@ newInfo:
         ' The existence probe reads every row of the table. Any failure, including an absent
         ' table, returns false and also overwrites LastError.
         da = New OleDbDataAdapter("SELECT " & tbname & ".* FROM " & tbname & ";", dbc)
-        Dim maxdatat As DataTable = New DataTable
+        Dim probe As DataTable = New DataTable
         Try
-            da.Fill(maxdatat)
+            da.Fill(probe)
         Catch ecdt As Exception
             LastError = "Table Exists : " & ecdt.Message
             Return False
@@ -621,8 +620,8 @@ nextone:
     Public Function GetAppDir() As String
         Dim asm As System.Reflection.Assembly
         Dim defdir As String
-        Dim x As Integer
-        Dim step1 As Integer
+        Dim slashPos As Integer
+        Dim cutPos As Integer
 
         asm = System.Reflection.Assembly.GetExecutingAssembly()
         ' This is the location of the assembly holding this module, which need not be the folder
@@ -631,18 +630,18 @@ nextone:
         ' Finds the last backslash in the assembly path. Example: "C:\App\bin\Lib.dll" gives
         ' "C:\App\bin\". The trailing backslash is needed because the DDL paths are appended with
         ' no separator.
-        x = defdir.IndexOf("\")
-        step1 = 0
+        slashPos = defdir.IndexOf("\")
+        cutPos = 0
 
-        While x <> -1
-            step1 = x + 1
-            x = defdir.IndexOf("\", step1)
+        While slashPos <> -1
+            cutPos = slashPos + 1
+            slashPos = defdir.IndexOf("\", cutPos)
         End While
         ' With no backslash in the path, the whole location is returned unchanged.
-        If step1 = 0 Then
+        If cutPos = 0 Then
             Return defdir
         Else
-            Return defdir.Substring(0, step1)
+            Return defdir.Substring(0, cutPos)
         End If
 
     End Function
@@ -670,11 +669,10 @@ nextone:
                     If Not term.ParseRecord(s) Then
                         GoTo next1
                     End If
-                    ' The id is concatenated as a quoted literal after Convert.ToInt32, so an id
-                    ' that is not an integer throws and ends the load. The name goes through a
-                    ' parameter, so an apostrophe in it does not end the string literal.
+                    ' The name goes through a parameter, so an apostrophe in it does not end the
+                    ' string literal.
                     sql = "INSERT INTO TERMINATION VALUES ( '" + _
-                    CStr(Convert.ToInt32(term.id)) + "' , ?)"
+                    CStr(term.id) + "' , ?)"
                     Dim cmd1 As OleDbCommand = New OleDbCommand(sql, PCDB.db)
                     cmd1.Parameters.AddWithValue("@name", If(term.name, ""))
                     cmd1.ExecuteNonQuery()
@@ -739,20 +737,20 @@ next1:
             Return False
         End Try
         Dim sql As String
-        Dim mfg As LookupData = New LookupData
+        Dim model As LookupData = New LookupData
 
         Try
             s = r.ReadLine()
             While Not s Is Nothing
                 If s.IndexOf("#") <> 0 Then
                     'parse the record. if there is a parse error then skip
-                    If Not mfg.ParseRecord(s) Then
+                    If Not model.ParseRecord(s) Then
                         GoTo next1
                     End If
                     sql = "INSERT INTO ChargerModel VALUES ( '" + _
-                    Convert.ToString(mfg.id) + "' , ?)"
+                    Convert.ToString(model.id) + "' , ?)"
                     Dim cmd1 As OleDbCommand = New OleDbCommand(sql, PCDB.db)
-                    cmd1.Parameters.AddWithValue("@name", If(mfg.name, ""))
+                    cmd1.Parameters.AddWithValue("@name", If(model.name, ""))
                     cmd1.ExecuteNonQuery()
                 End If
 next1:
@@ -760,7 +758,7 @@ next1:
             End While
         Catch e As Exception
             LastError = "LoadChargerModelData : Error inserting charger model data " _
-            & mfg.id & "-" & mfg.name & " : " & e.Message
+            & model.id & "-" & model.name & " : " & e.Message
             Return False
         End Try
         Return True
