@@ -204,7 +204,7 @@ Public Class ChargerHeader2
     Public Function UploadDateTime() As DateTime
         Dim sm, sd, sh, smin As Integer
         Dim syy As Integer
-        Dim dt, t As DateTime
+        Dim dt As DateTime
 
         Try
             ' The century is fixed at 2000, so only years 2000-2099 can result. Seconds in
@@ -214,8 +214,7 @@ Public Class ChargerHeader2
             sd = Convert.ToInt32(UploadDate.Substring(2, 2))
             sh = Convert.ToInt32(UploadTime.Substring(0, 2))
             smin = Convert.ToInt32(UploadTime.Substring(2, 2))
-            t = New DateTime(syy, sm, sd, sh, smin, 0)
-            dt = t
+            dt = New DateTime(syy, sm, sd, sh, smin, 0)
         Catch ex As Exception
             ' DateTime(0) is DateTime.MinValue and is returned for any malformed or
             ' out-of-range date or time. The "010100" defaults still parse before any header
@@ -424,7 +423,7 @@ Partial Public Class ChargerLogRecord2
 
     Public ReadOnly Property StartSOCRecorded() As Integer
         Get
-            Return Convert.ToInt32(BeginState)
+            Return BeginState
         End Get
     End Property
 

@@ -127,7 +127,7 @@ Public Class ChargerLogV1
         Recs = New List(Of ChargerLogRecord2)
 
         Dim CLF As New ChargerLogFormat2()
-        Dim lstr As String = CStr(ir.ReadLine)
+        Dim lstr As String = ir.ReadLine
 
         CInfo = New ChargerHeader2()
         If lstr Is Nothing Then
@@ -147,7 +147,7 @@ Public Class ChargerLogV1
 
             End If
 
-            lstr = CStr(ir.ReadLine)  ' get next line up or exit if none
+            lstr = ir.ReadLine  ' get next line up or exit if none
 
             ' process body- the main reason for this whole file!
             If lstr IsNot Nothing And Not CInfo.HeaderRecUsed Then
@@ -173,7 +173,7 @@ Public Class ChargerLogV1
                     ' drop current record if bad data
 
                 End Try
-                lstr = CStr(ir.ReadLine)
+                lstr = ir.ReadLine
             End While
 
         End If

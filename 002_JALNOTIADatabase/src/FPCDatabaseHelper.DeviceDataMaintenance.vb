@@ -15,7 +15,7 @@ Partial Public Class FPCDatabaseHelper
     ''' if the file cannot be read.
     ''' </summary>
     Private Shared Function CustomizeDBCommands(ByVal dbp As String, ByVal usedbp As Boolean, _
-            ByVal dbn As String, ByVal usedbn As String, _
+            ByVal dbn As String, ByVal usedbn As Boolean, _
             ByVal fnmdf As String, ByVal usefnmdf As Boolean, _
             ByVal fnldf As String, ByVal usefnldf As Boolean, _
             ByVal cmdfile As String) As Queue

@@ -465,8 +465,7 @@ Partial Public Class FPCDatabaseHelper
     End Function
 
     Private Shared Sub AddFolderAccessRule(ByVal fn As String)
-        Dim myFolderSecurity As New DirectorySecurity()
-        myFolderSecurity = Directory.GetAccessControl(fn)
+        Dim myFolderSecurity As DirectorySecurity = Directory.GetAccessControl(fn)
         myFolderSecurity.AddAccessRule(Get_FSA_Rule_Everyone())
         Directory.SetAccessControl(fn, myFolderSecurity)
     End Sub

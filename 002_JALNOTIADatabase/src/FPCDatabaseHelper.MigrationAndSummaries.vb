@@ -522,12 +522,11 @@ Partial Public Class FPCDatabaseHelper
     Public Shared Function GetExceptionMaxData(ByVal stgs As Settings.DataManagerSettings, ByVal sd As Date, ByVal ed As Date, ByVal bin As String) As FastwareSQL.MaxDataExpDataTable
 
         Dim fdb As FPCDatabaseHelper
-        Dim ds As JALNOTIA.Database.FastwareSQL
 
         Try
             fdb = New FPCDatabaseHelper
             'Create an empty dataset
-            ds = fdb.CreateDatasetEmpty(stgs)
+            fdb.CreateDatasetEmpty(stgs)
             'Retrieve maxdata records and return them to the calling 
             'procedure.
             fdb.GetMaxData(bin, sd, ed)

@@ -165,8 +165,7 @@ Partial Public Class FPCDatabaseHelper
         Dim devices As Collection
         Try
             devices = GetAllDevices(stgs)
-            Dim count As Integer = devices.Count
-            Return count
+            Return devices.Count
         Catch ex As Exception
             Return -1
         End Try
@@ -391,7 +390,6 @@ Partial Public Class FPCDatabaseHelper
         ' Database: Version: Created: Last Modified: Audit:
         Dim ret(3) As String
         ' ret always holds four lines: summary, counts, files, version.
-        Dim result As String = String.Empty
         Try
             Dim dbi As FastwareSQL.DatabaseInfoDataTable
             dbi = GetDBInfo(dbName, stgs)
@@ -404,8 +402,7 @@ Partial Public Class FPCDatabaseHelper
             Dim dbs As System.Data.DataSet
             dbs = GetSQLInfo(dbName, stgs)
 
-            result = "Database: " & dbName & "   Cust: " & dbi(0).Customer & "   Desc: " & dbi(0).Description & " Size: " & dbs.Tables(0).Rows(0).Item("db_size").ToString
-            ret(0) = result
+            ret(0) = "Database: " & dbName & "   Cust: " & dbi(0).Customer & "   Desc: " & dbi(0).Description & " Size: " & dbs.Tables(0).Rows(0).Item("db_size").ToString
             ret(1) = GetDatabaseStatus(dbName, stgs)
             ' Format of the file table: one row per file (name, filename, size),
             ' data file first, then log file

@@ -677,8 +677,7 @@ Friend Module LogFunctions
     ''' </summary>
     ''' <returns>1 Jan 2000</returns>
     Public Function DefaultDate() As Date
-        Dim dd As New Date(2000, 1, 1)
-        Return dd
+        Return New Date(2000, 1, 1)
     End Function
 
 End Module

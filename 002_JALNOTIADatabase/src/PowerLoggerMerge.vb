@@ -189,7 +189,7 @@ Public Class PowerLoggerMerge
                             n -= 1
                         End While
                         If found Then
-                            If charge.rectype = "C" AndAlso charge.tct >= 5 Then Exit While
+                            If charge.rectype = "C" AndAlso charge.tct >= DataManagerSettings.MIN_CHARGE_DURATION_FOR_TRUCKID Then Exit While
 
                             charge.pl_truckID = cTruck
                         End If
@@ -283,7 +283,7 @@ Public Class PowerLoggerMerge
                             Case BDXrEvent.EventCode.CharEnd
                                 .rectype = "C"
                                 ' end of a charge- clear current truck   (reset for next charge)
-                                If .tct >= 5 Then cTruck = String.Empty
+                                If .tct >= DataManagerSettings.MIN_CHARGE_DURATION_FOR_TRUCKID Then cTruck = String.Empty
                             Case BDXrEvent.EventCode.Discharge
                                 .rectype = "D"
                             Case BDXrEvent.EventCode.Idle

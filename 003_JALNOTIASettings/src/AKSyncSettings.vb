@@ -155,17 +155,13 @@ Public Class BluetoothDevice
     ''' and the Franson handles stay at their defaults.
     ''' </summary>
     Public Function Copy() As BluetoothDevice
-        Dim bt As New BluetoothDevice(), b As BluetoothDevice
-        With bt
-            b = bt
-            b.DeviceAddress = DeviceAddress
-            b.ServiceChannel = ServiceChannel
-            b.ServiceName = ServiceName
-            b.DeviceName = DeviceName
-            b.Active = Active
-            b.Poll = Poll
-            b = Nothing
-        End With
+        Dim bt As New BluetoothDevice()
+        bt.DeviceAddress = DeviceAddress
+        bt.ServiceChannel = ServiceChannel
+        bt.ServiceName = ServiceName
+        bt.DeviceName = DeviceName
+        bt.Active = Active
+        bt.Poll = Poll
         Return bt
     End Function
 End Class

@@ -206,7 +206,7 @@ Public Class DataManagerSettings
     Public UseSmartRead As Boolean
     Public UseV1Protocol As Boolean 'not used
     Public UseDateFolders As Boolean
-    'Blutools license
+    'BlueTools license
     <NonSerialized()> Public BTLicense As Franson.BlueTools.License
     <NonSerialized()> Public BTManager As Franson.BlueTools.Manager
     'Filters
@@ -392,14 +392,13 @@ Public Class DataManagerSettings
     End Sub
 
 
-    ' NPPD-1921 - Added to resolve bluetooth errors in PC transfer
+    ' Added to resolve bluetooth errors in PC transfer
     Public Sub ResetBTManager()
         Try
             ' If BTManager is Nothing, Dispose throws and GetManager is skipped, leaving it
             ' Nothing.
             BTManager.Dispose()
-            Dim _newBTMan As Franson.BlueTools.Manager = Franson.BlueTools.Manager.GetManager()
-            BTManager = _newBTMan
+            BTManager = Franson.BlueTools.Manager.GetManager()
         Catch ex As Exception
 
         End Try
@@ -456,7 +455,7 @@ Public Class DataManagerSettings
         End Try
     End Sub
 
-    'NPPD-680 - Added the ability for NORMAL users to read Ethernet files.
+    'Added the ability for NORMAL users to read Ethernet files.
     ' The logic is to get the same version of the CommonDataPath (for licensing files / data) for all
     ' versions of the software.  This is done by stripping the version out of the path.
 
