@@ -16,7 +16,7 @@ namespace LanleNo
             public GraphData(FeasibilityModel.DataSetObject dataSet, float lineThickness, Brush brush)
             {
                 DataSet = dataSet;
-                LineThickness = 1.0f;
+                LineThickness = lineThickness;
                 CurrentBrush = brush;
             }
         }
@@ -106,8 +106,7 @@ namespace LanleNo
 
         private float AdjustConstant(float orig, float trans)
         {
-            float val = (float)Math.Ceiling(orig * trans);
-            return val;
+            return (float)Math.Ceiling(orig * trans);
         }
 
         /// <summary>

@@ -789,10 +789,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += laborSummary.GetSavings();
 
             if (vehicle.customROI.Labor.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Labor.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Labor.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -809,10 +809,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += productivitySummary.GetSavings();
 
             if (vehicle.customROI.Productivity.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Productivity.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Productivity.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -829,10 +829,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += facilitySummary.GetSavings();
 
             if (vehicle.customROI.Facility.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Facility.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Facility.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -849,10 +849,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += maintenanceSummary.GetSavings();
 
             if (vehicle.customROI.Maintenance.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Maintenance.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Maintenance.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -869,10 +869,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += safetySummary.GetSavings();
 
             if (vehicle.customROI.Safety.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Safety.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Safety.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -889,10 +889,10 @@ namespace LanleNo.User_Controls {
             AnnualSavings += inventorySummary.GetSavings();
 
             if (vehicle.customROI.Inventory.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Inventory.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Inventory.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
 
@@ -912,10 +912,10 @@ namespace LanleNo.User_Controls {
             NetInvestmentIncrease = investmentSummary.GetNetIncrease();
 
             if (vehicle.customROI.Investment.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Investment.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Investment.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
         /// <summary>
@@ -933,10 +933,10 @@ namespace LanleNo.User_Controls {
             SummaryPos.Y += leaseSummary.Size.Height;
 
             if (vehicle.customROI.Lease.Detail.UseNoteInSummary) {
-                ucNote PideaNote = new ucNote();
-                PideaNote.Location = SummaryPos;
-                SummaryPos.Y += PideaNote.AddNote(vehicle.customROI.Lease.Detail.Note);
-                tabRoiSummary.Controls.Add(PideaNote);
+                ucNote note = new ucNote();
+                note.Location = SummaryPos;
+                SummaryPos.Y += note.AddNote(vehicle.customROI.Lease.Detail.Note);
+                tabRoiSummary.Controls.Add(note);
             }
         }
 
@@ -982,6 +982,7 @@ namespace LanleNo.User_Controls {
             position += ownershipNote.AddNote( data.Detail.Note ); ;
             ownershipNote.Visible = true;
         }
+        else ownershipNote.Visible = false;
     }
     private void AddEnergySummary( XMLCostOfOwnership.COOEnergyData data ) {
         COOenergySummary.Location = new Point( 0, position );
@@ -995,6 +996,7 @@ namespace LanleNo.User_Controls {
             position += energyNote.AddNote( data.Detail.Note );
             energyNote.Visible = true;
         }
+        else energyNote.Visible = false;
     }
     private void AddMaintenanceSummary( XMLCostOfOwnership.COOMaintenanceData data ) {
         COOmaintenanceSummary.Location = new Point( 0, position );
@@ -1008,6 +1010,7 @@ namespace LanleNo.User_Controls {
             position += maintenanceNote.AddNote( data.Detail.Note ); ;
             maintenanceNote.Visible = true;
         }
+        else maintenanceNote.Visible = false;
     }
     private void AddProductivitySummary( XMLCostOfOwnership.COOProductivityData data ) {
         COOproductivitySummary.Location = new Point( 0, position );
@@ -1021,6 +1024,7 @@ namespace LanleNo.User_Controls {
             position += productivityNote.AddNote( data.Detail.Note ); ;
             productivityNote.Visible = true;
         }
+        else productivityNote.Visible = false;
     }
     private void AddSafetySummary( XMLCostOfOwnership.COOSafetyData data ) {
         COOsafetySummary.Location = new Point( 0, position );
@@ -1034,6 +1038,7 @@ namespace LanleNo.User_Controls {
             position += safetyNote.AddNote( data.Detail.Note ); ;
             safetyNote.Visible = true;
         }
+        else safetyNote.Visible = false;
     }
 
     private void HideSafetySummary() {

@@ -48,8 +48,7 @@ namespace XMLData.XMLCostOfOwnership
 		}
 
 		/// <summary>
-		/// ICCalc is not reset here, so it keeps its current value, which is perTank on a new
-		/// object.
+		/// ICCalc is reset to perTank here, its value on a new object.
 		/// </summary>
 		public override void ClearData()
 		{
@@ -57,21 +56,22 @@ namespace XMLData.XMLCostOfOwnership
 			Touched			= false;
 			ICTotalCost		= 0;
 			ICOverride		= false;
+			ICCalc			= ICEnergyCalc.perTank;
 			Detail.ClearData();
-			// The defaults come from InitialValues.COO, and the casts convert them to decimal.
-			TanksUsed		= (decimal)InitialValues.COO.TanksUsed;
-			TankCost		= (decimal)InitialValues.COO.TankCost;
-			PoundsPerTank	= (decimal)InitialValues.COO.PoundsPerTank;
-			PoundCost		= (decimal)InitialValues.COO.PoundCost;
-			AnnualCost		= (decimal)InitialValues.COO.AnnualCost;
-			FCHours			= (decimal)InitialValues.COO.FCEnergyHours;
-			FCRate			= (decimal)InitialValues.COO.FCEnergyRate;
+			// The defaults come from InitialValues.COO; the cast converts the int FCEnergyAmps to decimal.
+			TanksUsed		= InitialValues.COO.TanksUsed;
+			TankCost		= InitialValues.COO.TankCost;
+			PoundsPerTank	= InitialValues.COO.PoundsPerTank;
+			PoundCost		= InitialValues.COO.PoundCost;
+			AnnualCost		= InitialValues.COO.AnnualCost;
+			FCHours			= InitialValues.COO.FCEnergyHours;
+			FCRate			= InitialValues.COO.FCEnergyRate;
 			FCVoltage		= InitialValues.COO.Voltage;
 			FCAmps			= (decimal)InitialValues.COO.FCEnergyAmps;
 			FCTotalCost		= 0;
 			FCOverride		= false;
 			AnnualHours		= InitialValues.COO.AnnualHours;
-			PricePerHour	= (decimal)InitialValues.COO.PricePerHour;
+			PricePerHour	= InitialValues.COO.PricePerHour;
 			Workdays		= InitialValues.COO.Workdays;
 
 		}
