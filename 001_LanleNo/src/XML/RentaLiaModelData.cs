@@ -127,19 +127,18 @@ namespace LanleNo.XML
 
         public void RemoveVehicle(int Index)
         {
-            // Blanking the name first matters: after shifting, the last slot still holds this
-            // object only if Index was last, and a blank name makes WriteVehicleData skip it.
-            // Index is not range-checked.
+            // The removed vehicle's name is blanked. Index is not range-checked.
             vehicleData[Index].VehicleName = ""; //blank out the previous vehicle
             if (VehicleCount > 0)
             {
-                // Shifting down leaves the old last slot holding a duplicate of its neighbour;
-                // only VehicleCount marks it as outside the list.
+                // Shifting down frees the old last slot. It gets an empty vehicle, so no copy of
+                // its neighbour is left there for the save or the reports.
                 for (int i = Index; i < VehicleCount - 1; i++)
                 {
                     vehicleData[i] = vehicleData[i + 1];
                 }
                 this.VehicleCount--;
+                vehicleData[VehicleCount] = new VehicleData();
             }
         }
 
@@ -670,17 +669,15 @@ namespace LanleNo.XML
         private int WriteVehicleData(XmlTextWriter tw)
         {
             int vCount = 0;
-            int slot = 0;
 
             //Write out all the verhice data that was set for the feasabilitty study
             foreach (VehicleData tVehicle in vehicleData)
             {
-                bool beyondCount = slot++ >= VehicleCount && vCount > 0;
-                if (tVehicle == null || beyondCount)
+                if (tVehicle == null)
                     continue;
                 // The first slot is always written even when unnamed, so a file never loses its
                 // leading vehicle; later unnamed slots are skipped. Slots beyond VehicleCount are
-                // skipped.
+                // written too if they have names.
                 if (tVehicle.VehicleName == "" && vCount > 0)
                 {
                     continue;
