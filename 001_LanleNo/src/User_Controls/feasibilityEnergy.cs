@@ -69,7 +69,6 @@ namespace LanleNo.User_Controls
 		ShiftScheduleData			 activeShift = null;
 		VehicleData				 vehicle = null;
 		bool						LoadingData = false;
-		int							NumberOfShifts = 0;
 		MainForm					mf = null;
 
 
@@ -372,17 +371,15 @@ namespace LanleNo.User_Controls
 			// Select the shift data, either custom or business plan.
 			if( vehicle.UseCustomShift )
 			{
-				NumberOfShifts	= vehicle.customShift.NumberOfShifts;
 				activeShift		= vehicle.customShift;
 			}
 			else
 			{
-				NumberOfShifts	= mf.contact.feasibility.shiftData.NumberOfShifts;
 				activeShift		= mf.contact.feasibility.shiftData;
 			}
 
 			// Values are always read from and saved to the vehicle's custom shift, even when the
-			// shift count and InUse flags come from the business plan schedule.
+			// InUse flags come from the business plan schedule.
 			srcData				= vehicle.customShift;
 
 			// Fill in each value
