@@ -679,7 +679,7 @@ Partial Public Class ChargerLogRecord2
                 End If
             Else
                 If Key Is Nothing Then
-                    Return 1
+                    Return -1
                 Else
                     Return (d1.CompareTo(d2))
                 End If
