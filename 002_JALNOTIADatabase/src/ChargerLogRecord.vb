@@ -245,7 +245,7 @@ Partial Public Class ChargerLogRecord
                 If Key Is Nothing Then Return 0
                 Return 1
             End If
-            If Me.Key Is Nothing Then Return 1
+            If Me.Key Is Nothing Then Return -1
             ' When both keys are present, records are ordered by ChargeStart alone. Two
             ' records with the same start time compare as equal whatever their keys.
             Return time1.CompareTo(time2)
