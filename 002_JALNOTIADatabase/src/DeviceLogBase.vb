@@ -155,7 +155,7 @@ Public Class ChargerLogV1
             End If
 
             ' EOF, s/b number of batt IDs
-            While lstr <> Nothing ' last line nothing
+            While lstr IsNot Nothing ' last line nothing
                 Try
 
                     Dim lrec As New ChargerLogRecord2(lstr, CLF)
@@ -316,7 +316,8 @@ Public Class ChargerLogV1
             Try
                 currfc.UpdateMaxDataTable()
             Catch ex As Exception
-                ' NA
+                statusMsg &= ex.Message
+                Throw New Exception(EXC_PREFIX & "cannot update database : " & ex.Message)
             End Try
 
             For Each rws As FastwareSQL.MaxDataExpRow In mydb.MaxDataExp.Rows

@@ -22,7 +22,7 @@ Public Class ChargerLogTests
         Dim fn As String = Guid.NewGuid().ToString("N") & ".txt"
         File.WriteAllLines(dir & fn, New String() {"A010CHG0000012031608093000000100020110", _
             Rec("bm00000042", "031508221530", "0520", "C"), _
-            Rec("BM00000042", "031608014500", "05X0", "3"), _
+            Rec("BM00000042", "031608014500", "05X0", "3"), "", _
             Rec("BM00000077", "031608060000", "0300", "3")})
         Try
             Dim log As New ChargerLogV1(New DataManagerSettings, fn, dir)
@@ -37,7 +37,7 @@ Public Class ChargerLogTests
             Assert.Equal(110, hdr.CutoffTemp)
             Assert.Equal(New Date(2008, 3, 16, 9, 30, 0), hdr.UploadDateTime())
 
-            ' the record with a letter in its amp hours fails its field check and is dropped
+            ' the record with a letter in its amp hours fails its field check and is dropped; the blank line ends nothing
             Dim recs As List(Of ChargerLogRecord2) = Member(log, "Recs")
             Assert.Equal(2, recs.Count)
             Dim r As ChargerLogRecord2 = recs(0)
