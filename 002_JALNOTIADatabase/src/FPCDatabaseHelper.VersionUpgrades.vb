@@ -32,6 +32,7 @@ Partial Public Class FPCDatabaseHelper
             DetachDatabase = True
         Catch ex As Exception
             ' Callers receive only the message text, not the original exception type or stack.
+            thisDBC.Close()
             Throw New Exception(ex.Message)
         End Try
 
@@ -54,8 +55,11 @@ Partial Public Class FPCDatabaseHelper
         ' "Fleet" give "D:\Bak\\Fleet.bak".
         dbCommand.Parameters.AddWithValue("@disk", path & "\\" & dbn & ".bak")
         dbCommand.Parameters.AddWithValue("@name", dbn & "-Full Database Backup")
-        dbCommand.ExecuteNonQuery()
-        thisDBC.Close()
+        Try
+            dbCommand.ExecuteNonQuery()
+        Finally
+            thisDBC.Close()
+        End Try
     End Sub
     Public Shared Sub RestoreDatabase(ByVal dbn As String, ByVal path As String, ByVal stgs As DataManagerSettings)
         Dim thisDBC As SqlConnection = GetDBConnection("master", stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
@@ -68,8 +72,11 @@ Partial Public Class FPCDatabaseHelper
         dbCommand.Parameters.AddWithValue("@dbname", dbn)
         ' Unlike ArchiveDatabase, path here is the full backup file name, not a folder.
         dbCommand.Parameters.AddWithValue("@disk", path)
-        dbCommand.ExecuteNonQuery()
-        thisDBC.Close()
+        Try
+            dbCommand.ExecuteNonQuery()
+        Finally
+            thisDBC.Close()
+        End Try
 
     End Sub
 
@@ -92,6 +99,7 @@ Partial Public Class FPCDatabaseHelper
                 dbs.Add(dbr("DATABASE_NAME").ToString)
             End While
         Catch ex As Exception
+            If dbc.State = ConnectionState.Open Then dbc.Close()
             Return Nothing
         End Try
         If dbc.State = ConnectionState.Open Then dbc.Close()
@@ -164,6 +172,7 @@ Partial Public Class FPCDatabaseHelper
         ' found.
         upscript = CustomizeDBCommands(String.Empty, stgs.SQLDBName, script)
         If upscript Is Nothing Then
+            dbc1.Close()
             Throw New Exception(script & " : Script source not found")
         End If
         dbCommand.Connection = dbc1
@@ -176,6 +185,7 @@ Partial Public Class FPCDatabaseHelper
                 dbCommand.ExecuteNonQuery()
             End While
         Catch ex As Exception
+            dbc1.Close()
             Throw New Exception(script & " - error : " & ex.Message)
         End Try
         dbc1.Close()
@@ -183,7 +193,8 @@ Partial Public Class FPCDatabaseHelper
 
     Private Sub UpdateToV3_01(ByVal stgs As DataManagerSettings)
         Dim dbCommand As New SqlCommand
-        dbCommand.Connection = DBConn(stgs)
+        Dim dbc1 As SqlConnection = DBConn(stgs)
+        dbCommand.Connection = dbc1
         dbCommand.Connection.Open()
 
         dbCommand.Connection = dbc
@@ -202,7 +213,7 @@ Partial Public Class FPCDatabaseHelper
         ' Repopulate exception tables
         LoadExceptionTables(Me.dbc)
 
-        dbCommand.Connection.Close()
+        dbc1.Close()
 
     End Sub
 
@@ -310,12 +321,12 @@ Partial Public Class FPCDatabaseHelper
         Try
             manufAdapter = New ManufacturerTableAdapter
             ' Manufacturers are deleted and reloaded before the 3.48 script runs. A failure
-            ' here is ignored and the script still runs.
+            ' here stops the upgrade before the script runs.
             manufAdapter.Connection = Me.dbc
             manufAdapter.DeleteAll()
             LoadManufacturerData(Me.dbc)
         Catch ex As Exception
-
+            Throw
         End Try
         Update_Script(stgs, "dbupdate347to348.sql")
     End Sub
@@ -359,10 +370,11 @@ Partial Public Class FPCDatabaseHelper
                     ElseIf Not rowbat.PL_Data Then
                         rowbat.PL_Data_Version = 0
                     End If
-                    rowbat.AcceptChanges()
                 Next
             Next
-            Me.ds.Battery.AcceptChanges()
+            Dim batAdapter As New BatteryTableAdapter
+            batAdapter.Connection = Me.dbc
+            batAdapter.Update(Me.ds.Battery)
         Catch ex As Exception
 
         End Try
@@ -529,6 +541,7 @@ Partial Public Class FPCDatabaseHelper
                     dbid2.DateCreated = Date.Now
                     dbid2.UseInclusionList = False
                     dbid2.UseExclusionList = False
+                    dsdbi.AddDatabaseInfoRow(dbid2)
                 Else
                     dbid2 = DirectCast(dsdbi.Rows(0), FastwareSQL.DatabaseInfoRow)
                     ' A Nothing row jumps back to build a fresh row with default values.
