@@ -39,6 +39,8 @@ Partial Public Class FPCDatabaseHelper
             conn.Close()
         Catch ex As Exception
             Return DateTime.MinValue
+        Finally
+            conn.Close()
         End Try
         Return date2
 
@@ -46,7 +48,7 @@ Partial Public Class FPCDatabaseHelper
 
     ''' <summary>
     ''' Like the other readers here, any failure, including a failed connect, returns Nothing, so
-    ''' callers must check for it. The connection is not closed after a successful read.
+    ''' callers must check for it.
     ''' </summary>
     Shared Function GetDisplayTrucks(ByVal stgs As DataManagerSettings) As FastwareSQL.DisplayTrucksDataTable
         Dim conn As SqlClient.SqlConnection = GetDBConnection(stgs.SQLDBName, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
@@ -58,6 +60,8 @@ Partial Public Class FPCDatabaseHelper
             Return dt
         Catch ex As Exception
             Return Nothing
+        Finally
+            conn.Close()
         End Try
     End Function
     Shared Function GetDataByTruckID(ByVal stgs As DataManagerSettings, ByVal truck As String, ByVal sd As DateTime, ByVal ed As DateTime) As FastwareSQL.MaxDataExpDataTable
@@ -70,6 +74,8 @@ Partial Public Class FPCDatabaseHelper
             Return dt
         Catch ex As Exception
             Return Nothing
+        Finally
+            conn.Close()
         End Try
     End Function
     Shared Function GetTrucks(ByVal stgs As DataManagerSettings) As FastwareSQL.TruckDataTable
@@ -82,6 +88,8 @@ Partial Public Class FPCDatabaseHelper
             Return dt
         Catch ex As Exception
             Return Nothing
+        Finally
+            conn.Close()
         End Try
     End Function
     Shared Function GetDischargeProfiles(ByVal stgs As DataManagerSettings) As FastwareSQL.DischargeProfileDataTable
@@ -94,6 +102,8 @@ Partial Public Class FPCDatabaseHelper
             Return dt
         Catch ex As Exception
             Return Nothing
+        Finally
+            conn.Close()
         End Try
     End Function
     Shared Function GetDischargeProfileDates(ByVal stgs As DataManagerSettings) As FastwareSQL.DischargeProfileDatesDataTable
@@ -106,6 +116,8 @@ Partial Public Class FPCDatabaseHelper
             Return dt
         Catch ex As Exception
             Return Nothing
+        Finally
+            conn.Close()
         End Try
     End Function
     ''' <summary>
@@ -197,9 +209,10 @@ Partial Public Class FPCDatabaseHelper
             Dim mycmd As SqlCommand = New SqlCommand
             mycmd.Connection = myconn
             Dim cmdQueue As Queue
-            ' A missing dbusercreate.sql gives Nothing here, and the loop then fails with a null
-            ' reference that surfaces as "Database access".
+            ' A missing dbusercreate.sql gives Nothing here, which surfaces as "Database access"
+            ' with the script name.
             cmdQueue = CustomizeLoginCreateCommands("akwadmin", "<factory-password>")
+            If cmdQueue Is Nothing Then Throw New Exception("dbusercreate.sql: Script source not found")
             While (cmdQueue.Count > 0)
                 mycmd.CommandText = CStr(cmdQueue.Dequeue)
                 mycmd.ExecuteNonQuery()
@@ -215,6 +228,8 @@ Partial Public Class FPCDatabaseHelper
             End If
         Catch ex2 As Exception
             Throw New Exception("Database access: " & ex2.Message)
+        Finally
+            myconn.Close()
         End Try
     End Function
 
@@ -278,6 +293,8 @@ Partial Public Class FPCDatabaseHelper
             ' The failing batch text is part of the message. When the connection never opened,
             ' CommandText is still empty and only the open error shows.
             Throw New Exception("DB Table/View Create: " & cmd.CommandText & "-" & ex.Message)
+        Finally
+            conn.Close()
         End Try
         Return True
     End Function
@@ -392,6 +409,8 @@ Partial Public Class FPCDatabaseHelper
             End While
         Catch ex As Exception
             Throw New Exception("DB Create: " & ex.Message)
+        Finally
+            conn.Close()
         End Try
         Return True
     End Function
@@ -446,6 +465,7 @@ Partial Public Class FPCDatabaseHelper
             End If
             s = myfile.ReadLine
         End While
+        myfile.Close()
     End Sub
     Private Shared Sub LoadManufacturerData(ByVal dbc As SqlClient.SqlConnection)
         Dim ta As New FastwareSQLTableAdapters.ManufacturerTableAdapter
@@ -465,6 +485,7 @@ Partial Public Class FPCDatabaseHelper
             End If
             s = myfile.ReadLine
         End While
+        myfile.Close()
     End Sub
     Private Shared Sub LoadChargerModelData(ByVal dbc As SqlClient.SqlConnection)
         Dim ta As New FastwareSQLTableAdapters.ChargerModelTableAdapter
@@ -482,6 +503,7 @@ Partial Public Class FPCDatabaseHelper
             End If
             s = myfile.ReadLine
         End While
+        myfile.Close()
     End Sub
 
     Private Shared Sub LoadExceptionCategoryData(ByVal dbc As SqlClient.SqlConnection)
@@ -501,6 +523,7 @@ Partial Public Class FPCDatabaseHelper
             End If
             s = myfile.ReadLine
         End While
+        myfile.Close()
     End Sub
 
     Private Shared Sub LoadExceptionTypeData(ByVal dbc As SqlClient.SqlConnection)
@@ -520,6 +543,7 @@ Partial Public Class FPCDatabaseHelper
             End If
             s = myfile.ReadLine
         End While
+        myfile.Close()
     End Sub
     Private Shared Sub LoadExceptionParmDefData(ByVal dbc As SqlClient.SqlConnection)
         Dim ta As New FastwareSQLTableAdapters.ExceptionParmDefTableAdapter
@@ -538,6 +562,7 @@ Partial Public Class FPCDatabaseHelper
             End If
             s = myfile.ReadLine
         End While
+        myfile.Close()
     End Sub
 
     ''' <summary>
@@ -577,6 +602,7 @@ Partial Public Class FPCDatabaseHelper
             End If
             s = myfile.ReadLine
         End While
+        myfile.Close()
     End Sub
     ''' <summary>
     ''' This runs only as the last default load of CreateEmptyDatabase, on freshly created tables.
@@ -641,8 +667,8 @@ Partial Public Class FPCDatabaseHelper
                     oneCmd &= addText & " "
                 End If
             End While
-            ' If the script cannot be read, the error is swallowed and Nothing is returned.
-            ' Callers that take Count on the result then fail with a null reference.
+            ' If the script cannot be read, the error is swallowed and Nothing is returned, which
+            ' PrepSQLServer reports as the script not found.
             Return qw
         Catch ex As Exception
 
