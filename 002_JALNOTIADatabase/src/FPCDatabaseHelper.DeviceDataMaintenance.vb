@@ -227,6 +227,7 @@ Partial Public Class FPCDatabaseHelper
             dbc.Close()
 
         Catch ex As Exception
+            dbc.Close()
             Return False
         End Try
 
@@ -275,6 +276,7 @@ Partial Public Class FPCDatabaseHelper
             End If
 
         Catch ex As Exception
+            DC.Close()
             Return False
         End Try
 
@@ -321,6 +323,7 @@ Partial Public Class FPCDatabaseHelper
             End If
 
         Catch ex As Exception
+            DC.Close()
             Return False
         End Try
 
@@ -384,6 +387,7 @@ Partial Public Class FPCDatabaseHelper
             End If
 
         Catch ex As Exception
+            DC.Close()
             Return False
         End Try
 
@@ -420,6 +424,7 @@ Partial Public Class FPCDatabaseHelper
             DC.Close()
 
         Catch ex As Exception
+            DC.Close()
             Return chargers
         End Try
 
@@ -455,6 +460,7 @@ Partial Public Class FPCDatabaseHelper
             DC.Close()
 
         Catch ex As Exception
+            DC.Close()
             Return batteries
         End Try
 
