@@ -35,6 +35,8 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             ' Any failure, including a missing database, is reported only as False.
             Return False
+        Finally
+            SQLM.Close()
         End Try
         Return True
     End Function
@@ -52,7 +54,7 @@ Partial Public Class FPCDatabaseHelper
         Dim dbh As New FASTWareDBHelper
         Dim localDB As FastwareSQL
         Dim PDA As FASTWareDB
-        Dim SQLC As SqlConnection
+        Dim SQLC As SqlConnection = Nothing
 
         localDB = New FastwareSQL
 
@@ -84,6 +86,8 @@ Partial Public Class FPCDatabaseHelper
 
         Catch ex As Exception
             Return False
+        Finally
+            If SQLC IsNot Nothing Then SQLC.Close()
         End Try
 
         Return True
@@ -543,11 +547,10 @@ Partial Public Class FPCDatabaseHelper
         Dim rtv As New FastwareSQL.DailyFinEqSummaryDataTable
         Try
             For Each rw As FastwareSQL.MaxDataExpRow In md.Rows
-                ' Errors are swallowed, so a partly filled table can be returned as if complete.
                 If bin = rw.bin Then rtv.AddData(rw)
             Next
         Catch ex As Exception
-
+            Throw
         End Try
         Return rtv
     End Function
@@ -563,7 +566,7 @@ Partial Public Class FPCDatabaseHelper
                 End If
             Next
         Catch ex As Exception
-
+            Throw
         End Try
         Return rtval
 
