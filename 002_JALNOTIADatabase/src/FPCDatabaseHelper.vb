@@ -93,8 +93,14 @@ Partial Public Class FPCDatabaseHelper
 
         Get
             ' This is an OLE DB provider string for the report engine, not a SqlClient one. The
-            ' values are put in as they are, with no quoting.
-            ReportDatabaseConnection = "Provider=SQLOLEDB.1;Password=" & stgs.SQLUserPassword & ";Persist Security Info=True;User ID=" & stgs.SQLUserName & ";Data Source=" & stgs.SQLDBServer & ";Initial Catalog=" & stgs.SQLDBName & ";"
+            ' values are quoted where the connection string syntax needs it.
+            Dim sb As New System.Text.StringBuilder("Provider=SQLOLEDB.1")
+            System.Data.Common.DbConnectionStringBuilder.AppendKeyValuePair(sb, "Password", stgs.SQLUserPassword)
+            sb.Append(";Persist Security Info=True")
+            System.Data.Common.DbConnectionStringBuilder.AppendKeyValuePair(sb, "User ID", stgs.SQLUserName)
+            System.Data.Common.DbConnectionStringBuilder.AppendKeyValuePair(sb, "Data Source", stgs.SQLDBServer)
+            System.Data.Common.DbConnectionStringBuilder.AppendKeyValuePair(sb, "Initial Catalog", stgs.SQLDBName)
+            ReportDatabaseConnection = sb.ToString() & ";"
         End Get
     End Property
 
@@ -148,6 +154,7 @@ Partial Public Class FPCDatabaseHelper
             adp.Connection = conn
             tbl = adp.GetData
         Catch ex As Exception
+            conn.Close()
             Return False
         End Try
         Try
@@ -209,15 +216,13 @@ Partial Public Class FPCDatabaseHelper
                 Dim rc As DBSummary.ChargerRow
                 For Each rc In dbs.Charger.Rows      ' for each charger in database
                     If rc.Name = rs.Name Then       ' We only want chargers from current connection
-                        ' Chargers use the same BatteryKey as batteries, so they share one key
-                        ' space in htd.
-                        If htd.ContainsKey(DeviceRecord.BatteryKey(rc.ChargerID)) Then  ' Already in collection, add to list
-                            device = CType(htd(DeviceRecord.BatteryKey(rc.ChargerID)), Database.DeviceRecord)
-                            device.AddInstance(Database.DeviceRecord.NewBattery(rc.ChargerID, rc.Name))
+                        If htd.ContainsKey(DeviceRecord.ChargerKey(rc.ChargerID)) Then  ' Already in collection, add to list
+                            device = CType(htd(DeviceRecord.ChargerKey(rc.ChargerID)), Database.DeviceRecord)
+                            device.AddInstance(Database.DeviceRecord.NewCharger(rc.ChargerID, rc.Name))
                         Else        ' Create entirely new record, with one device
                             reccount += 1
                             device = Database.DeviceRecord.NewCharger(rc.ChargerID, rc.Name)
-                            htd.Add(DeviceRecord.BatteryKey(rc.ChargerID), device)
+                            htd.Add(DeviceRecord.ChargerKey(rc.ChargerID), device)
                             c.Add(device)                                   ' Add to collection
                         End If
                     End If
@@ -480,14 +485,17 @@ Partial Public Class FPCDatabaseHelper
         comm.CommandText = "select COUNT(cdata) from MaxData where bin = @bin AND (cdata = 1)"
         ' If() turns a Nothing bin into an empty string, so a bin value is always sent.
         comm.Parameters.AddWithValue("@bin", If(bin, String.Empty))
-        reader = comm.ExecuteReader()
-        ' reader.Item(0) is compared as Object through late binding. Any count above zero means
-        ' the bin has charger data.
-        If reader.Read AndAlso reader.Item(0) > 0 Then
-            result = True
-        End If
-        reader.Close()
-        conn.Close()
+        Try
+            reader = comm.ExecuteReader()
+            ' reader.Item(0) is compared as Object through late binding. Any count above zero means
+            ' the bin has charger data.
+            If reader.Read AndAlso reader.Item(0) > 0 Then
+                result = True
+            End If
+            reader.Close()
+        Finally
+            conn.Close()
+        End Try
 
         Return result
     End Function
@@ -509,12 +517,15 @@ Partial Public Class FPCDatabaseHelper
         comm.CommandText = "select COUNT(bdata) from MaxData where bin = @bin AND (bdata = 1)"
         ' A Nothing bin is sent as an empty string, as in HasChargerData.
         comm.Parameters.AddWithValue("@bin", If(bin, String.Empty))
-        reader = comm.ExecuteReader()
-        If reader.Read AndAlso reader.Item(0) > 0 Then
-            result = True
-        End If
-        reader.Close()
-        conn.Close()
+        Try
+            reader = comm.ExecuteReader()
+            If reader.Read AndAlso reader.Item(0) > 0 Then
+                result = True
+            End If
+            reader.Close()
+        Finally
+            conn.Close()
+        End Try
 
         Return result
     End Function
@@ -535,6 +546,8 @@ Partial Public Class FPCDatabaseHelper
             Return ada.GetData
         Catch ex As Exception
             Return Nothing
+        Finally
+            conn.Close()
         End Try
     End Function
 
@@ -554,6 +567,8 @@ Partial Public Class FPCDatabaseHelper
             Return ada.GetData
         Catch ex As Exception
             Return Nothing
+        Finally
+            conn.Close()
         End Try
     End Function
 
@@ -572,6 +587,8 @@ Partial Public Class FPCDatabaseHelper
             Return ada.GetData
         Catch ex As Exception
             Return Nothing
+        Finally
+            conn.Close()
         End Try
     End Function
 
@@ -592,6 +609,8 @@ Partial Public Class FPCDatabaseHelper
             Return ada.GetData
         Catch ex As Exception
             Return Nothing
+        Finally
+            conn.Close()
         End Try
 
     End Function
@@ -611,6 +630,8 @@ Partial Public Class FPCDatabaseHelper
             Return ada.GetDataByBinDate(bin, StartDate, EndDate)
         Catch ex As Exception
             Return Nothing
+        Finally
+            conn.Close()
         End Try
     End Function
 
@@ -629,6 +650,8 @@ Partial Public Class FPCDatabaseHelper
             Return ada.GetDataByBinDate(bin, StartDate, EndDate)
         Catch ex As Exception
             Return Nothing
+        Finally
+            conn.Close()
         End Try
     End Function
 

@@ -138,6 +138,22 @@ Public Class SqlServerTests
     End Sub
 
     <Fact>
+    Public Sub ChargerInTwoDatabasesIsOneDeviceWithTwoChargerInstances()
+        MergeChargerLog()
+        Dim first As String = stgs.SQLDBName
+        stgs.SQLDBName = first & "B"
+        Try
+            Assert.True(FPCDatabaseHelper.CreateEmptyDatabase(dir, stgs.SQLDBName, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword))
+            MergeChargerLog()
+            Dim charger As DeviceRecord = FPCDatabaseHelper.GetAllDevices(stgs).Cast(Of DeviceRecord)().Single(Function(d) d.ID = "CHG0000012")
+            Assert.Equal(New Object() {True, True, Nothing}, New Object() {charger.IsCharger, charger.nextInstance.IsCharger, charger.nextInstance.nextInstance})
+        Finally
+            FPCDatabaseHelper.DeleteDatabase(stgs.SQLDBName, stgs)
+            stgs.SQLDBName = first
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub BatteryMergedIntoAnotherTakesItsRecords()
         MergeChargerLog()
         Assert.True(FPCDatabaseHelper.MergeBattery(stgs.SQLDBName, "BM00000077", "BM00000042", stgs))
