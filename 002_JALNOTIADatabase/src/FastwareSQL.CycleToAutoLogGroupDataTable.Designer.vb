@@ -447,6 +447,9 @@ Partial Public Class FastwareSQL
         Public Function FindTruck(ByVal trk As String) As TruckRow
             Try
                 For Each truck As TruckRow In Me.Rows
+                    If truck.RowState = Global.System.Data.DataRowState.Deleted Then
+                        Continue For
+                    End If
                     If truck.pl_truckID.ToUpper = trk.ToUpper Then
                         Return truck
                     End If
