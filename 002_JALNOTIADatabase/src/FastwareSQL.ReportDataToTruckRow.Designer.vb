@@ -553,10 +553,12 @@ Partial Public Class FastwareSQL
             If data.pl_min2secvolts < dis_minVolts2sec Or firstDischarge Then
                 dis_minVolts2sec = data.pl_min2secvolts
                 dis_minVolts2secDate = data.cd
+                dis_minVolts2secCell = CStr(LogFunctions.CellVoltage(dis_minVolts2sec, voltage))
             End If
             If data.pl_min10secvolts < dis_minVolts10sec Or firstDischarge Then
                 dis_minVolts10sec = data.pl_min10secvolts
                 dis_minVolts10secDate = data.cd
+                dis_minVolts10secCell = LogFunctions.CellVoltage(dis_minVolts10sec, voltage)
             End If
             firstRecord = False
         End Sub
@@ -568,6 +570,7 @@ Partial Public Class FastwareSQL
                 dis_start = data.cd
                 dis_startTemp = data.btb
                 dis_startVolts = data.pcv
+                dis_startCellVoltage = LogFunctions.CellVoltage(dis_startVolts, voltage)
                 firstDischarge = False
             End If
             If data.eellow AndAlso Not dis_waterLow Then
