@@ -566,8 +566,10 @@ Partial Public Class FastwareSQL
         '新增例外記錄
         Public Function CheckThenAddExceptionLogRow(ByVal exceptionDate As DateTime, ByVal reportDate As DateTime, ByVal excType As Integer, ByVal key As String, ByVal BattID As String, ByVal ChargerID As String, ByVal ackFlag As Boolean, ByVal ackDate As DateTime, ByVal ackMsg As String, ByVal excValue As Integer) As Boolean
             Dim targetExLog As ExceptionLogRow      '搜尋之記錄
+            Dim newExcId As Integer = 1
             Try
                 For Each targetExLog In Rows
+                    If targetExLog.excid >= newExcId Then newExcId = targetExLog.excid + 1
                     If targetExLog.excdate = exceptionDate Then         '時間相等?
                         If targetExLog.bin = BattID And targetExLog.cid = ChargerID Then        '電池、充電器 ID 相等?
                             If targetExLog.exctypeid = excType Then         '例外分類相等?
@@ -581,7 +583,7 @@ Partial Public Class FastwareSQL
             End Try
 
             Try
-                AddExceptionLogRow(Me.Count + 1, exceptionDate, reportDate, excType, key, BattID, ChargerID, ackFlag, ackDate, ackMsg, excValue)
+                AddExceptionLogRow(newExcId, exceptionDate, reportDate, excType, key, BattID, ChargerID, ackFlag, ackDate, ackMsg, excValue)
             Catch ex As Exception
                 Throw New Exception(My.Resources.MSG_ExceptionAddError & ex.Message)
             End Try

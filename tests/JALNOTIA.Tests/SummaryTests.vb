@@ -38,4 +38,16 @@ Public Class SummaryTests
         Assert.Equal(EnumShiftState.Work, ws.ShiftStatus(60))
         Assert.Equal(EnumShiftState.Break, ws.ShiftStatus(2 * 60 + 10))
     End Sub
+
+    <Fact>
+    Public Sub ExceptionLogRowTakesAFreeIdAndSkipsARepeat()
+        ' ids 1 and 3 are in use, as after a removed row; the new row must not take 3 again
+        Dim d As New Date(2026, 12, 14, 6, 0, 0)
+        Dim log As New FastwareSQL.ExceptionLogDataTable
+        log.AddExceptionLogRow(1, d, d, 5, "k1", "BM00000042", "CHG0000012", False, d, "", 0)
+        log.AddExceptionLogRow(3, d.AddHours(1), d, 5, "k2", "BM00000042", "CHG0000012", False, d, "", 0)
+        Assert.True(log.CheckThenAddExceptionLogRow(d.AddHours(2), d, 5, "k3", "BM00000042", "CHG0000012", False, d, "", 0))
+        Assert.NotNull(log.FindByexcid(4))
+        Assert.False(log.CheckThenAddExceptionLogRow(d, d, 5, "k1", "BM00000042", "CHG0000012", False, d, "", 0))
+    End Sub
 End Class
