@@ -88,6 +88,7 @@ Friend Class FieldDesc
             If sepPos = -1 Then sepPos = rec.Length
         End While
 
+        If fieldNo = 0 Then Return False
         Return True
     End Function
 
