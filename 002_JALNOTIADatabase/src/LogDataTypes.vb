@@ -481,7 +481,7 @@ Friend Module LogFunctions
             End If
             rv += (hv * mult)
             posit -= 1
-            mult *= 8
+            If posit >= 0 Then mult *= 16
 
         End While
 
@@ -591,7 +591,7 @@ Friend Module LogFunctions
             End If
             rv += (hv * mult)
             posit -= 1
-            mult *= 8
+            mult *= 16
 
         End While
 
