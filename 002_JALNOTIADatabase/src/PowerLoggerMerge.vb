@@ -41,9 +41,10 @@ Public Class PowerLoggerMerge
         Try
 
             Dim formatter As New BinaryFormatter()
-            Dim dataStream As Stream = File.Open(filePath & fileName, FileMode.Open)
-            logs = DirectCast(formatter.Deserialize(dataStream), FastLinkData)
-            dataStream.Close()
+            Using dataStream As Stream = File.Open(filePath & fileName, FileMode.Open)
+                logs = DirectCast(formatter.Deserialize(dataStream), FastLinkData)
+                dataStream.Close()
+            End Using
 
         Catch ex As Exception
 
@@ -92,6 +93,8 @@ Public Class PowerLoggerMerge
                     Try
                         currfc.SaveBatteryRow(battery)
                     Catch ex As Exception
+                        statusMsg &= ex.Message
+                        Throw New Exception(EXC_PREFIX & ex.Message)
                     End Try
                     battFound = True
                     Exit For
@@ -323,8 +326,8 @@ Public Class PowerLoggerMerge
                 currfc.AddMaxDataRows()
 
             Catch ex As Exception
-                ' NA
-
+                statusMsg &= ex.Message
+                Throw New Exception(EXC_PREFIX & ex.Message)
             End Try
             For Each rws As FastwareSQL.MaxDataExpRow In mydb.MaxDataExp.Rows
 
@@ -334,7 +337,7 @@ Public Class PowerLoggerMerge
                     mr.Errors.Add(New MergeResults.ErrorRecord(rws.cd, rws.rectype, rws.RowError), Nothing, Nothing, Nothing)
                 End If
             Next
-            add = rc - fail - skip
+            add = tr.Count - fail
         End If
 
         statusMsg = sMsg(fileName, rc, add, fail, skip)

@@ -71,11 +71,11 @@ Public Class SqlServerTests
         flg.Config.BatteryVoltage = 36
         flg.Config.ServiceEntryDate = New Date(2025, 3, 1)
         Dim t0 As New Date(2026, 12, 14, 6, 0, 0)
-        ' given out of time order: the merge sorts them
+        ' given out of time order: the merge sorts them; the truck assignment adds no row
         For Each ev As Object() In New Object()() {New Object() {BDXrEvent.EventCode.CharEnd, 2, 510, 420, 330}, _
-                New Object() {BDXrEvent.EventCode.Discharge, 1, 0, 480, 310}}
+                New Object() {BDXrEvent.EventCode.Discharge, 1, 0, 480, 310}, New Object() {BDXrEvent.EventCode.AMD, 3, 600, 0, 0}}
             Dim e As New BDXrEvent
-            e.EvCode = ev(0) : e.TransactionID = ev(1) : e.EvDateTime = t0.AddMinutes(ev(2))
+            e.EvCode = ev(0) : e.TransactionID = ev(1) : e.EvDateTime = t0.AddMinutes(ev(2)) : e.TruckID = "TRUCK7"
             e.Duration = TimeSpan.FromMinutes(ev(3)) : e.AmpHours = ev(4) : e.StartVolts = 38.5 : e.EndVolts = 36.1
             flg.EventLog.Enqueue(e)
         Next
@@ -90,7 +90,7 @@ Public Class SqlServerTests
         Finally
             File.Delete(dir & fn)
         End Try
-        Assert.Equal(New Object() {"PL00000501", 2, 2, 0}, New Object() {mr.DeviceName, mr.Records, mr.Added, mr.Failed})
+        Assert.Equal(New Object() {"PL00000501", 3, 2, 0}, New Object() {mr.DeviceName, mr.Records, mr.Added, mr.Failed})
 
         Assert.Equal(750, FPCDatabaseHelper.GetBatteryRecord(stgs, "PL00000501").bah)
         Dim md As FastwareSQL.MaxDataExpDataTable = New FPCDatabaseHelper().CreateDataset(stgs).MaxDataExp
