@@ -2250,12 +2250,12 @@ Partial Public Class ReportTemp
             End If
         End Sub
 
-        Private Sub AddTemperature(val As Integer)
+        Private Sub AddTemperature(val As Double)
             Me.sumTemperature = Me.sumTemperature + val
             Me.temperatureRecs = Me.temperatureRecs + 1
         End Sub
 
-        Private Sub AddVoltage(val As Integer)
+        Private Sub AddVoltage(val As Double)
             Me.sumVoltage = Me.sumVoltage + val
             Me.voltageRecs = Me.voltageRecs + 1
         End Sub
