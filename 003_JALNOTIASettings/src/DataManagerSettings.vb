@@ -255,8 +255,8 @@ Public Class DataManagerSettings
     Public Shared Function LoadSettings(ByVal fn As String) As DataManagerSettings
         If Not System.IO.File.Exists(fn) Then Return Nothing
         ' If deserialization throws, the error is swallowed and this blank instance is returned
-        ' instead of Nothing. The parameterless LoadSettings then does not call
-        ' LoadDefaultSettings, and only the checks below fill it in.
+        ' instead of Nothing, with LoadDefaultSettings applied to it, and the checks below fill in
+        ' the rest.
         Dim MySettings As New DataManagerSettings
         Dim s As System.IO.Stream = Nothing
 
@@ -273,6 +273,7 @@ Public Class DataManagerSettings
 
                 End Try
             End If
+            MySettings.LoadDefaultSettings()
         End Try
 
         ' Files written before these fields existed deserialize them as Nothing. The collections
@@ -366,8 +367,8 @@ Public Class DataManagerSettings
     End Function
     'Static instance
     Public Shared Function LoadSettings() As DataManagerSettings
-        ' This is Nothing only when the file does not exist, and defaults are applied in that case
-        ' alone.
+        ' This is Nothing only when the file does not exist, and defaults are applied here in that
+        ' case. A file that cannot be read gets them in LoadSettings(fn).
         Dim NewSettings As DataManagerSettings = LoadSettings(GetPath() & "\" & SETTINGSFILE)
         If NewSettings Is Nothing Then
             'Defaults
@@ -445,13 +446,16 @@ Public Class DataManagerSettings
 
     'Call when unloading object
     Public Sub SaveSettingsAndReleaseBluetooth()
-        ' SaveSettings throws on failure, so in that case the manager is not disposed and the
-        ' error reaches the caller.
-        SaveSettings()
+        ' SaveSettings throws on failure; the manager is still disposed and the error reaches
+        ' the caller.
         Try
-            BTManager.Dispose()
-        Catch ex As Exception
-            'Not a concern
+            SaveSettings()
+        Finally
+            Try
+                BTManager.Dispose()
+            Catch ex As Exception
+                'Not a concern
+            End Try
         End Try
     End Sub
 
@@ -676,6 +680,7 @@ Public Class DataManagerSettings
                     End If
                     temps &= "\"
                 Catch ex As Exception
+                    temps = LogFilePath & "\"
                 End Try
             End If
             Return temps
@@ -693,16 +698,15 @@ Public Class DataManagerSettings
         d = Now
         ' UploadTime must have at least six characters or Substring throws.
         temps &= UploadDate & "_" & UploadTime.Substring(0, 6) & "_"
-        temps &= ChargerID
-
         'Reformat to remove leading zeros
         For i As Integer = 0 To ChargerID.Length
-            If temps.Substring(0, 1) = "0" Then
-                temps = temps.Substring(1, temps.Length - 1)
+            If ChargerID.StartsWith("0") Then
+                ChargerID = ChargerID.Substring(1, ChargerID.Length - 1)
             Else
                 Exit For
             End If
         Next
+        temps &= ChargerID
         Return temps
     End Function
 

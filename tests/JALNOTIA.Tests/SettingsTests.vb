@@ -28,6 +28,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub FileNameHelpersKnowEachKindOfLog()
         Dim name As String = New DataManagerSettings().MakeName("20261215", "083000123", "0042")
+        Assert.EndsWith("20261215_083000_42.CLG", name)
         Assert.True(DataManagerSettings.IsChargerFile(name))
         Assert.False(DataManagerSettings.IsChargerFileV2(name))
         Assert.True(DataManagerSettings.IsChargerFileV2("unit7.cex"))
