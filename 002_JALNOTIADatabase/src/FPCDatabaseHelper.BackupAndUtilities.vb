@@ -43,6 +43,7 @@ Partial Public Class FPCDatabaseHelper
                     sqlCmd.ExecuteNonQuery()
                 Loop
             End If
+            sqlCnn.Close()
         Catch ex As Exception
             ' Every failure is rethrown with the MSG_DBBackup_2 prefix, so this function never
             ' returns False.
@@ -79,6 +80,7 @@ Partial Public Class FPCDatabaseHelper
                     sqlCmd.ExecuteNonQuery()
                 Loop
             End If
+            sqlCnn.Close()
         Catch ex As Exception
             Throw New Exception(My.Resources.MSG_DBBackup_2 & ex.Message)
         End Try

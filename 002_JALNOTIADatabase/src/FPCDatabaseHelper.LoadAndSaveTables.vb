@@ -499,6 +499,7 @@ Partial Public Class FPCDatabaseHelper
 
         sqlDeleteExceptionLog.Connection.Open()
         sqlDeleteExceptionLog.ExecuteNonQuery()
+        sqlDeleteExceptionLog.Connection.Close()
     End Sub
     ''' <summary>
     ''' Deletes every ExceptionLog row, with no date limit.
@@ -511,6 +512,7 @@ Partial Public Class FPCDatabaseHelper
 
         sqlDeleteExceptionLog.Connection.Open()
         sqlDeleteExceptionLog.ExecuteNonQuery()
+        sqlDeleteExceptionLog.Connection.Close()
     End Sub
 
     Public Sub SaveExceptionParameters(ByVal parameters As FastwareSQL.ExceptionParameterDataTable)

@@ -22,7 +22,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return String.Empty
         Finally
-
+            cn.Close()
         End Try
     End Function
 
@@ -38,6 +38,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
 
@@ -53,6 +54,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
     Public Shared Function GetDailyDischargeTimesByBin(ByVal stgs As DataManagerSettings, ByVal bin As String) As FastwareSQL.DailyDischargeSummaryDataTable
@@ -67,6 +69,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Throw New Exception("Database: " + ex.Message)
         Finally
+            cn.Close()
         End Try
     End Function
 
@@ -82,6 +85,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
 
@@ -97,6 +101,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
 
@@ -112,6 +117,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
 
@@ -127,6 +133,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
 
@@ -142,6 +149,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
 
@@ -229,6 +237,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
 
@@ -279,6 +288,8 @@ Partial Public Class FPCDatabaseHelper
             Next
         Catch ex As Exception
             Return Nothing
+        Finally
+            cn.Close()
         End Try
         wholeSchedule = New WholeSchedule()
         wholeSchedule.Header = rSchedule
@@ -297,6 +308,8 @@ Partial Public Class FPCDatabaseHelper
             Return scheduleTable
         Catch ex As Exception
             Return Nothing
+        Finally
+            cn.Close()
         End Try
     End Function
     Public Shared Function GetShifts(ByVal stgs As DataManagerSettings) As FastwareSQL.ShiftDataTable
@@ -311,6 +324,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
     Public Shared Function GetShiftBreaks(ByVal stgs As DataManagerSettings) As FastwareSQL.ShiftBreakDataTable
@@ -325,6 +339,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
 
@@ -342,6 +357,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
 
@@ -357,6 +373,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return False
         Finally
+            cn.Close()
         End Try
     End Function
 
@@ -391,7 +408,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return False
         Finally
-
+            cn.Close()
         End Try
     End Function
 
@@ -445,6 +462,7 @@ Partial Public Class FPCDatabaseHelper
         Catch ex As Exception
             Return Nothing
         Finally
+            cn.Close()
         End Try
     End Function
 
