@@ -1091,7 +1091,6 @@ namespace LanleNo
         {
             // points for the corners of the cell
             int Xcell = 0, Ycell = 0;
-            int Yrow = 0;
             int lineNo = 0;
             SizeF sizestr;
             Xcell = rect.Left;

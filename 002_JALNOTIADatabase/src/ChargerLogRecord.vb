@@ -411,7 +411,7 @@ Partial Public Class ChargerLogRecord
         Dim stime As String = rec.Substring(fmtTime.start, fmtTime.len)
         Dim dbyear As String
         Dim tstype As New System.TimeSpan
-        Dim dur, hrs, mins, secs As Integer
+        Dim hrs, mins, secs As Integer
         Dim tdate As Date
         Try
             ' The date field is MMDDYY with the century fixed at 20. Any bad part is rethrown

@@ -172,7 +172,7 @@ Public Class DatabaseMerge
 
     Private Function MakeBatteryKey(ByVal bin As String, ByVal bsn As String) As String
         Try
-            Dim tstr, key As String
+            Dim key As String
             ' The key is the battery ID followed directly by the serial number, with no
             ' separator.
             key = bin

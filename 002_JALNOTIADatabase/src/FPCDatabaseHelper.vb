@@ -188,7 +188,6 @@ Partial Public Class FPCDatabaseHelper
         Dim c As Collection = New Collection          ' List of device records
         Dim htd As Hashtable                            ' Hashtable of devices we temporarily keep.
         Dim device As DeviceRecord                      ' Really we just add batteries, since that is what we are results for.
-        Dim id As Integer                               ' Int for this key.
         ' The 10000 is only a starting capacity. The Hashtable grows past it.
         htd = New Hashtable(10000)                      ' Big enough to put all batteries
         Dim reccount As Integer = 0                     ' Just for now

@@ -694,8 +694,6 @@ Public Class DataManagerSettings
     Function MakeNameNoSuffix(ByVal UploadDate As String, ByVal UploadTime As String, ByVal ChargerID As String) As String
         Dim temps As String = FullLogPath
 
-        Dim d As DateTime
-        d = Now
         ' UploadTime must have at least six characters or Substring throws.
         temps &= UploadDate & "_" & UploadTime.Substring(0, 6) & "_"
         'Reformat to remove leading zeros
