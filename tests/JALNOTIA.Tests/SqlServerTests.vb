@@ -71,11 +71,11 @@ Public Class SqlServerTests
         flg.Config.BatteryVoltage = 36
         flg.Config.ServiceEntryDate = New Date(2025, 3, 1)
         Dim t0 As New Date(2026, 12, 14, 6, 0, 0)
-        ' given out of time order: the merge sorts them
+        ' given out of time order: the merge sorts them; the truck assignment adds no row
         For Each ev As Object() In New Object()() {New Object() {BDXrEvent.EventCode.CharEnd, 2, 510, 420, 330}, _
-                New Object() {BDXrEvent.EventCode.Discharge, 1, 0, 480, 310}}
+                New Object() {BDXrEvent.EventCode.Discharge, 1, 0, 480, 310}, New Object() {BDXrEvent.EventCode.AMD, 3, 600, 0, 0}}
             Dim e As New BDXrEvent
-            e.EvCode = ev(0) : e.TransactionID = ev(1) : e.EvDateTime = t0.AddMinutes(ev(2))
+            e.EvCode = ev(0) : e.TransactionID = ev(1) : e.EvDateTime = t0.AddMinutes(ev(2)) : e.TruckID = "TRUCK7"
             e.Duration = TimeSpan.FromMinutes(ev(3)) : e.AmpHours = ev(4) : e.StartVolts = 38.5 : e.EndVolts = 36.1
             flg.EventLog.Enqueue(e)
         Next
@@ -90,7 +90,7 @@ Public Class SqlServerTests
         Finally
             File.Delete(dir & fn)
         End Try
-        Assert.Equal(New Object() {"PL00000501", 2, 2, 0}, New Object() {mr.DeviceName, mr.Records, mr.Added, mr.Failed})
+        Assert.Equal(New Object() {"PL00000501", 3, 2, 0}, New Object() {mr.DeviceName, mr.Records, mr.Added, mr.Failed})
 
         Assert.Equal(750, FPCDatabaseHelper.GetBatteryRecord(stgs, "PL00000501").bah)
         Dim md As FastwareSQL.MaxDataExpDataTable = New FPCDatabaseHelper().CreateDataset(stgs).MaxDataExp
@@ -135,6 +135,22 @@ Public Class SqlServerTests
         Assert.Equal(New Object() {"Two shifts", 6, True}, New Object() {ws.Header.ScheduleName, ws.Header.Workdays, ws.Header.FinishFri})
         Assert.Equal(2, ws.Shifts.Rows.Count)
         Assert.Equal(day.AddHours(18.5), ws.Breaks(0).BreakEnd)
+    End Sub
+
+    <Fact>
+    Public Sub ChargerInTwoDatabasesIsOneDeviceWithTwoChargerInstances()
+        MergeChargerLog()
+        Dim first As String = stgs.SQLDBName
+        stgs.SQLDBName = first & "B"
+        Try
+            Assert.True(FPCDatabaseHelper.CreateEmptyDatabase(dir, stgs.SQLDBName, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword))
+            MergeChargerLog()
+            Dim charger As DeviceRecord = FPCDatabaseHelper.GetAllDevices(stgs).Cast(Of DeviceRecord)().Single(Function(d) d.ID = "CHG0000012")
+            Assert.Equal(New Object() {True, True, Nothing}, New Object() {charger.IsCharger, charger.nextInstance.IsCharger, charger.nextInstance.nextInstance})
+        Finally
+            FPCDatabaseHelper.DeleteDatabase(stgs.SQLDBName, stgs)
+            stgs.SQLDBName = first
+        End Try
     End Sub
 
     <Fact>
