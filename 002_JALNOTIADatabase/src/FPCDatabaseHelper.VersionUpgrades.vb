@@ -372,9 +372,7 @@ Partial Public Class FPCDatabaseHelper
                     End If
                 Next
             Next
-            Dim batAdapter As New BatteryTableAdapter
-            batAdapter.Connection = Me.dbc
-            batAdapter.Update(Me.ds.Battery)
+            UpdateBatteryTable()
         Catch ex As Exception
 
         End Try

@@ -43,7 +43,6 @@ Public Class PowerLoggerMerge
             Dim formatter As New BinaryFormatter()
             Using dataStream As Stream = File.Open(filePath & fileName, FileMode.Open)
                 logs = DirectCast(formatter.Deserialize(dataStream), FastLinkData)
-                dataStream.Close()
             End Using
 
         Catch ex As Exception
