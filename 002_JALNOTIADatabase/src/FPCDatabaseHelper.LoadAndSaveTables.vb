@@ -332,7 +332,7 @@ Partial Public Class FPCDatabaseHelper
         If dr.IsbahNull() Then dr.bah = 0
         If dr.IsbvNull() Then dr.bv = 0
         If dr.IsbsnNull() Then dr.bsn = String.Empty
-        If dr.IsbmnNull() Then dr.bm = 0
+        If dr.IsbmNull() Then dr.bm = 0
         dr.InfoID = 1
         If dr.IsScheduleIDNull() Then dr.ScheduleID = 0
         If dr.IslookupgrpNull() Then dr.lookupgrp = 0
@@ -465,17 +465,23 @@ Partial Public Class FPCDatabaseHelper
     ''' <summary>
     ''' The table is emptied with DeleteAll before Update, so the exceptions passed in replace the
     ''' whole log. Update only sends rows by RowState, so only rows in the Added state are inserted
-    ''' here.
+    ''' here. Both run in one transaction on one open connection: if Update fails, the deleted rows
+    ''' come back and the error reaches the caller.
     ''' </summary>
     Public Shared Sub SaveExceptionLog(ByVal stgs As Settings.DataManagerSettings, ByVal exceptions As FastwareSQL.ExceptionLogDataTable)
         Dim daExceptionLog As New ExceptionLogTableAdapter
         daExceptionLog.Connection = GetDBConnection(stgs.SQLDBName, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
         Try
-            ' If Update fails after DeleteAll has run, the rows already deleted are not put back.
-            daExceptionLog.DeleteAll()
-            daExceptionLog.Update(exceptions)
+            Using scope As New Transactions.TransactionScope
+                daExceptionLog.Connection.Open()
+                daExceptionLog.DeleteAll()
+                daExceptionLog.Update(exceptions)
+                scope.Complete()
+            End Using
         Catch ex As Exception
-
+            Throw New Exception("Save exception log : " & ex.Message)
+        Finally
+            daExceptionLog.Connection.Close()
         End Try
 
     End Sub

@@ -58,6 +58,15 @@ Public Class SqlServerTests
         Assert.NotNull(ds.Battery.FindBybin("BM00000077"))
         Assert.NotNull(ds.Charger.FindBycid("CHG0000012"))
 
+        ' a battery row without a manufacturer is added with manufacturer 0
+        Dim fc As New FPCDatabaseHelper
+        Dim b As FastwareSQL.BatteryRow = fc.CreateDataset(stgs).Battery.NewBatteryRow
+        b.Initialize()
+        b.bin = "BM00000099"
+        b.SetbmNull()
+        fc.AddBatteryRow(b)
+        Assert.Equal(0, FPCDatabaseHelper.GetBatteryRecord(stgs, "BM00000099").bm)
+
         ' the same log again adds nothing
         mr = MergeChargerLog()
         Assert.Equal(New Object() {0, 3}, New Object() {mr.Added, mr.Skipped})
@@ -151,6 +160,22 @@ Public Class SqlServerTests
             FPCDatabaseHelper.DeleteDatabase(stgs.SQLDBName, stgs)
             stgs.SQLDBName = first
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExceptionLogSavedReadsBackAndAFailedSaveKeepsIt()
+        Dim d As New Date(2026, 12, 14, 6, 0, 0)
+        Dim log As New FastwareSQL.ExceptionLogDataTable
+        log.AddExceptionLogRow(1, d, d, 5, "k1", "BM00000042", "CHG0000012", False, d, "", 0)
+        log.AddExceptionLogRow(2, d.AddHours(1), d, 5, "k2", "BM00000042", "CHG0000012", False, d, "", 0)
+        FPCDatabaseHelper.SaveExceptionLog(stgs, log)
+
+        ' a row read back and acknowledged is an update, which finds no row once the log is emptied
+        Dim read As FastwareSQL.ExceptionLogDataTable = New FPCDatabaseHelper().CreateDataset(stgs).ExceptionLog
+        Assert.Equal(2, read.Count)
+        read.FindByexcid(1).excack = True
+        Assert.ThrowsAny(Of Exception)(Sub() FPCDatabaseHelper.SaveExceptionLog(stgs, read))
+        Assert.Equal(2, New FPCDatabaseHelper().CreateDataset(stgs).ExceptionLog.Count)
     End Sub
 
     <Fact>
