@@ -32,7 +32,7 @@ Friend Class LookupData
         If rec.Length < 1 Or rec.Substring(0, 1) = "#" Then Return False
 
         sepPos = rec.IndexOf(",")
-        While sepPos <> -1 And cpos < (rec.Length - 1)
+        While sepPos <> -1 And cpos < rec.Length
             s = rec.Substring(cpos, sepPos - cpos)
             Select Case fieldcount
                 Case 0 : id = CType(s, Integer)

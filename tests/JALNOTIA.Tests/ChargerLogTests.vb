@@ -17,6 +17,14 @@ Public Class ChargerLogTests
     End Function
 
     <Fact>
+    Public Sub LookupRecordReadsIdAndAOneLetterName()
+        Dim rec As Object = Activator.CreateInstance(GetType(FPCDatabaseHelper).Assembly.GetType("JALNOTIA.Database.LookupData"), True)
+        Assert.True(rec.ParseRecord("7,AB"))
+        Assert.True(rec.ParseRecord("5,A"))
+        Assert.Equal(New Object() {5, "A"}, New Object() {rec.id, rec.name})
+    End Sub
+
+    <Fact>
     Public Sub ChargerLogFileReadsHeaderAndRecords()
         Dim dir As String = Path.GetTempPath()
         Dim fn As String = Guid.NewGuid().ToString("N") & ".txt"
