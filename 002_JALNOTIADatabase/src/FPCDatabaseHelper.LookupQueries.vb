@@ -508,7 +508,7 @@ Partial Public Class FPCDatabaseHelper
             cn.Open()
             cmd = New SqlCommand
             cmd.Connection = cn
-            cmd.CommandText = "CREATE DATABASE [" & Replace(dbn, "]", "]]") & "] ON (FILENAME = [" & Replace(fn, "]", "]]") & "]) FOR ATTACH"
+            cmd.CommandText = "CREATE DATABASE [" & Replace(dbn, "]", "]]") & "] ON (FILENAME = N'" & Replace(fn, "'", "''") & "') FOR ATTACH"
             cmd.ExecuteNonQuery()
             cn.Close()
             SqlClient.SqlConnection.ClearAllPools()

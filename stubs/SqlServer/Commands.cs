@@ -25,6 +25,7 @@ namespace SqlServer
 				if (st[j].Is("LOG") && j + 1 < st.Count && st[j + 1].Is("ON")) inLog = true;
 				if (st[j].Is("FILENAME") && j + 2 < st.Count && st[j + 1].IsOp("="))
 				{
+					if (st[j + 2].Kind != Tk.Str && st[j + 2].Kind != Tk.Var) throw new SqlError(102, "Incorrect syntax near '" + st[j + 2].Text + "'.");
 					string f = Name(st, j + 2);
 					if (inLog) log ??= f; else file ??= f;
 				}
