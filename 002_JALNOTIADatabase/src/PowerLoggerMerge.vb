@@ -41,6 +41,7 @@ Public Class PowerLoggerMerge
         Try
 
             Dim formatter As New BinaryFormatter()
+            formatter.Binder = New LogFileBinder()
             Using dataStream As Stream = File.Open(filePath & fileName, FileMode.Open)
                 logs = DirectCast(formatter.Deserialize(dataStream), FastLinkData)
             End Using
@@ -368,4 +369,28 @@ Public Class PowerLoggerMerge
             Return statusMsg
         End Get
     End Property
+
+    ''' <summary>
+    ''' A battery module file may name only the power logger's own types (those of the
+    ''' Communications library) and the core library's values and collections; any other type
+    ''' stops the read.
+    ''' </summary>
+    Private Class LogFileBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Dim t As Type = Type.GetType(typeName & ", " & assemblyName)
+            If Not Allowed(t) Then Throw New System.Runtime.Serialization.SerializationException("Type not allowed in a battery module file: " & typeName)
+            Return t
+        End Function
+
+        Private Shared Function Allowed(ByVal t As Type) As Boolean
+            If t Is Nothing Then Return False
+            If t.IsArray Then Return Allowed(t.GetElementType())
+            If t.IsGenericType AndAlso Not Array.TrueForAll(t.GetGenericArguments(), AddressOf Allowed) Then Return False
+            If t.Assembly Is GetType(FastLinkData).Assembly Then Return True
+            Return t.Assembly Is GetType(Object).Assembly AndAlso (t.IsPrimitive OrElse t Is GetType(String) OrElse _
+                (t.IsValueType AndAlso t.Namespace = "System") OrElse t.Namespace = "System.Collections" OrElse t.Namespace = "System.Collections.Generic")
+        End Function
+    End Class
 End Class ' powerloggerMerge
