@@ -590,8 +590,8 @@ Public Class FASTWareDBHelper
     End Sub
 
     ''' <summary>
-    ''' Resets the running totals and seeds each charge, discharge and plug-in tracker with the
-    ''' first summary day of a bin.
+    ''' Resets the running totals and seeds each charge, discharge, plug-in, temperature and
+    ''' voltage tracker with the first summary day of a bin.
     ''' </summary>
     Private Sub InitMaxMin(ByVal sumRow As FASTWareDB.DailySummaryRow)
         ChargeDays = 0
@@ -614,6 +614,10 @@ Public Class FASTWareDBHelper
             MinTimeDischarge.Init(.DischargeTime, .cd)
             MaxPlugIns.Init(.PlugInTotal, .cd)
             MinPlugIns.Init(.PlugInTotal, .cd)
+            MaxTemperature.Init(.MaxTemp, .cd)
+            MinTemperature.Init(.MinTemp, .cd)
+            MaxVoltage.Init(.MaxVoltage, .cd)
+            MinVoltage.Init(.MinVoltage, .cd)
         End With
     End Sub
 
