@@ -128,6 +128,8 @@ DoneV2:
         Catch e As Exception
             LastError = "MakeDBCurrent : " & e.Message
             Return False
+        Finally
+            If dbcon IsNot Nothing Then dbcon.Close()
         End Try
 DoneV3:
         Return True
@@ -177,22 +179,22 @@ DoneV3:
                 Return False
             End If
             'don't know what the date was created
-            strNow = Date.Now().ToString("yyyy/MM/dd")
+            strNow = Date.Now().ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
             strNow = "#" + strNow + "#"
             GoTo newInfo
         End Try
         Try
             infoRecord = dt.Rows(0)
         Catch
-            strNow = Date.Now().ToString("yyyy/MM/dd")
+            strNow = Date.Now().ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture)
             strNow = "#" + strNow + "#"
             GoTo newInfo
         End Try
         Dim dcreated As Date = Convert.ToDateTime(infoRecord.Item("DateCreated"))
         Dim dupdate As Date = Convert.ToDateTime(infoRecord.Item("LastUpdate"))
 
-        strNow = "#" & dcreated.ToShortDateString & "#"
-        Dim strLastUpdate As String = "#" & dupdate.ToShortDateString & "#"
+        strNow = "#" & dcreated.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "#"
+        Dim strLastUpdate As String = "#" & dupdate.ToString("yyyy/MM/dd", System.Globalization.CultureInfo.InvariantCulture) & "#"
         customer = infoRecord.Item("Customer")
         description = infoRecord.Item("Description")
 
