@@ -45,6 +45,7 @@ Partial Public Class FPCDatabaseHelper
             End If
             sqlCnn.Close()
         Catch ex As Exception
+            If sqlCnn IsNot Nothing Then sqlCnn.Close()
             ' Every failure is rethrown with the MSG_DBBackup_2 prefix, so this function never
             ' returns False.
             Throw New Exception(My.Resources.MSG_DBBackup_2 & ex.Message)
@@ -82,6 +83,7 @@ Partial Public Class FPCDatabaseHelper
             End If
             sqlCnn.Close()
         Catch ex As Exception
+            If sqlCnn IsNot Nothing Then sqlCnn.Close()
             Throw New Exception(My.Resources.MSG_DBBackup_2 & ex.Message)
         End Try
 
@@ -107,7 +109,7 @@ Partial Public Class FPCDatabaseHelper
         ' When the database is not found, the function ends without a Return and so yields
         ' False.
         If SqlCmdScalarExecute(sqlQuery, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword) Then
-            sqlQuery = "SELECT TOP 1 1 FROM sys.tables WHERE UPPER(name) = '" & Replace(tableName, "'", "''") & "';"
+            sqlQuery = "USE [" & QuoteDbName(dbName) & "] SELECT TOP 1 1 FROM sys.tables WHERE UPPER(name) = '" & Replace(tableName, "'", "''") & "';"
             Return SqlCmdScalarExecute(sqlQuery, stgs.SQLDBServer, stgs.SQLUserName, stgs.SQLUserPassword)
         End If
     End Function

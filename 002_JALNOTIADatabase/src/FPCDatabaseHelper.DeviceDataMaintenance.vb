@@ -506,6 +506,7 @@ Partial Public Class FPCDatabaseHelper
             DC.Close()
 
         Catch ex As Exception
+            DC.Close()
             Return False
         End Try
 
@@ -541,6 +542,7 @@ Partial Public Class FPCDatabaseHelper
             DC.Close()
 
         Catch ex As Exception
+            DC.Close()
             Return False
         End Try
 
@@ -575,6 +577,7 @@ Partial Public Class FPCDatabaseHelper
             DC.Close()
 
         Catch ex As Exception
+            DC.Close()
             Return False
         End Try
 
@@ -611,6 +614,7 @@ Partial Public Class FPCDatabaseHelper
             DC.Close()
 
         Catch ex As Exception
+            DC.Close()
             Return False
         End Try
 
@@ -646,6 +650,7 @@ Partial Public Class FPCDatabaseHelper
             DC.Close()
 
         Catch ex As Exception
+            DC.Close()
             Return False
         End Try
 
@@ -684,6 +689,7 @@ Partial Public Class FPCDatabaseHelper
             DC.Close()
 
         Catch ex As Exception
+            DC.Close()
             Return False
         End Try
 
@@ -721,6 +727,7 @@ Partial Public Class FPCDatabaseHelper
             DC.Close()
 
         Catch ex As Exception
+            DC.Close()
             Return False
         End Try
 
@@ -761,6 +768,7 @@ Partial Public Class FPCDatabaseHelper
             DC.Close()
 
         Catch ex As Exception
+            DC.Close()
             Return False
         End Try
 
