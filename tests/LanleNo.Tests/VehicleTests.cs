@@ -168,6 +168,42 @@ namespace LanleNo.Tests
 		}
 
 		[Fact]
+		public void StartChargeUntickedOrClearedIsAFullBattery()
+		{
+			MainForm mf = new MainForm();
+			mf.contact.feasibility.NextVehicle();
+			VehicleData truck = mf.contact.feasibility.vehicleData[0];
+			truck.VehicleName = "Reach";
+			truck.StartCharge = 0.8;
+			truck.AddBattery(true, 0, 0, 0, 750, 36);
+			mf.Show();
+			Vehicle screen = (Vehicle)Find(mf, "vehicle");
+			try
+			{
+				mf.ShowVehicle(0);
+				CheckBox tick = (CheckBox)Find(screen, "chkStartCharge");
+				Assert.True(tick.Checked);
+				tick.Checked = false;
+				screen.SaveToData();
+				Assert.Equal(1.0, truck.StartCharge);
+
+				// Cleared, the screen holds a new vehicle, not the one loaded before.
+				truck.StartCharge = 0.8;
+				mf.ShowVehicle(0);
+				Control sub = tick;
+				while (!(sub is feasibilityVehicleSub))
+					sub = sub.Parent;
+				((feasibilityVehicleSub)sub).ClearVehicleData();
+				Assert.False(tick.Checked);
+				Assert.Equal(1, ((feasibilityVehicleSub)sub).ProcessVehicleData().BatteryCount);
+			}
+			finally
+			{
+				mf.Dispose();
+			}
+		}
+
+		[Fact]
 		public void ShiftTabGivesTimeBetweenShiftsAndBreakTime()
 		{
 			MainForm mf = new MainForm();
@@ -241,6 +277,14 @@ namespace LanleNo.Tests
 				Assert.Equal(750, truck.Ahr);
 				Assert.Equal(36, truck.Volts);
 				Assert.True(truck.UseBattery);
+
+				// A battery of another voltage is added as entered, and entering it again adds no row.
+				int batteries = truck.BatteryCount;
+				Assert.Null(EnterBattery(grid, "48/600"));
+				Assert.Null(EnterBattery(grid, "48/600"));
+				Assert.Equal(batteries + 1, truck.BatteryCount);
+				truck.SetFirstActiveBattery();
+				Assert.Equal(48, truck.Volts);
 			}
 			finally
 			{

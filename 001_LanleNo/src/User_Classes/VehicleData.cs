@@ -456,12 +456,15 @@ namespace LanleNo.User_Classes
         }
         public void AddBattery(bool Use, int Cells, double Amps, int Plates, double Ahr, int Volts)
         {
+            // A battery added without a voltage takes the first battery's, or 36 volts.
             if (Volts == 0)
-                Volts = 36;
-            if (BatteryCount > 0)
             {
-                DataRow row = Batteries.Rows[0];
-                Volts = (int) row[BATT_VOLTS];
+                Volts = 36;
+                if (BatteryCount > 0)
+                {
+                    DataRow row = Batteries.Rows[0];
+                    Volts = (int) row[BATT_VOLTS];
+                }
             }
 
             DataRow rw = Batteries.NewRow();
