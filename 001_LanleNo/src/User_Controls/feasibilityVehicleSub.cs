@@ -406,6 +406,7 @@ namespace LanleNo.User_Controls
             this.externalGraph.PowerGraphPanel.ClearGraph();
             this.internalGraph.PowerGraphPanel.ClearGraph();
 
+            this.vdata = clearVehicle;
             LoadVehicleData(clearVehicle);
         }
 
@@ -435,7 +436,8 @@ namespace LanleNo.User_Controls
             // These casts need a selection; the constructor always sets one in both lists.
             minCharge = ((DoubleComboBoxItem)this.MinCharge.SelectedItem).Data;
             maxCharge = ((DoubleComboBoxItem)this.MaxCharge.SelectedItem).Data;
-            startCharge = System.Convert.ToDouble(StartCharge.Value);
+            // Unticked, the vehicle starts at 100%, whatever value the edit still holds.
+            startCharge = chkStartCharge.Checked ? System.Convert.ToDouble(StartCharge.Value) : 1.0;
             // Start charge is clamped to 60%–100%: 0.45 becomes 0.6 and 1.2 becomes 1.0.
             if (startCharge < 0.6)
                 startCharge = 0.6;
