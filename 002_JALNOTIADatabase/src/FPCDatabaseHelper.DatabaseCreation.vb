@@ -36,7 +36,6 @@ Partial Public Class FPCDatabaseHelper
                     date2 = date1
                 End If
             Next
-            conn.Close()
         Catch ex As Exception
             Return DateTime.MinValue
         Finally
