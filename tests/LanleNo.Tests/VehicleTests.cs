@@ -56,6 +56,8 @@ namespace LanleNo.Tests
 			truck.Chargers.Add("DR3-20-1Y");
 			// The power draw of a third shift, which the two-shift schedule leaves out.
 			truck.customShift.SetPowerDraw(2, 55);
+			feas.NextVehicle();
+			feas.vehicleData[1].VehicleName = "Tugger";
 			mf.Show();
 			Vehicle screen = (Vehicle)Find(mf, "vehicle");
 			try
@@ -72,6 +74,16 @@ namespace LanleNo.Tests
 				Assert.Single(curves);
 				FeasibilityModel.DataSetObject expected = FeasibilityModel.Calculate(truck, new grphShiftSchedule(feas.shiftData), MainForm.Chargers.Find("DR3-20-1Y"), feas.shiftData.finish, feas);
 				Assert.Equal(expected.DataSet, ((GraphRenderPDF.GraphData)curves[0]).DataSet.DataSet);
+
+				// The graph type chosen is the vehicle's own, and comes back with it.
+				ComboBox type = ((chargeGraph)Find(screen, "internalGraph")).GraphType;
+				type.SelectedIndex = 1;
+				screen.SaveToData();
+				mf.ShowVehicle(1);
+				type.SelectedIndex = 0;
+				screen.SaveToData();
+				mf.ShowVehicle(0);
+				Assert.Equal(1, type.SelectedIndex);
 			}
 			finally
 			{

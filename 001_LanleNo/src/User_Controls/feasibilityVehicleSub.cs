@@ -273,6 +273,7 @@ namespace LanleNo.User_Controls
             this.vdata.BatteryTable = vehicleData.BatteryTable;
             this.vdata.Chargers = vehicleData.Chargers;
             this.vdata.UsePowerGraphInReports = vehicleData.UsePowerGraphInReports;
+            this.vdata.GraphType = vehicleData.GraphType;
 
             // A stored fleet size of 0 falls back to the contact's vehicle count.
             if (this.vdata.NumFleet == 0) {
@@ -319,6 +320,7 @@ namespace LanleNo.User_Controls
             vehicleData.BatteryTable = this.vdata.BatteryTable;
             vehicleData.Chargers = this.vdata.Chargers;
             vehicleData.UsePowerGraphInReports = this.vdata.UsePowerGraphInReports;
+            vehicleData.GraphType = this.vdata.GraphType;
         }
 
         public void LoadVehicleData(LanleNo.User_Classes.VehicleData vData)
@@ -372,6 +374,8 @@ namespace LanleNo.User_Controls
 
             this.externalGraph.chkPower.Checked = vData.UsePowerGraphInReports;
             this.internalGraph.chkPower.Checked = vData.UsePowerGraphInReports;
+            this.externalGraph.GraphType.SelectedIndex = (int)vData.GraphType;
+            this.internalGraph.GraphType.SelectedIndex = (int)vData.GraphType;
 
             // Amps per hour cannot be edited while the custom shift supplies power.
             labelAmpPower.Enabled = !vData.customShift.UsingShiftPower;
