@@ -431,6 +431,13 @@ Partial Public Class FPCDatabaseHelper
             SqlClient.SqlConnection.ClearAllPools()
             Return True
         Catch ex As Exception
+            ' A failed rename leaves the database under its old name, so that one is opened to all users again.
+            Try
+                cmd.CommandText = "ALTER DATABASE [" & safeOld & "] SET MULTI_USER"
+                cmd.ExecuteNonQuery()
+            Catch
+            End Try
+            cn.Close()
             Throw New Exception(ex.Message)
         End Try
     End Function
