@@ -170,6 +170,7 @@ Partial Public Class FPCDatabaseHelper
             End If
             Return tTable
         Catch ex As Exception
+            cn.Close()
             Return Nothing
         End Try
     End Function
@@ -200,6 +201,7 @@ Partial Public Class FPCDatabaseHelper
             cn.Close()
             Return True
         Catch ex As Exception
+            cn.Close()
             Return False
         End Try
     End Function
@@ -221,6 +223,7 @@ Partial Public Class FPCDatabaseHelper
             End If
             Return DirectCast(bTable.Rows(0), BatteryRow)
         Catch ex As Exception
+            cn.Close()
             Return Nothing
         End Try
     End Function
